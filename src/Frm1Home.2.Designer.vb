@@ -1,0 +1,57 @@
+Partial Class Frm1Home
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblObjectIdentification As Label
+    Friend WithEvents BtnClose As Button
+    Friend WithEvents lblMessage As Label
+    Friend WithEvents Panel3 As Panel
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Label4 As Label
+    Friend WithEvents BtnOrganizationalInfo As Button
+    Friend WithEvents BtnBackup As Button
+    Friend WithEvents BtnChangePassword As Button
+    Friend WithEvents BtnUsers As Button
+    Friend WithEvents BtnPendingTYs As Button
+    Friend WithEvents BtnTodaysMedsReminders As Button
+    Friend WithEvents BtnVaccProcReminders As Button
+    Friend WithEvents pnMainContent As Panel
+    Friend WithEvents Panel2 As Panel
+    Friend WithEvents BtnVolunteerActivities As Button
+    Friend WithEvents BtnAcquisitionWays As Button
+    Friend WithEvents BtnPreferences As Button
+    Friend WithEvents BtnAutoCompletes As Button
+    Friend WithEvents BtnMembershipTypes As Button
+    Friend WithEvents Label3 As Label
+    Friend WithEvents BtnMedicines As Button
+    Friend WithEvents BtnVaccines As Button
+    Friend WithEvents BtnHealthProcedures As Button
+    Friend WithEvents BtnVets As Button
+    Friend WithEvents BtnVaccinationTypes As Button
+    Friend WithEvents BtnAnimalSpecies As Button
+    Friend WithEvents BtnAnimalBehaviors As Button
+    Friend WithEvents BtnAnimalTypes As Button
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents Label1 As Label
+    Friend WithEvents BtnDonations As Button
+    Friend WithEvents BtnEvents As Button
+    Friend WithEvents BtnVolunteers As Button
+    Friend WithEvents BtnSQRs As Button
+    Friend WithEvents BtnMailLists As Button
+    Friend WithEvents BtnGroups As Button
+    Friend WithEvents BtnMemberships As Button
+    Friend WithEvents BtnPCOs As Button
+    Friend WithEvents BtnAnimals As Button
+    Friend WithEvents pnLeftDivider As Panel
+    Friend WithEvents BtnUserGuide As Button
+    Friend WithEvents picboxLogo As PictureBox
+    Friend WithEvents BtnAdHocs As Button
+    Friend WithEvents BtnHelp As Button
+    Friend WithEvents Panel4 As Panel
+    Friend WithEvents BtnLatestRelease As Button
+    Friend WithEvents TopMenu As MenuStrip
+    Friend WithEvents HomeToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents AnimalsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents PeopleCompaniesOrganizationsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents EventsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents RemindersToolStripMenuItem As ToolStripMenuItem
+End Class

@@ -1,0 +1,267 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Frm1Meds
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Frm1Meds))
+        Me.lblTitle = New System.Windows.Forms.Label()
+        Me.lblObjectIdentification = New System.Windows.Forms.Label()
+        Me.lblMessage = New System.Windows.Forms.Label()
+        Me.rbMedsGiven = New System.Windows.Forms.RadioButton()
+        Me.rbReminders = New System.Windows.Forms.RadioButton()
+        Me.BtnAddNew = New System.Windows.Forms.PictureBox()
+        Me.dgvMeds = New System.Windows.Forms.DataGridView()
+        Me.BtnHelp = New System.Windows.Forms.Button()
+        Me.BtnSave = New System.Windows.Forms.Button()
+        Me.BtnClose = New System.Windows.Forms.Button()
+        Me.picboxPhoto = New System.Windows.Forms.PictureBox()
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
+        Me.BtnEdit = New System.Windows.Forms.PictureBox()
+        Me.BtnDelete = New System.Windows.Forms.PictureBox()
+        Me.BtnAttachments = New System.Windows.Forms.PictureBox()
+        CType(Me.BtnAddNew, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dgvMeds, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picboxPhoto, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BtnEdit, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BtnDelete, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BtnAttachments, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'lblTitle
+        '
+        Me.lblTitle.AutoSize = True
+        Me.lblTitle.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblTitle.Location = New System.Drawing.Point(595, 11)
+        Me.lblTitle.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.lblTitle.Name = "lblTitle"
+        Me.lblTitle.Size = New System.Drawing.Size(76, 25)
+        Me.lblTitle.TabIndex = 10
+        Me.lblTitle.Text = "lblTitle"
+        '
+        'lblObjectIdentification
+        '
+        Me.lblObjectIdentification.AutoSize = True
+        Me.lblObjectIdentification.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblObjectIdentification.Location = New System.Drawing.Point(16, 11)
+        Me.lblObjectIdentification.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.lblObjectIdentification.Name = "lblObjectIdentification"
+        Me.lblObjectIdentification.Size = New System.Drawing.Size(176, 25)
+        Me.lblObjectIdentification.TabIndex = 144
+        Me.lblObjectIdentification.Text = "object identification"
+        '
+        'lblMessage
+        '
+        Me.lblMessage.AutoSize = True
+        Me.lblMessage.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblMessage.Location = New System.Drawing.Point(13, 596)
+        Me.lblMessage.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.lblMessage.Name = "lblMessage"
+        Me.lblMessage.Size = New System.Drawing.Size(122, 25)
+        Me.lblMessage.TabIndex = 56
+        Me.lblMessage.Text = "lblMessage"
+        '
+        'rbMedsGiven
+        '
+        Me.rbMedsGiven.AutoSize = True
+        Me.rbMedsGiven.Location = New System.Drawing.Point(135, 152)
+        Me.rbMedsGiven.Margin = New System.Windows.Forms.Padding(4)
+        Me.rbMedsGiven.Name = "rbMedsGiven"
+        Me.rbMedsGiven.Size = New System.Drawing.Size(104, 21)
+        Me.rbMedsGiven.TabIndex = 319
+        Me.rbMedsGiven.Text = "Meds Given"
+        Me.rbMedsGiven.UseVisualStyleBackColor = True
+        '
+        'rbReminders
+        '
+        Me.rbReminders.AutoSize = True
+        Me.rbReminders.Location = New System.Drawing.Point(259, 152)
+        Me.rbReminders.Margin = New System.Windows.Forms.Padding(4)
+        Me.rbReminders.Name = "rbReminders"
+        Me.rbReminders.Size = New System.Drawing.Size(128, 21)
+        Me.rbReminders.TabIndex = 318
+        Me.rbReminders.Text = "Med Reminders"
+        Me.rbReminders.UseVisualStyleBackColor = True
+        '
+        'BtnAddNew
+        '
+        Me.BtnAddNew.BackgroundImage = CType(resources.GetObject("BtnAddNew.BackgroundImage"), System.Drawing.Image)
+        Me.BtnAddNew.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.BtnAddNew.Location = New System.Drawing.Point(820, 138)
+        Me.BtnAddNew.Margin = New System.Windows.Forms.Padding(4)
+        Me.BtnAddNew.Name = "BtnAddNew"
+        Me.BtnAddNew.Size = New System.Drawing.Size(40, 37)
+        Me.BtnAddNew.TabIndex = 157
+        Me.BtnAddNew.TabStop = False
+        Me.ToolTip1.SetToolTip(Me.BtnAddNew, "Add New Med")
+        '
+        'dgvMeds
+        '
+        Me.dgvMeds.AllowUserToAddRows = False
+        Me.dgvMeds.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.dgvMeds.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dgvMeds.Location = New System.Drawing.Point(120, 181)
+        Me.dgvMeds.Margin = New System.Windows.Forms.Padding(4)
+        Me.dgvMeds.Name = "dgvMeds"
+        Me.dgvMeds.RowHeadersWidth = 51
+        Me.dgvMeds.Size = New System.Drawing.Size(896, 356)
+        Me.dgvMeds.TabIndex = 155
+        '
+        'BtnHelp
+        '
+        Me.BtnHelp.Image = CType(resources.GetObject("BtnHelp.Image"), System.Drawing.Image)
+        Me.BtnHelp.ImageAlign = System.Drawing.ContentAlignment.TopLeft
+        Me.BtnHelp.Location = New System.Drawing.Point(906, 585)
+        Me.BtnHelp.Margin = New System.Windows.Forms.Padding(4)
+        Me.BtnHelp.Name = "BtnHelp"
+        Me.BtnHelp.Padding = New System.Windows.Forms.Padding(0, 0, 0, 5)
+        Me.BtnHelp.Size = New System.Drawing.Size(100, 38)
+        Me.BtnHelp.TabIndex = 23
+        Me.BtnHelp.Text = "Help"
+        Me.BtnHelp.TextAlign = System.Drawing.ContentAlignment.BottomRight
+        Me.BtnHelp.UseVisualStyleBackColor = True
+        '
+        'BtnSave
+        '
+        Me.BtnSave.BackgroundImage = CType(resources.GetObject("BtnSave.BackgroundImage"), System.Drawing.Image)
+        Me.BtnSave.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.BtnSave.Location = New System.Drawing.Point(1014, 585)
+        Me.BtnSave.Margin = New System.Windows.Forms.Padding(4)
+        Me.BtnSave.Name = "BtnSave"
+        Me.BtnSave.Padding = New System.Windows.Forms.Padding(0, 0, 0, 5)
+        Me.BtnSave.Size = New System.Drawing.Size(100, 38)
+        Me.BtnSave.TabIndex = 17
+        Me.BtnSave.Text = "Save"
+        Me.BtnSave.TextAlign = System.Drawing.ContentAlignment.BottomRight
+        Me.BtnSave.UseVisualStyleBackColor = True
+        '
+        'BtnClose
+        '
+        Me.BtnClose.BackgroundImage = CType(resources.GetObject("BtnClose.BackgroundImage"), System.Drawing.Image)
+        Me.BtnClose.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.BtnClose.Location = New System.Drawing.Point(1126, 585)
+        Me.BtnClose.Margin = New System.Windows.Forms.Padding(4)
+        Me.BtnClose.Name = "BtnClose"
+        Me.BtnClose.Padding = New System.Windows.Forms.Padding(0, 0, 0, 5)
+        Me.BtnClose.Size = New System.Drawing.Size(100, 38)
+        Me.BtnClose.TabIndex = 20
+        Me.BtnClose.Text = "Close"
+        Me.BtnClose.TextAlign = System.Drawing.ContentAlignment.BottomRight
+        Me.BtnClose.UseVisualStyleBackColor = True
+        '
+        'picboxPhoto
+        '
+        Me.picboxPhoto.BackColor = System.Drawing.Color.Transparent
+        Me.picboxPhoto.Location = New System.Drawing.Point(1026, 11)
+        Me.picboxPhoto.Margin = New System.Windows.Forms.Padding(4)
+        Me.picboxPhoto.Name = "picboxPhoto"
+        Me.picboxPhoto.Padding = New System.Windows.Forms.Padding(0, 5, 0, 5)
+        Me.picboxPhoto.Size = New System.Drawing.Size(200, 160)
+        Me.picboxPhoto.TabIndex = 11
+        Me.picboxPhoto.TabStop = False
+        '
+        'BtnEdit
+        '
+        Me.BtnEdit.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.BtnEdit.Image = CType(resources.GetObject("BtnEdit.Image"), System.Drawing.Image)
+        Me.BtnEdit.InitialImage = Nothing
+        Me.BtnEdit.Location = New System.Drawing.Point(868, 138)
+        Me.BtnEdit.Margin = New System.Windows.Forms.Padding(4)
+        Me.BtnEdit.Name = "BtnEdit"
+        Me.BtnEdit.Size = New System.Drawing.Size(40, 37)
+        Me.BtnEdit.TabIndex = 162
+        Me.BtnEdit.TabStop = False
+        Me.ToolTip1.SetToolTip(Me.BtnEdit, "Edit Med")
+        '
+        'BtnDelete
+        '
+        Me.BtnDelete.BackgroundImage = CType(resources.GetObject("BtnDelete.BackgroundImage"), System.Drawing.Image)
+        Me.BtnDelete.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.BtnDelete.Location = New System.Drawing.Point(917, 138)
+        Me.BtnDelete.Margin = New System.Windows.Forms.Padding(4)
+        Me.BtnDelete.Name = "BtnDelete"
+        Me.BtnDelete.Size = New System.Drawing.Size(40, 37)
+        Me.BtnDelete.TabIndex = 161
+        Me.BtnDelete.TabStop = False
+        Me.ToolTip1.SetToolTip(Me.BtnDelete, "Delete Med")
+        '
+        'BtnAttachments
+        '
+        Me.BtnAttachments.BackgroundImage = CType(resources.GetObject("BtnAttachments.BackgroundImage"), System.Drawing.Image)
+        Me.BtnAttachments.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.BtnAttachments.Location = New System.Drawing.Point(966, 138)
+        Me.BtnAttachments.Margin = New System.Windows.Forms.Padding(4)
+        Me.BtnAttachments.Name = "BtnAttachments"
+        Me.BtnAttachments.Size = New System.Drawing.Size(40, 37)
+        Me.BtnAttachments.TabIndex = 325
+        Me.BtnAttachments.TabStop = False
+        Me.ToolTip1.SetToolTip(Me.BtnAttachments, "Photos, Documents, etc.")
+        '
+        'Frm1Meds
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 16.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(1234, 630)
+        Me.Controls.Add(Me.BtnAttachments)
+        Me.Controls.Add(Me.BtnHelp)
+        Me.Controls.Add(Me.lblMessage)
+        Me.Controls.Add(Me.dgvMeds)
+        Me.Controls.Add(Me.BtnSave)
+        Me.Controls.Add(Me.rbReminders)
+        Me.Controls.Add(Me.BtnClose)
+        Me.Controls.Add(Me.rbMedsGiven)
+        Me.Controls.Add(Me.BtnEdit)
+        Me.Controls.Add(Me.BtnDelete)
+        Me.Controls.Add(Me.BtnAddNew)
+        Me.Controls.Add(Me.lblObjectIdentification)
+        Me.Controls.Add(Me.picboxPhoto)
+        Me.Controls.Add(Me.lblTitle)
+        Me.Margin = New System.Windows.Forms.Padding(4)
+        Me.Name = "Frm1Meds"
+        Me.Text = "Frm1Meds"
+        CType(Me.BtnAddNew, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dgvMeds, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.picboxPhoto, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BtnEdit, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BtnDelete, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BtnAttachments, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+    Friend WithEvents lblMessage As Label
+    Friend WithEvents lblTitle As Label
+    Friend WithEvents lblObjectIdentification As Label
+    Friend WithEvents BtnClose As Button
+    Friend WithEvents BtnSave As Button
+    Friend WithEvents picboxPhoto As PictureBox
+    Friend WithEvents BtnHelp As Button
+    Friend WithEvents BtnAddNew As PictureBox
+    Friend WithEvents dgvMeds As DataGridView
+    Friend WithEvents rbMedsGiven As RadioButton
+    Friend WithEvents rbReminders As RadioButton
+    Friend WithEvents ToolTip1 As ToolTip
+    Friend WithEvents BtnEdit As PictureBox
+    Friend WithEvents BtnDelete As PictureBox
+    Friend WithEvents BtnAttachments As PictureBox
+End Class

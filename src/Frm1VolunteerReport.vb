@@ -1,0 +1,181 @@
+Imports System.Security
+Imports System.Drawing.Printing
+Partial Public Class Frm1VolunteerReport
+
+
+    Public Structure volunteerInfo
+        Public lastName As String
+        Public firstName As String
+        Public phone As String
+        Public otherPhone As String
+        Public email As String
+    End Structure
+
+    Dim ymin As Integer 'y coordinate location of next insert
+    Dim m_paperWidth As Integer
+    Dim m_active As String = True
+    Dim m_pageNo As Integer = 0
+    Dim z As Integer = 0
+    Dim m_volunteerArrayCount As Integer
+    Dim m_reportTitle As String = "Volunteer Report"
+    Dim subHeading_font As Font = New Font("Times New Roman", 15, FontStyle.Regular, GraphicsUnit.Point)
+    Dim detail_font As Font = New Font("Times New Roman", 13, FontStyle.Regular, GraphicsUnit.Point)
+
+    Dim WithEvents m_PrintDocument As New PrintDocument
+    Dim m_requestingForm As String = String.Empty
+    ''' <summary>
+    ''' This gives 801 slots (0 to 800), but the fill refuses any result with more than 799 rows.
+    ''' </summary>
+    Dim volunteerArray(800) As volunteerInfo
+
+    Private Sub Frm1VolunteerReport_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Try
+
+            lblTitle.Text = "Volunteer Report"
+
+            Call SetFormCommonCode()
+            BtnClose.Enabled = True
+            rbActive.Checked = True
+            Call fillVolunteerArray()
+            ' The preview renders m_PrintDocument, the same document the print button sends.
+            ' dlgPrint only supplies the paper width.
+            dlgPrintPreview.Document = m_PrintDocument
+            m_paperWidth = dlgPrint.DefaultPageSettings.PaperSize.Width
+
+        Catch ex As Exception
+            CommonHelper.WriteErrorLog("Error occurred:  Frm1VolunteerReport.Frm1VolunteerReport_Load: " & ex.Message & " : " & ex.StackTrace)
+            MessageBox.Show("Error occurred during form loading")
+        End Try
+    End Sub
+
+    Private Sub SetFormCommonCode()
+        g_formWidth = Me.Width
+        m_requestingForm = g_requestingForm
+
+
+        lblMessage.Text = g_message
+
+        Dim i As New Icon(x.myIcon)
+        Me.Icon = i
+        Dim formNm As String = Me.Name
+        ' This drops the first four characters of the form name, so "Frm1VolunteerReport" shows as
+        ' "VolunteerReport".
+        Me.Text = x.myAppName & " - " & x.myAppVersion & " - " & formNm.Remove(0, 4)
+        CommonHelper.CommonControlLocationOne(lblTitle, lblMessage, Me)
+        CommonHelper.setControlsOne(Me)
+    End Sub
+
+    Private Sub fillVolunteerArray()
+
+        If rbActive.Checked Then
+            m_active = "True"
+        Else
+            m_active = "False"
+        End If
+        ' m_active holds the text "True" or "False", which CBool turns back into the filter.
+        Dim ds As DataSet = volunteerDB.GetVolunteers("dtVolunteer", CBool(m_active))
+
+        m_volunteerArrayCount = ds.Tables("dtVolunteer").Rows.Count
+
+        If ds.Tables("dtVolunteer").Rows.Count > 799 Then
+            MessageBox.Show("Array is not large enough, please contact ZALRINIX at 555-0100." & vbCrLf & "You may have to leave a message")
+            Me.Close()
+            Exit Sub
+        End If
+
+        For i = 0 To ds.Tables("dtVolunteer").Rows.Count - 1
+            ' A NULL in any of these columns fails the conversion to String.
+            volunteerArray(i).lastName = ds.Tables("dtVolunteer").Rows(i).Item("lastName")
+            volunteerArray(i).firstName = ds.Tables("dtVolunteer").Rows(i).Item("firstName")
+            volunteerArray(i).phone = ds.Tables("dtVolunteer").Rows(i).Item("phone")
+            volunteerArray(i).otherPhone = ds.Tables("dtVolunteer").Rows(i).Item("otherPhone")
+            volunteerArray(i).email = ds.Tables("dtVolunteer").Rows(i).Item("email")
+        Next
+    End Sub
+
+    Private Sub BtnPrintPreview_Click(sender As Object, e As EventArgs) Handles BtnPrintPreview.Click
+        g_message = String.Empty
+        lblMessage.Text = String.Empty
+
+        ' The list is reloaded so the preview uses whichever radio button is checked now.
+        Call fillVolunteerArray()
+
+        Try
+            dlgPrintPreview.WindowState = FormWindowState.Maximized
+            dlgPrintPreview.ShowDialog()
+
+        Catch ex As Exception
+            MsgBox("The printing operation failed" & vbCrLf & ex.Message)
+
+        End Try
+
+    End Sub
+
+    Private Sub BtnPrintReport_Click(sender As Object, e As EventArgs) Handles BtnPrintReport.Click
+        g_message = String.Empty
+        lblMessage.Text = String.Empty
+        Dim m_dialogServices As New PrintDialog
+
+        m_dialogServices.Document = m_PrintDocument
+        m_dialogServices.AllowSelection = True
+        m_dialogServices.AllowSomePages = True
+        Dim result As DialogResult = m_dialogServices.ShowDialog()
+        If result.Equals(DialogResult.OK) Then
+            m_PrintDocument.Print()
+        End If
+
+    End Sub
+
+    Private Sub m_PrintDocument_PrintPage(sender As Object, e As PrintPageEventArgs) Handles m_PrintDocument.PrintPage
+        ymin = e.MarginBounds.Top
+        m_pageNo += 1
+
+        Call cReports.allPageStuff(e, m_reportTitle, m_pageNo, m_paperWidth)
+        ' z is reset only on page one. On later pages the loop resumes at the row that did not fit
+        ' on the previous page.
+        If m_pageNo = 1 Then
+            z = 0
+            Call printPageOneStuff(e)
+        Else
+            Call printAdditionalPageStuff(e)
+        End If
+
+        ' z runs one past the last row on purpose. That extra pass ends the report and resets
+        ' m_pageNo, so the next preview or print starts again at page one.
+        For z = z To m_volunteerArrayCount
+            If z < m_volunteerArrayCount Then
+                ymin += 15
+                ' Each row adds 15 to ymin, and a row is printed only while ymin stays below 900.
+                ' Otherwise another page is requested and z keeps that row.
+                If ymin < 900 Then
+                    Call printIt(e)
+                Else
+                    e.HasMorePages = True
+                    Exit For
+                End If
+            Else
+                m_pageNo = 0
+                e.HasMorePages = False
+            End If
+        Next
+
+    End Sub
+
+    Private Sub Me_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
+
+        CommonHelper.frmKeyDown(e, Me, BtnClose, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing)
+    End Sub
+
+    Private Sub BtnClose_Click(sender As Object, e As EventArgs) Handles BtnClose.Click
+        g_message = String.Empty
+        Me.Close()
+    End Sub
+
+    Private Sub BtnHelp_Click(sender As Object, e As EventArgs) Handles BtnHelp.Click
+        lblMessage.Text = String.Empty
+        g_message = String.Empty
+
+
+        MessageBox.Show("Document not complete yet")
+    End Sub
+End Class
