@@ -117,7 +117,7 @@ Public Class Frm1AnimalReport
 
         ymin = e.MarginBounds.Top
         m_pageNo += 1
-        allPageStuff(e, m_reportTitle, m_pageNo, m_paperWidth)
+        cReports.allPageStuff(e, m_reportTitle, m_pageNo, m_paperWidth)
 
         If m_pageNo = 1 Then
             printPageOneStuff(e)
@@ -194,7 +194,7 @@ Public Class Frm1AnimalReport
     ''' behaviorArray has indexes 0 to 75, so at most 76 behaviour rows fit.
     ''' </summary>
     Private Sub fillBehaviorStructure()
-        Dim animalType As String = convertAnimalToPlural()
+        Dim animalType As String = cAnimals.convertAnimalToPlural()
 
         dsBehaviorsByTypeOfAnimal.Clear()
         behaviorArray.Initialize()
@@ -293,6 +293,79 @@ Public Class Frm1AnimalReport
 
         End Using
 
+    End Sub
+
+    ''' <summary>
+    ''' The adoption block under the image header of the "AAA" rescue. The report data holds no
+    ''' fee, so the block gives the line for it.
+    ''' </summary>
+    Private Sub printAdoptionDonationBlock(ByVal e As Printing.PrintPageEventArgs)
+        Using blockFont As New Font("Times New Roman", 12, FontStyle.Italic, GraphicsUnit.Point)
+            e.Graphics.DrawString("Adoption Donation: ____________", blockFont, Brushes.Black, e.MarginBounds.Right - 260, 150)
+        End Using
+    End Sub
+
+    Private Sub printAnimalName(ByVal e As Printing.PrintPageEventArgs)
+        ymin = 150
+        Using nameFont As New Font("Times New Roman", 20, FontStyle.Bold, GraphicsUnit.Point)
+            e.Graphics.DrawString(animalInfo.animalName, nameFont, Brushes.Black, e.MarginBounds.Left, ymin)
+            ymin += e.Graphics.MeasureString("M", nameFont).Height
+        End Using
+    End Sub
+
+    Private Sub printAnimalID(ByVal e As Printing.PrintPageEventArgs)
+        Dim idText As String = "ID: " & animalInfo.animalID
+        If animalInfo.otherIDNo <> String.Empty Then idText &= "   Other ID: " & animalInfo.otherIDNo
+        Using idFont As New Font("Times New Roman", 13, FontStyle.Regular, GraphicsUnit.Point)
+            e.Graphics.DrawString(idText, idFont, Brushes.Black, e.MarginBounds.Left, ymin)
+            ymin += e.Graphics.MeasureString("M", idFont).Height
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Two columns of the animal's particulars, ending above the story at y 330.
+    ''' </summary>
+    Private Sub printAnimalData(ByVal e As Printing.PrintPageEventArgs)
+        Dim leftColumn As String() = {"Type: " & animalInfo.animal, "Breed: " & animalInfo.breed, "Color: " & animalInfo.color,
+                                      "Gender: " & animalInfo.gender, "Date of Birth: " & Format(animalInfo.dateOfBirth, "d")}
+        Dim rightColumn As String() = {"Intake: " & Format(animalInfo.dateOfIntake, "d"), "How Acquired: " & animalInfo.howAcquired,
+                                       "Other Rescue: " & animalInfo.otherRescue & " " & animalInfo.otherRescueIDNo,
+                                       "Where Found: " & animalInfo.whereFound, "Problem: " & animalInfo.problem}
+        Dim middle As Integer = e.MarginBounds.Left + e.MarginBounds.Width \ 2
+        Using dataFont As New Font("Times New Roman", 11, FontStyle.Regular, GraphicsUnit.Point)
+            For i As Integer = 0 To leftColumn.Length - 1
+                e.Graphics.DrawString(leftColumn(i), dataFont, Brushes.Black, e.MarginBounds.Left, ymin + 5)
+                e.Graphics.DrawString(rightColumn(i), dataFont, Brushes.Black, middle, ymin + 5)
+                ymin += 19
+            Next
+        End Using
+    End Sub
+
+    Private Sub printMyStoryLabel(ByVal e As Printing.PrintPageEventArgs)
+        Dim labelY As Integer = If(m_pageNo = 1, 360, 270) - 25
+        Using labelFont As New Font("Times New Roman", 14, FontStyle.Bold, GraphicsUnit.Point)
+            e.Graphics.DrawString("My Story", labelFont, Brushes.Black, e.MarginBounds.Left, labelY)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The behaviours from m_arrayPointer on, one a line, until the page bottom; what is left goes
+    ''' on the next page.
+    ''' </summary>
+    Private Sub printPersonalityProfile(ByVal e As Printing.PrintPageEventArgs)
+        Using headingFont As New Font("Times New Roman", 14, FontStyle.Bold, GraphicsUnit.Point),
+              rowFont As New Font("Times New Roman", 11, FontStyle.Regular, GraphicsUnit.Point)
+            e.Graphics.DrawString("Personality Profile", headingFont, Brushes.Black, e.MarginBounds.Left, ymin)
+            ymin += 25
+            Do While m_arrayPointer < m_behaviorArrayCount AndAlso ymin < e.MarginBounds.Bottom
+                With behaviorArray(m_arrayPointer)
+                    e.Graphics.DrawString(.behavior & ": " & .yesOrNo & "  " & .notes, rowFont, Brushes.Black, e.MarginBounds.Left, ymin)
+                End With
+                ymin += 18
+                m_arrayPointer += 1
+            Loop
+        End Using
+        m_personalityProfileFinished = m_arrayPointer >= m_behaviorArrayCount
     End Sub
 
     Public Structure behaviorInfo

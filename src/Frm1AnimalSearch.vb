@@ -29,12 +29,12 @@ Public Class Frm1AnimalSearch
         m_requestingForm = g_requestingForm
         lblMessage.Text = g_message
         ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
-        Dim ico As Icon = New Icon(x.myIcon)
+        Dim ico As Icon = New Icon(My.Resources.myIcon)
         Me.Icon = ico
         ' Drops the first four characters of the form name, so "Frm1AnimalSearch" shows as
         ' "AnimalSearch" in the caption.
         Dim fName As String = Me.Name.Remove(0, 4)
-        Me.Text = x.myAppName & " - " & x.myAppVersion & " - " & fName
+        Me.Text = My.Resources.myAppName & " - " & My.Resources.myAppVersion & " - " & fName
         ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
         CommonControlLocationOne(lblTitle, lblMessage, Me)
         ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''

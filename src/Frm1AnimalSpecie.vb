@@ -47,13 +47,13 @@ Public Class Frm1AnimalSpecie
 
         g_inputForms.Add(Me.Name)
 
-        Dim Icon As New Icon(x.myIcon)
+        Dim Icon As New Icon(My.Resources.myIcon)
         Me.Icon = Icon
 
         ' Drops the first four characters of the form name, so "Frm1AnimalSpecie" becomes
         ' "AnimalSpecie".
         Dim t_formName As String = Me.Name.Remove(0, 4)
-        Me.Text = x.myAppName & " - " & x.myAppVersion & " - " & t_formName
+        Me.Text = My.Resources.myAppName & " - " & My.Resources.myAppVersion & " - " & t_formName
 
         CommonHelper.CommonControlLocationOne(lblTitle, lblMessage, Me)
 

@@ -34,12 +34,12 @@ Public Class Frm1AuctionItems
         picboxPhoto.Image = g_eventPhoto
         m_requestingForm = g_requestingForm
         lblMessage.Text = g_message
-        Dim ico As Icon = New Icon(x.myIcon)
+        Dim ico As Icon = New Icon(My.Resources.myIcon)
         Me.Icon = ico
         ' Drops the first four characters of the form name, so "Frm1AuctionItems" gives
         ' "AuctionItems". A Name shorter than four characters would throw.
         Dim formName As String = Me.Name.Remove(0, 4)
-        Me.Text = x.myAppName + " - " + x.myAppVersion + " - " + formName
+        Me.Text = My.Resources.myAppName + " - " + My.Resources.myAppVersion + " - " + formName
 
         Call CommonControlLocationOne(lblTitle, lblMessage, Me)
         Call setControlsOne(Me)

@@ -40,12 +40,12 @@ Public Class Frm1Backups
         lblMessage.Text = globals.g_message
         BtnClose.Select()
 
-        Dim icon As New System.Drawing.Icon(x.myIcon)
+        Dim icon As New System.Drawing.Icon(My.Resources.myIcon)
         Me.Icon = icon
         ' Drops the first four characters of the form name, so "Frm1Backups" becomes "Backups" in
         ' the caption.
         Dim x1 As String = Me.Name.Remove(0, 4)
-        Me.Text = x.myAppName + " - " + x.myAppVersion + " - " + x1
+        Me.Text = My.Resources.myAppName + " - " + My.Resources.myAppVersion + " - " + x1
 
         CommonHelper.CommonControlLocationOne(lblTitle, lblMessage, Me)
         CommonHelper.setControlsOne(Me)

@@ -40,12 +40,12 @@ Public Class Frm1Behaviors
         Call BtnClose.Select() 'remove focus from textbox
 
         'set icon for upper left corner of form
-        Dim ico As New Icon(x.myIcon) 'set custom icon
+        Dim ico As New Icon(My.Resources.myIcon) 'set custom icon
         Me.Icon = ico
 
         ' Set the Text property of the Form to the name of the project and current version number
         Dim formName As String = Me.Name.Remove(0, 4) 'parse form name to display on title bar 
-        Me.Text = x.myAppName & " - " & x.myAppVersion & " - " & formName
+        Me.Text = My.Resources.myAppName & " - " & My.Resources.myAppVersion & " - " & formName
 
         ' Set size and location of few common controls
         Call CommonHelper.CommonControlLocationOne(lblTitle, lblMessage, Me)

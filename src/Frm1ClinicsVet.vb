@@ -35,12 +35,12 @@ Public Class Frm1ClinicsVet
         m_requestingForm = g_requestingForm
         lblMessage.Text = g_message
         g_inputForms.Add(Me.Name)
-        Dim formIcon As Icon = New Icon(My.myIcon)
+        Dim formIcon As Icon = New Icon(My.Resources.myIcon)
         Me.Icon = formIcon
         ' Drops the first four characters of the form name, so "Frm1ClinicsVet" is shown as
         ' "ClinicsVet". A name shorter than four characters would throw here.
         Dim strName = Me.Name.Remove(0, 4)
-        Me.Text = My.myAppName & " - " & My.myAppVersion & " - " & strName
+        Me.Text = My.Resources.myAppName & " - " & My.Resources.myAppVersion & " - " & strName
         CommonHelper.CommonControlLocationOne(lblTitle, lblMessage, Me)
         CommonHelper.setControlsOne(Me)
     End Sub

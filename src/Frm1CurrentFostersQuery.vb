@@ -29,13 +29,13 @@ Public Class Frm1CurrentFostersQuery
         m_requestingForm = g_requestingForm
         lblMessage.Text = g_message
 
-        Dim myIcon As New Icon(x.myIcon)
+        Dim myIcon As New Icon(My.Resources.myIcon)
         Me.Icon = myIcon
         ' This drops the first four characters of the form name, so "Frm1CurrentFostersQuery"
         ' becomes "CurrentFostersQuery". A name shorter than four characters would throw here.
         Dim frm As String = Me.Name.Remove(0, 4)
 
-        Me.Text = x.myAppName & " - " & x.myAppVersion & " - " & frm
+        Me.Text = My.Resources.myAppName & " - " & My.Resources.myAppVersion & " - " & frm
         CommonHelper.CommonControlLocationOne(lblTitle, lblMessage, Me)
 
         setControlsOne(Me)
@@ -279,7 +279,7 @@ Public Class Frm1CurrentFostersQuery
             g_recordID = dgvFosters(2, i).Value
             g_peopleIDs.Add(dgvFosters(1, i).Value)
 
-            getPersonalInfo()
+            cPeople.getPersonalInfo()
 
         ElseIf dgvFosters.SelectedRows.Count > 1 Then
             lblMessage.Text = "You may only select one row"

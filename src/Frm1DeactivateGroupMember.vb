@@ -62,14 +62,14 @@ Public Class Frm1DeactivateGroupMember
         g_inputForms.Add(Me.Name)
 
         ' Set the icon for this form
-        Dim appIcon As New Icon(x.myIcon)
+        Dim appIcon As New Icon(My.Resources.myIcon)
         Me.Icon = appIcon
 
         ' add the app name and version to the top of the form
         Dim FormName As String = Me.Name.Remove(0, 4)
         ' The first four characters of the form name are dropped. For example,
         ' "Frm1DeactivateGroupMember" becomes "DeactivateGroupMember".
-        Me.Text = x.myAppName & " - " & x.myAppVersion & " - " & FormName
+        Me.Text = My.Resources.myAppName & " - " & My.Resources.myAppVersion & " - " & FormName
 
         ' align the controls in common locations on the forms - must be done after all updates are made
         CommonHelper.CommonControlLocationOne(lblTitle, lblMessage, Me)

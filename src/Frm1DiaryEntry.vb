@@ -35,11 +35,11 @@ Public Class Frm1DiaryEntry
 
         g_inputForms.Add(Me.Name)  'Handles a form invoked by different ones
 
-        Me.Icon = My.Resources.nordatro_yellow
+        Me.Icon = New Icon(My.Resources.myIcon)
         ' Drops the first four characters of the form name, e.g. "Frm1DiaryEntry" becomes
         ' "DiaryEntry".
         Dim shortFormName = Me.Name.Remove(0, 4)
-        Me.Text = x.myAppName & " - " & x.myAppVersion & " - " & shortFormName
+        Me.Text = My.Resources.myAppName & " - " & My.Resources.myAppVersion & " - " & shortFormName
 
         CommonControlLocationOne(lblTitle, lblMessage, Me)
         setControlsOne(Me)

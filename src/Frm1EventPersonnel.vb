@@ -266,7 +266,7 @@ Public Class Frm1EventPersonnel
             lblMessage.Text = "Please select a PCO"
         ElseIf (g_peopleIDs.Count = 1) Then
             g_requestingForm = Me.Name
-            getPersonalInfo()
+            cPeople.getPersonalInfo()
             lblMessage.Text = String.Empty
             g_navChoice = "Frm1Person"
             Call forwardNav(g_navChoice)
@@ -363,7 +363,7 @@ Public Class Frm1EventPersonnel
                     lblMessage.Text = "Please select a PCO"
                     Return
                 ElseIf g_peopleIDs.Count = 1 Then
-                    getPersonalInfo()
+                    cPeople.getPersonalInfo()
                 Else
                     lblMessage.Text = "You may select only one PCO"
                     Return
@@ -378,7 +378,7 @@ Public Class Frm1EventPersonnel
                     lblMessage.Text = "Please select a PCO"
                     Return
                 ElseIf g_peopleIDs.Count = 1 Then
-                    getPersonalInfo()
+                    cPeople.getPersonalInfo()
                 Else
                     lblMessage.Text = "You may select only one PCO"
                     Return
@@ -393,7 +393,7 @@ Public Class Frm1EventPersonnel
                     lblMessage.Text = "Please select a PCO"
                     Return
                 ElseIf g_peopleIDs.Count = 1 Then
-                    getPersonalInfo()
+                    cPeople.getPersonalInfo()
                 Else
                     lblMessage.Text = "You may select only one PCO"
                     Return
@@ -412,7 +412,7 @@ Public Class Frm1EventPersonnel
                     ' History opens in view mode and sets g_peopleMode, while the three event
                     ' roles set g_mode to addNew instead.
                     g_peopleMode = "view"
-                    getPersonalInfo()
+                    cPeople.getPersonalInfo()
                     g_requestingForm = Me.Name
                     g_navChoice = "Frm1History"
                     Call forwardNav(g_navChoice)

@@ -56,12 +56,12 @@ Public Class Frm1Group
         m_requestingForm = g_requestingForm
         lblMessage.Text = g_message
         g_inputForms.Add(Me.Name)
-        Dim userIcon As New Icon(AppInfo.myIcon)
+        Dim userIcon As New Icon(My.Resources.myIcon)
         Me.Icon = userIcon
         ' Drops the first four characters of the form name, so "Frm1Group" gives the title
         ' "Group"; a name shorter than four characters would throw.
         Dim titleString As String = Me.Name.Remove(0, 4)
-        Me.Text = AppInfo.myAppName + " - " + AppInfo.myAppVersion + " - " + titleString
+        Me.Text = My.Resources.myAppName + " - " + My.Resources.myAppVersion + " - " + titleString
         CommonHelper.CommonControlLocationOne(lblTitle, lblMessage, Me)
         CommonHelper.setControlsOne(Me)
     End Sub

@@ -69,12 +69,12 @@ Public Class Frm1GroupMember
 
         g_inputForms.Add(Me.Name)
 
-        Dim MyAppIcon As New Icon(x.myIcon)
+        Dim MyAppIcon As New Icon(My.Resources.myIcon)
         Me.Icon = MyAppIcon
         ' This drops the first four characters of the form name, for example "Frm1GroupMember"
         ' becomes "1GroupMember". A name shorter than four characters would throw.
         Dim thisForm As String = Me.Name.Remove(0, 4)
-        Me.Text = x.myAppName + " - " + x.myAppVersion + " - " + thisForm
+        Me.Text = My.Resources.myAppName + " - " + My.Resources.myAppVersion + " - " + thisForm
 
         CommonControlLocationOne(lblTitle, lblMessage, Me)
 

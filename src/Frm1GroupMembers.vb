@@ -57,13 +57,13 @@ Public Class Frm1GroupMembers
         lblMessage.Text = g_message
 
         'Add program icon and set up form title bar
-        Dim zalrinixIcon As Icon = New Icon(ZALRINIX.One.x.myIcon)
+        Dim zalrinixIcon As Icon = New Icon(My.Resources.myIcon)
         Me.Icon = zalrinixIcon
         ' Drops the first four characters of the form name for the title bar, so
         ' "Frm1GroupMembers" shows as "GroupMembers". A form name shorter than four characters
         ' would throw here.
         Dim previousName As String = Me.Name.Remove(0, 4)
-        Me.Text = ZALRINIX.One.x.myAppName & " - " & ZALRINIX.One.x.myAppVersion & " - " & previousName
+        Me.Text = My.Resources.myAppName & " - " & My.Resources.myAppVersion & " - " & previousName
 
         CommonControlLocationOne(lblTitle, lblMessage, Me)
         setControlsOne(Me)

@@ -48,13 +48,13 @@ Public Class Frm1GroupMembersSearch
         m_requestingForm = g_requestingForm
         lblMessage.Text = g_message
 
-        Dim myIcon As New Icon(x.myIcon)
+        Dim myIcon As New Icon(My.Resources.myIcon)
         Icon = myIcon
 
         ' This drops the first four characters of the form name, so "Frm1GroupMembersSearch"
         ' becomes "GroupMembersSearch". A name shorter than four characters would throw.
         Dim selectform As String = Me.Name.Remove(0, 4)
-        Me.Text = x.myAppName + " - " + x.myAppVersion + " - " + selectform
+        Me.Text = My.Resources.myAppName + " - " + My.Resources.myAppVersion + " - " + selectform
 
         CommonHelper.CommonControlLocationOne(lblTitle, lblMessage, Me)
         CommonHelper.setControlsOne(Me)

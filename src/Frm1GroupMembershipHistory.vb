@@ -48,7 +48,7 @@ Public Class Frm1GroupMembershipHistory
         lblMessage.Text = g_message
 
         ' put logo on form
-        Dim _MyIcon As New Icon(x.myIcon)
+        Dim _MyIcon As New Icon(My.Resources.myIcon)
         Me.Icon = _MyIcon
 
         ' display form name on title bar...
@@ -57,7 +57,7 @@ Public Class Frm1GroupMembershipHistory
         ' "GroupMembershipHistory" for the title bar.
         Dim formID As String = formBool.Remove(0, 4)
         ' .. extract form ID from the name property
-        Me.Text = x.myAppName & " - " & x.myAppVersion & " - " & formID
+        Me.Text = My.Resources.myAppName & " - " & My.Resources.myAppVersion & " - " & formID
         ' call common routine with relevant pass parameters ..
         Call CommonHelper.CommonControlLocationOne(lblTitle, lblMessage, Me)
 

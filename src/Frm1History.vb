@@ -59,7 +59,7 @@ Public Class Frm1History
         ' Remove(0, 4) drops the first four characters of the form name, so Frm1History becomes
         ' History in the caption.
         Dim formName As String = Me.Name.Remove(0, 4)
-        Me.Text = x.myAppName & " - " & x.myAppVersion & " - " & formName
+        Me.Text = My.Resources.myAppName & " - " & My.Resources.myAppVersion & " - " & formName
     End Sub
     Private Sub Me_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
         Call frmKeyDown(e, Me, Me.BtnClose, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing)

@@ -19,12 +19,12 @@ Public Class Frm1LatestRelease
         m_requestingForm = g_requestingForm
         lblMessage.Text = g_message
 
-        Dim myIcon As Icon = New Icon(x.myIcon)
+        Dim myIcon As Icon = New Icon(My.Resources.myIcon)
         Me.Icon = myIcon
         ' Drops the first four characters of the form name, so "Frm1LatestRelease" becomes
         ' "LatestRelease" in the title bar; a name shorter than four characters throws.
         Dim windowName As String = Me.Name.Remove(0, 4)
-        Me.Text = x.myAppName + " - " + x.myAppVersion + " - " + windowName
+        Me.Text = My.Resources.myAppName + " - " + My.Resources.myAppVersion + " - " + windowName
 
         CommonControlLocationOne(lblTitle, lblMessage, Me)
         Call setControlsOne(Me)

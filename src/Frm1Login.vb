@@ -30,11 +30,11 @@ Public Class Frm1Login
         g_formWidth = Me.Width
         lblMessage.Text = g_message
 
-        Dim myIcon As New Icon(x.myIcon)
+        Dim myIcon As New Icon(My.Resources.myIcon)
         Me.Icon = myIcon
 
         Dim formName = Me.Name.Remove(0, 4) '  Remove Frm1 prefix
-        Me.Text = x.myAppName & " - " & x.myAppVersion & " - " & formName
+        Me.Text = My.Resources.myAppName & " - " & My.Resources.myAppVersion & " - " & formName
     End Sub
 
 

@@ -47,13 +47,13 @@ Public Class Frm1MailLists
 
         globals.g_inputForms.Add(Me.Name)
 
-        Dim icon As Icon = New Icon(x.myIcon)
+        Dim icon As Icon = New Icon(My.Resources.myIcon)
         Me.Icon = icon
 
         ' The first four characters of the form name are dropped, so "Frm1MailLists" becomes
         ' "MailLists". A name shorter than four characters would throw.
         Dim formName As String = Me.Name.Remove(0, 4)
-        Me.Text = x.myAppName & " - " & x.myAppVersion & " - " & formName
+        Me.Text = My.Resources.myAppName & " - " & My.Resources.myAppVersion & " - " & formName
 
         CommonHelper.CommonControlLocationOne(lblTitle, lblMessage, Me)
 

@@ -79,12 +79,12 @@ Public Class Frm1MedGiven
         lblMessage.Text = g_message
         g_inputForms.Add(Me.Name)
 
-        Me.Icon = New System.Drawing.Icon(x.myIcon)
+        Me.Icon = New System.Drawing.Icon(My.Resources.myIcon)
 
         ' Drops the first four characters of the form name, so "Frm1MedGiven" gives "MedGiven". A
         ' name shorter than four characters would throw.
         Dim formName As String = Me.Name.Remove(0, 4)
-        Me.Text = x.myAppName & " - " & x.myAppVersion & " - " & formName
+        Me.Text = My.Resources.myAppName & " - " & My.Resources.myAppVersion & " - " & formName
 
         CommonControlLocationOne(lblTitle, lblMessage, Me)
 

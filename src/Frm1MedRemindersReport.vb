@@ -38,7 +38,7 @@ Public Class Frm1MedRemindersReport
         ' Drops the first four characters of the form name, so "Frm1MedRemindersReport" gives
         ' "MedRemindersReport".
         Dim windowTitleForm As String = Me.Name.Remove(0, 4)
-        Me.Text = x.myAppName & " - " & x.myAppVersion & " - " & windowTitleForm
+        Me.Text = My.Resources.myAppName & " - " & My.Resources.myAppVersion & " - " & windowTitleForm
         CommonHelper.CommonControlLocationOne(lblTitle, (lblMessage), Me)
         CommonHelper.setControlsOne((Me))
     End Sub
@@ -195,6 +195,45 @@ Public Class Frm1MedRemindersReport
 
         Me.Close()
 
+    End Sub
+
+    ''' <summary>
+    ''' Starts the rows of a new page below the header, with the column headings.
+    ''' </summary>
+    Private Sub printNewPageStuff(ByVal e As PrintPageEventArgs)
+        Dim left As Integer = e.MarginBounds.Left
+        ymin = 175
+        m_charactersToPrint = 0
+        Using headingFont As New Font("Times New Roman", 13, FontStyle.Bold, GraphicsUnit.Point)
+            e.Graphics.DrawString("Animal", headingFont, Brushes.Black, left, ymin)
+            e.Graphics.DrawString("Name", headingFont, Brushes.Black, left + 110, ymin)
+            e.Graphics.DrawString("Medicine", headingFont, Brushes.Black, left + 260, ymin)
+            e.Graphics.DrawString("Dosage", headingFont, Brushes.Black, left + 400, ymin)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Draws one reminder at ymin and its notes below it. The notes that do not fit above y 960
+    ''' are counted in m_charactersToPrint.
+    ''' </summary>
+    Private Sub printIt(ByVal e As PrintPageEventArgs, ByVal medReminder As cMed, ByVal animal As String, ByVal notes As String)
+        Dim left As Integer = e.MarginBounds.Left
+        Using rowFont As New Font("Times New Roman", 12, FontStyle.Regular, GraphicsUnit.Point)
+            e.Graphics.DrawString(animal, rowFont, Brushes.Black, left, ymin)
+            e.Graphics.DrawString(medReminder.animalName, rowFont, Brushes.Black, left + 110, ymin)
+            e.Graphics.DrawString(medReminder.medicineName, rowFont, Brushes.Black, left + 260, ymin)
+            e.Graphics.DrawString(medReminder.thisDosageAndPrescription, rowFont, Brushes.Black, left + 400, ymin)
+            m_charactersToPrint = 0
+            If notes <> String.Empty Then
+                ymin += 20
+                Dim linesFilled As Integer
+                Dim area As New SizeF(e.MarginBounds.Width - 110, Math.Max(1, 960 - ymin))
+                Dim used As SizeF = e.Graphics.MeasureString(notes, rowFont, area, StringFormat.GenericDefault, m_charactersPrinted, linesFilled)
+                e.Graphics.DrawString(notes.Substring(0, m_charactersPrinted), rowFont, Brushes.Black, New RectangleF(left + 110, ymin, area.Width, area.Height))
+                ymin += used.Height
+                m_charactersToPrint = notes.Length - m_charactersPrinted
+            End If
+        End Using
     End Sub
 
 End Class

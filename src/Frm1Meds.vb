@@ -75,13 +75,13 @@ Public Class Frm1Meds
 
         lblMessage.Text = g_message
 
-        Dim myIcon As Icon = New Icon(x.myIcon)
+        Dim myIcon As Icon = New Icon(My.Resources.myIcon)
         Me.Icon = myIcon
 
         ' Drops the first four characters of the form name for the title bar, so "Frm1Meds"
         ' becomes "Meds"; a name shorter than four characters would throw.
         Dim formname As String = Me.Name.Remove(0, 4)
-        Me.Text = (x.myAppName & " - " & x.myAppVersion & " - " & formname)
+        Me.Text = (My.Resources.myAppName & " - " & My.Resources.myAppVersion & " - " & formname)
 
         CommonHelper.CommonControlLocationOne(lblTitle, lblMessage, Me)
         CommonHelper.setControlsOne(Me)

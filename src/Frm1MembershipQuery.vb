@@ -667,7 +667,7 @@ Public Class Frm1MembershipQuery
                 g_peopleIDs.Clear()
                 g_peopleIDs.Add(CStr(DgvPeople(1, i).Value))
                 Dim dsMasterRecord As DataSet
-                dsMasterRecord = GetMasterRecord("dtMembershipMasterRecord", g_peopleIDs(0))
+                dsMasterRecord = membershipDB.GetMasterRecord("dtMembershipMasterRecord", g_peopleIDs(0))
 
                 ' The comp is based on expirationDate in the first row of the master record
                 ' returned for this person.

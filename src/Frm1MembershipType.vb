@@ -45,13 +45,13 @@ Public Class Frm1MembershipType
 
         g_inputForms.Add(Me.Name)
 
-        Me.Icon = New Icon(x.myIcon)
+        Me.Icon = New Icon(My.Resources.myIcon)
 
         Dim class_name As String = Me.Name
         ' id + 3 is 4, so the first four characters are dropped: "Frm1MembershipType" gives
         ' "MembershipType" in the title bar.
         Dim form_name As String = class_name.Remove(0, id + 3)
-        Me.Text = x.myAppName & " - " & x.myAppVersion & " - " & form_name
+        Me.Text = My.Resources.myAppName & " - " & My.Resources.myAppVersion & " - " & form_name
 
         CommonHelper.CommonControlLocationOne(Me.lblTitle, Me.lblMessage, Me)
 

@@ -72,12 +72,12 @@ Public Class Frm1Memberships
         lblMessage.Text = g_message
         g_inputForms.Add(Me.Name)
         Dim appIcon As Icon
-        appIcon = New Icon(x.myIcon)
+        appIcon = New Icon(My.Resources.myIcon)
         Me.Icon = appIcon
         ' Drops the first four characters of the form name, for example "Frm1Memberships" becomes
         ' "Memberships".
         Dim formName As String = Me.Name.Remove(0, 4)
-        Me.Text = x.myAppName & " - " & x.myAppVersion & " - " & formName
+        Me.Text = My.Resources.myAppName & " - " & My.Resources.myAppVersion & " - " & formName
         CommonHelper.CommonControlLocationOne(lblTitle, lblMessage, Me)
         CommonHelper.setControlsOne(Me)
     End Sub

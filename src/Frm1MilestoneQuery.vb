@@ -6,6 +6,7 @@ Public Class Frm1MilestoneQuery
     Dim m_recordCount As Integer = 0
     Dim m_totalAmounts As Double = 0
     Dim m_totalFees As Double = 0
+    Private mQscreenVar As New cMilestoneQueryScreenVariables
 
     ''' <summary>
     ''' Common setup and the date pickers are prepared before the animal types load and the saved

@@ -60,12 +60,12 @@ Public Class Frm1Milestones
         picboxPhoto.Image = g_animalPhoto
         m_requestingForm = g_requestingForm
         lblMessage.Text = g_message
-        Dim myIcon As New System.Drawing.Icon(x.myIcon)
+        Dim myIcon As New System.Drawing.Icon(My.Resources.myIcon)
         Me.Icon = myIcon
         ' Drops the first four characters of the form name: "Frm1Milestones" becomes "Milestones"
         ' in the caption.
         Dim formName As String = Me.Name.Remove(0, 4)
-        Me.Text = x.myAppName & " - " & x.myAppVersion & " - " & formName
+        Me.Text = My.Resources.myAppName & " - " & My.Resources.myAppVersion & " - " & formName
 
         CommonHelper.CommonControlLocationOne(lblTitle, lblMessage, Me)
         CommonHelper.setControlsOne(Me)

@@ -30,11 +30,11 @@ Public Class Frm1PCOMemberships
         picboxPhoto.Image = g_pcoPhoto
         lblMessage.Text = g_message
 
-        Dim myICON = New System.Drawing.Icon(x.myIcon)
+        Dim myICON = New System.Drawing.Icon(My.Resources.myIcon)
         Me.Icon = myICON
         ' Remove(0, 4) drops the first four characters of the form name, so "Frm1PCOMemberships"
         ' shows as "PCOMemberships". A name shorter than four characters would throw.
-        Me.Text = x.myAppName & " - " & x.myAppVersion & " - " & Me.Name.Remove(0, 4)
+        Me.Text = My.Resources.myAppName & " - " & My.Resources.myAppVersion & " - " & Me.Name.Remove(0, 4)
 
         CommonHelper.CommonControlLocationOne(lblTitle, lblMessage, Me)
         CommonHelper.setControlsOne(Me)

@@ -53,11 +53,11 @@ Public Class Frm1PasswordChange
         g_inputForms.Add(Name)
 
         ' Set the caption of the form. 
-        Dim newIcon As New Icon(x.myIcon)
+        Dim newIcon As New Icon(My.Resources.myIcon)
         Me.Icon = newIcon
         Dim formName As String = Name
         formName = formName.Remove(0, 4)
-        Text = x.myAppName & " - " & x.myAppVersion & " - " & formName
+        Text = My.Resources.myAppName & " - " & My.Resources.myAppVersion & " - " & formName
 
         CommonHelper.CommonControlLocationOne(lblTitle,
                                          lblMessage,

@@ -29,12 +29,12 @@ Public Class Frm1RaffleItems
         lblMessage.Text = g_message
 
         'Put application icon and name in title bar
-        Dim ico As New Icon(x.myIcon)
+        Dim ico As New Icon(My.Resources.myIcon)
         Me.Icon = ico
         ' Throws if the form name is shorter than four characters. For example, "Frm1RaffleItems"
         ' becomes "RaffleItems".
         Dim formName As String = Me.Name.Remove(0, 4) 'removes the "Frm1" from the name of this form
-        Me.Text = x.myAppName & " - " & x.myAppVersion & " - " & formName
+        Me.Text = My.Resources.myAppName & " - " & My.Resources.myAppVersion & " - " & formName
 
         'center title label
         Call CommonHelper.CommonControlLocationOne(lblTitle, lblMessage, Me)

@@ -31,7 +31,7 @@ Public Class Frm1Relocate
         ' Drops the first four characters of the form name, so "Frm1Relocate" gives "Relocate" for
         ' the caption.
         Dim str As String = Me.Name.Remove(0, 4)
-        Me.Text = x.myAppName & " - " & x.myAppVersion & " - " & str
+        Me.Text = My.Resources.myAppName & " - " & My.Resources.myAppVersion & " - " & str
 
         CommonControlLocationOne(lblTitle, lblMessage, Me)
         setControlsOne(Me)

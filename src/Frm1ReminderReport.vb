@@ -149,7 +149,7 @@ Public Class Frm1ReminderReport
         ' below the header.
         ymin = e.MarginBounds.Top
         m_pageNo += 1
-        allPageStuff(e, m_reportTitle, m_pageNo, m_paperWidth)
+        cReports.allPageStuff(e, m_reportTitle, m_pageNo, m_paperWidth)
 
         ' Page one restarts at the first reminder, so a second preview or print does not carry on
         ' from where the last one ended.
@@ -203,6 +203,19 @@ Public Class Frm1ReminderReport
         lblMessage.Text = String.Empty
         g_message = String.Empty
         MessageBox.Show("Document not complete yet")
+    End Sub
+
+    ''' <summary>
+    ''' Draws reminder z on the line at ymin: due date, animal, name and kind.
+    ''' </summary>
+    Private Sub printIt(ByVal e As Printing.PrintPageEventArgs)
+        Dim left As Integer = e.MarginBounds.Left
+        With reminderArray(z)
+            e.Graphics.DrawString(.dueDate.ToShortDateString, detail_font, Brushes.Black, left, ymin)
+            e.Graphics.DrawString(.animal, detail_font, Brushes.Black, left + 130, ymin)
+            e.Graphics.DrawString(.animalName, detail_font, Brushes.Black, left + 260, ymin)
+            e.Graphics.DrawString(.kind, detail_font, Brushes.Black, left + 450, ymin)
+        End With
     End Sub
 
 End Class

@@ -54,12 +54,12 @@ Public Class Frm1RescueGroups
         picboxPhoto.Image = g_photo
         m_requestingForm = g_requestingForm
         lblMessage.Text = g_message
-        Dim ico As New System.Drawing.Icon(x.myIcon)
+        Dim ico As New System.Drawing.Icon(My.Resources.myIcon)
         Me.Icon = ico
         ' The first four characters are dropped: "Frm1RescueGroups" becomes "RescueGroups". A name
         ' shorter than four characters would throw.
         Dim s_pname As String = Me.Name.Remove(0, 4)
-        Me.Text = x.myAppName & " - " & x.myAppVersion & " - " & s_pname
+        Me.Text = My.Resources.myAppName & " - " & My.Resources.myAppVersion & " - " & s_pname
         Call CommonHelper.CommonControlLocationOne(Me.lblTitle, Me.lblMessage, Me)
         Call CommonHelper.setControlsOne(Me)
     End Sub

@@ -32,11 +32,11 @@ Public Class Frm1SOAPs
         ' name before navigating.
         m_requestingForm = g_requestingForm
         lblMessage.Text = g_message
-        Me.Icon = New Drawing.Icon(x.myIcon)
+        Me.Icon = New Drawing.Icon(My.Resources.myIcon)
         ' Strips the first four characters of the form name for the caption, so "Frm1SOAPs" shows
         ' as "SOAPs". A name shorter than four characters would throw here.
         Dim result As String = Me.Name.Remove(0, 4)
-        Me.Text = x.myAppName & " - " & x.myAppVersion & " - " & result
+        Me.Text = My.Resources.myAppName & " - " & My.Resources.myAppVersion & " - " & result
         CommonControlLocationOne(lblTitle, lblMessage, Me)
         setControlsOne(Me)
     End Sub

@@ -52,12 +52,12 @@ Public Class Frm1SingleVaccReminder
         g_inputForms.Add(Me.Name)
 
         'Set form Icon and form title bar
-        Dim myIcon As Icon = New Icon(x.myIcon)
+        Dim myIcon As Icon = New Icon(My.Resources.myIcon)
         Me.Icon = myIcon
         ' Drops the first four characters. Example: "Frm1SingleVaccReminder" becomes
         ' "SingleVaccReminder".
         Dim formName As String = Me.Name.Remove(0, 4)
-        Me.Text = x.myAppName & " - " & x.myAppVersion & " - " & formName
+        Me.Text = My.Resources.myAppName & " - " & My.Resources.myAppVersion & " - " & formName
         'Set location of these controls
         CommonHelper.CommonControlLocationOne(lblTitle, lblMessage, Me)
         'set controls common to all forms independent of form type

@@ -80,11 +80,11 @@ Public Class Frm1VaccinationType
 
         '//////////////////////////////////////////////////////////////////////////////////////////////////////////
         '// Set icon and form text.
-        Icon = New Icon(x.myIcon)
+        Icon = New Icon(My.Resources.myIcon)
         ' This drops the first four characters of the form name, so "Frm1VaccinationType" becomes
         ' "VaccinationType". The name must be at least four characters long.
         Dim formName As String = Me.Name.Remove(0, 4)
-        Text = x.myAppName & " - " & x.myAppVersion & " - " & formName
+        Text = My.Resources.myAppName & " - " & My.Resources.myAppVersion & " - " & formName
 
         '//////////////////////////////////////////////////////////////////////////////////////////////////////////
         '// Set control locations.

@@ -35,13 +35,13 @@ Public Class Frm1VaccinationTypes
         ' to give focus to the screen (lose focus for textboxes)
         BtnClose.Select()
 
-        Dim myAppFormIcon As New Icon(x.myIcon)
+        Dim myAppFormIcon As New Icon(My.Resources.myIcon)
         Me.Icon = myAppFormIcon
 
         ' This drops the first four characters of the form name, so "Frm1VaccinationTypes" becomes
         ' "VaccinationTypes". A name shorter than four characters would throw.
         Dim myAppFormName As String = Me.Name.Remove(0, 4)
-        Me.Text = x.myAppName & " - " & x.myAppVersion & " - " & myAppFormName
+        Me.Text = My.Resources.myAppName & " - " & My.Resources.myAppVersion & " - " & myAppFormName
 
         CommonHelper.CommonControlLocationOne(lblTitle, lblMessage, Me)
         CommonHelper.setControlsOne(Me)

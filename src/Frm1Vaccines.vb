@@ -26,14 +26,14 @@ Public Class Frm1Vaccines
         'Set lblMessage
         lblMessage.Text = g_message
         'Set Icon
-        Dim myIcon = New Icon(x.myIcon)
+        Dim myIcon = New Icon(My.Resources.myIcon)
         Icon = myIcon
         'Set lblTitle
         Dim formName As String = Name
         ' Drops the first four characters of the form name, so "Frm1Vaccines" becomes "Vaccines"
         ' in the caption; a name shorter than four characters would throw here.
         formName = formName.Remove(0, 4)
-        Text = x.myAppName + " - " + x.myAppVersion + " - " + formName
+        Text = My.Resources.myAppName + " - " + My.Resources.myAppVersion + " - " + formName
         CommonHelper.CommonControlLocationOne(lblTitle, lblMessage, Me)
         CommonHelper.setControlsOne(Me)
     End Sub

@@ -38,12 +38,12 @@ Public Class Frm1VolunteerActivity
         g_inputForms.Add(Me.Name)
 
         'Set form icon 
-        Dim frmIcon As New Icon(x.myIcon) 'Set form icon
+        Dim frmIcon As New Icon(My.Resources.myIcon) 'Set form icon
         Me.Icon = frmIcon
 
         'Set form text
         Dim formTextToSet As String = Me.Name.Remove(0, 4)
-        Me.Text = x.myAppName & " - " & x.myAppVersion & " - " & formTextToSet
+        Me.Text = My.Resources.myAppName & " - " & My.Resources.myAppVersion & " - " & formTextToSet
         CommonHelper.CommonControlLocationOne(lblTitle, lblMessage, Me)
         CommonHelper.setControlsOne(Me)
 

@@ -55,12 +55,12 @@ Partial Public Class Frm1VolunteerReport
 
         lblMessage.Text = g_message
 
-        Dim i As New Icon(x.myIcon)
+        Dim i As New Icon(My.Resources.myIcon)
         Me.Icon = i
         Dim formNm As String = Me.Name
         ' This drops the first four characters of the form name, so "Frm1VolunteerReport" shows as
         ' "VolunteerReport".
-        Me.Text = x.myAppName & " - " & x.myAppVersion & " - " & formNm.Remove(0, 4)
+        Me.Text = My.Resources.myAppName & " - " & My.Resources.myAppVersion & " - " & formNm.Remove(0, 4)
         CommonHelper.CommonControlLocationOne(lblTitle, lblMessage, Me)
         CommonHelper.setControlsOne(Me)
     End Sub
@@ -178,4 +178,28 @@ Partial Public Class Frm1VolunteerReport
 
         MessageBox.Show("Document not complete yet")
     End Sub
+    ''' <summary>
+    ''' Leaves room below the page header, as the reminder report does.
+    ''' </summary>
+    Private Sub printPageOneStuff(ByVal e As PrintPageEventArgs)
+        ymin += 75
+    End Sub
+
+    Private Sub printAdditionalPageStuff(ByVal e As PrintPageEventArgs)
+        ymin += 75
+    End Sub
+
+    ''' <summary>
+    ''' Draws volunteer z on the line at ymin: name, phones and e-mail.
+    ''' </summary>
+    Private Sub printIt(ByVal e As PrintPageEventArgs)
+        Dim left As Integer = e.MarginBounds.Left
+        With volunteerArray(z)
+            e.Graphics.DrawString(.lastName & ", " & .firstName, detail_font, Brushes.Black, left, ymin)
+            e.Graphics.DrawString(.phone, detail_font, Brushes.Black, left + 200, ymin)
+            e.Graphics.DrawString(.otherPhone, detail_font, Brushes.Black, left + 320, ymin)
+            e.Graphics.DrawString(.email, detail_font, Brushes.Black, left + 440, ymin)
+        End With
+    End Sub
+
 End Class

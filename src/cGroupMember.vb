@@ -53,7 +53,7 @@ Public Class cGroupMember
         countOfDetailRecords = ds.Tables("dtGroupMemberDetailRecords").Rows.Count
 
         '-- count the number of master records of this member to this group that exist (should be 0 or 1)
-        Dim ds2 As DataSet = GetMasterRecord("dtGroupMemberMasterRecord", g_peopleIDs.Item(0), g_groupID)
+        Dim ds2 As DataSet = groupsDB.GetMasterRecord("dtGroupMemberMasterRecord", g_peopleIDs.Item(0), g_groupID)
         countOfMasterRecords = ds2.Tables("dtGroupMemberMasterRecord").Rows.Count
 
         '-- combine information from most recent detail record with any existing master record
@@ -90,7 +90,7 @@ Public Class cGroupMember
                 ' existing master keeps its values.
                 If countOfMasterRecords = 0 Then
                     '-- master record has to be created
-                    updateTheMasterRecord = InsertMasterRecord(r)
+                    updateTheMasterRecord = groupsDB.InsertMasterRecord(r)
 
                     If updateTheMasterRecord = False Then
                         MessageBox.Show("Error occurred creating the master record", "Error",
@@ -99,7 +99,7 @@ Public Class cGroupMember
                 End If
             Case Else
                 '-- more than one detail record, so a master record should be present and should reflect current data state
-                updateTheMasterRecord = UpdateMasterRecord(r)
+                updateTheMasterRecord = groupsDB.UpdateMasterRecord(r)
 
                 If updateTheMasterRecord = False Then
                     '-- oops! master record exists but command failed to update it

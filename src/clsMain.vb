@@ -9,4 +9,11 @@ Public Class clsMain
         xCtlSelect(sender)
     End Sub
 
+    ''' <summary>
+    ''' Gives the control that was pressed the focus.
+    ''' </summary>
+    Private Sub xCtlSelect(sender As Object)
+        CType(sender, Control).Select()
+    End Sub
+
 End Class

@@ -441,6 +441,13 @@ Public Class CommonHelper
 
     End Sub
 
+    ''' <summary>
+    ''' Turns off the title bar's close (X) box, so the form is left through its own buttons.
+    ''' </summary>
+    Public Shared Sub disableButtonX(ByRef objForm As Form)
+        objForm.ControlBox = False
+    End Sub
+
     'Make It possible for the labels and buttons to behave like the textboxes and combo boxes
     'This is achieved by setting two properties for the labels (tab index = 0) and one for the button (Cursor = default)
 
@@ -548,7 +555,7 @@ Public Class CommonHelper
     ''' <summary>
     ''' Change the date format to a culture specific one.
     ''' </summary>
-    Public Shared Sub cultureSpecificDateFormat(ByVal dateCultureName As String)
+    Public Shared Function cultureSpecificDateFormat(ByVal dateCultureName As String)
 
         ' Any acronym other than "ROAR", including Nothing, gets en-US. Only the current thread is
         ' changed.
@@ -561,7 +568,7 @@ Public Class CommonHelper
                 System.Threading.Thread.CurrentThread.CurrentUICulture = New Globalization.CultureInfo("en-US")
         End Select
 
-    End Sub
+    End Function
 
     ''' <summary>
     ''' Change the date picker's format to a culture specific one.

@@ -30,7 +30,7 @@ Public Class frm1Petfinder
 
             lblTitle.Text = "Wide Exposure - Petfinder"
             SetFormCommonCode()
-            clearPassFailField()
+            petfinderDB.clearPassFailField()
             fillPetfinderTable()
             editAnimals()
             picboxPhoto.Image = Nothing
@@ -67,7 +67,7 @@ Public Class frm1Petfinder
     ''' error.
     ''' </summary>
     Private Sub fillPetfinderTable()
-        Dim ds As DataSet = GetAnimals("dtAnimals")
+        Dim ds As DataSet = petfinderDB.GetAnimals("dtAnimals")
         If ds.Tables("dtAnimals").Rows.Count > 0 Then
             For i = 0 To ds.Tables("dtAnimals").Rows.Count - 1
                 Dim pf As New cPetfinder
@@ -101,11 +101,11 @@ Public Class frm1Petfinder
 
                 ' This local hides the form field of the same name, which is only assigned during
                 ' export.
-                Dim dspetfinderAnimalRecord As DataSet = LookupAnimalRecord("dtPetfinderRecord", pf.internal)
+                Dim dspetfinderAnimalRecord As DataSet = petfinderDB.LookupAnimalRecord("dtPetfinderRecord", pf.internal)
                 If dspetfinderAnimalRecord.Tables("dtPetfinderRecord").Rows.Count = 0 Then
                     InsertPetfinderRecord(pf)
                 ElseIf dspetfinderAnimalRecord.Tables("dtPetfinderRecord").Rows.Count = 1 Then
-                    updateFromAnimalsTable(pf, pf.internal)
+                    petfinderDB.updateFromAnimalsTable(pf, pf.internal)
                 End If
             Next
         End If
@@ -128,26 +128,26 @@ Public Class frm1Petfinder
             s_passFail = "P"
             g_recordID = CLng(dsPetfinderRecords.Tables("dtPetfinderRecords").Rows(i)("ID"))
             m_type = CStr(dsPetfinderRecords.Tables("dtPetfinderRecords").Rows(i)("Type"))
-            Dim bType As Boolean = checkAnimalType(m_type)
+            Dim bType As Boolean = petfinderDB.checkAnimalType(m_type)
             ' A failed type check writes no status, so that row keeps the status it already had.
             If bType = False Then
                 passFailStatus = False
             Else
                 m_primaryBreed = CStr(dsPetfinderRecords.Tables("dtPetfinderRecords").Rows(i)("PrimaryBreed"))
-                Dim bsp As Boolean = checkSpecies(m_type, m_primaryBreed)
+                Dim bsp As Boolean = petfinderDB.checkSpecies(m_type, m_primaryBreed)
                 If bsp = False Then
                     s_passFail = "F"
-                    UpdatePassFail(s_passFail)
+                    petfinderDB.UpdatePassFail(s_passFail)
                 Else
                     m_secondaryBreed = CStr(dsPetfinderRecords.Tables("dtPetfinderRecords").Rows(i)("SecondaryBreed"))
 
                     ' An empty secondary breed is allowed; only a non-empty one is checked against
                     ' the type.
                     If m_secondaryBreed.Trim.Length > 0 Then
-                        Dim bss As Boolean = checkSpecies(m_type, m_secondaryBreed)
+                        Dim bss As Boolean = petfinderDB.checkSpecies(m_type, m_secondaryBreed)
                         If bss = False Then
                             s_passFail = "F"
-                            UpdatePassFail(s_passFail)
+                            petfinderDB.UpdatePassFail(s_passFail)
                             Continue For
                         End If
                     End If
@@ -155,27 +155,27 @@ Public Class frm1Petfinder
                     ' trimming or case folding.
                     If m_secondaryBreed = m_primaryBreed Then '2023-09-01
                         s_passFail = "F"
-                        UpdatePassFail(s_passFail)
+                        petfinderDB.UpdatePassFail(s_passFail)
                     Else
                         m_primaryColor = CStr(dsPetfinderRecords.Tables("dtPetfinderRecords").Rows(i)("primaryColor"))
                         ' A blank primary colour skips the colour check and moves on to size.
                         If m_primaryColor.Trim.Length > 0 Then
-                            Dim bC As Boolean = checkColor(m_type, m_primaryColor)
+                            Dim bC As Boolean = petfinderDB.checkColor(m_type, m_primaryColor)
                             If bC = False Then
                                 s_passFail = "F"
-                                UpdatePassFail(s_passFail)
+                                petfinderDB.UpdatePassFail(s_passFail)
                                 Continue For
                             End If
                         End If
                         If dsPetfinderRecords.Tables("dtPetfinderRecords").Rows(i)("Size") = String.Empty Then
                             s_passFail = "F"
-                            UpdatePassFail(s_passFail)
+                            petfinderDB.UpdatePassFail(s_passFail)
                         Else
                             If dsPetfinderRecords.Tables("dtPetfinderRecords").Rows(i)("Age") = String.Empty Then
                                 s_passFail = "F"
-                                UpdatePassFail(s_passFail)
+                                petfinderDB.UpdatePassFail(s_passFail)
                             Else
-                                UpdatePassFail(s_passFail)
+                                petfinderDB.UpdatePassFail(s_passFail)
                             End If
                         End If
                     End If
@@ -237,7 +237,7 @@ Public Class frm1Petfinder
     Private Sub getPassesFail(ByVal m_passFail As String)
         dtPassFails.Clear()
         dgvPetfinder.DataSource = dtPassFails
-        Dim dsPassFails As DataSet = GetThePassFails(m_passFail, "dtPassFails")
+        Dim dsPassFails As DataSet = petfinderDB.GetThePassFails(m_passFail, "dtPassFails")
         If dsPassFails.Tables("dtPassFails").Rows.Count > 0 Then
 
             If m_passFail = "P" Then

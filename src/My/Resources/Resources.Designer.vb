@@ -171,5 +171,26 @@ Namespace My.Resources
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
+        
+        Friend ReadOnly Property myAppName() As String
+            Get
+                Return ResourceManager.GetString("myAppName", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property myAppVersion() As String
+            Get
+                Return ResourceManager.GetString("myAppVersion", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  The path of the application icon file, which ships beside the program.
+        '''</summary>
+        Friend ReadOnly Property myIcon() As String
+            Get
+                Return Global.System.IO.Path.Combine(Global.System.AppDomain.CurrentDomain.BaseDirectory, ResourceManager.GetString("myIcon", resourceCulture))
+            End Get
+        End Property
     End Module
 End Namespace
