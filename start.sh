@@ -5,7 +5,7 @@ set -euo pipefail
 ROOT="$(cd "$(dirname "$0")" && pwd)"
 EXE="$ROOT/src/bin/Debug/ZALRINIXOne.exe"
 if [ ! -f "$EXE" ] || [ -n "$(find "$ROOT/src" "$ROOT/stubs" -newer "$EXE" -type f \( -name '*.vb' -o -name '*.resx' -o -name '*.vbproj' -o -name '*.config' \) -not -path '*/obj/*' | head -1)" ]; then
-    dotnet build "$ROOT/src/ZALRINIXOne.vbproj" -nologo -v q
+    dotnet build "$ROOT/src/ZALRINIXOne.vbproj" -nologo -v q -clp:ErrorsOnly
 fi
 DATA="${ZALRINIX_DATA:-$ROOT/data}"
 mkdir -p "$DATA"

@@ -37,4 +37,19 @@ Public Class FoundationTests
         Assert.Contains("zalrinixPractice.db", g_connShelterConnectionString)
     End Sub
 
+    <Fact>
+    Public Sub HomeShowsTheReminderCountsFromTheDatabase()
+        Dim today = Date.Today.ToString("yyyy-MM-dd")
+        Query("INSERT INTO animals_Table (ID, rescueID, animalID, animal, animalName, available) VALUES (5, 1, 5, 'Dog', 'Rex', 1)")
+        Query("INSERT INTO animalHealth_Table (animalID, type, kind, dueDate, reminder, status) VALUES (5, 'Vaccination', 'Rabies', @p0, 1, 'Pending')", today)
+        Query("INSERT INTO meds_Table (animalID, medicineName, thisDosageAndPrescription, notes, dueDate, administered) VALUES (5, 'Drops', '1 ml', '', @p0, 0)", today)
+        Query("INSERT INTO people_Table (ID, rescueID, firstName, lastName) VALUES (2, 1, 'Ann', 'Lee')")
+        Query("INSERT INTO donations_Table (personID, donationDate, amount, thankYou) VALUES (2, @p0, 10, 0)", today)
+        Query("INSERT INTO eventsPersonnel_Table (personID, eventID, role, amount, thankYou) VALUES (2, 1, 'Donor', 5, 0)")
+        Dim home = LogInHome()
+        Assert.Equal("Vaccinations and Procedures - 1", home.BtnVaccProcReminders.Text)
+        Assert.Equal("Pending Thank Yous - 2", home.BtnPendingTYs.Text)
+        Assert.Equal("Today's Meds - 1", home.BtnTodaysMedsReminders.Text)
+    End Sub
+
 End Class
