@@ -10,6 +10,7 @@ Public Class Frm1AcquisitionWay
             SetFormCommonCode()
             Select Case g_mode
                 Case "addNew"
+                    BtnDelete.Enabled = False
                     BtnSave.Enabled = True
                     Me.AcceptButton = BtnSave
                     BtnSave.Focus()

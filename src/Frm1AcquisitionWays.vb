@@ -73,7 +73,7 @@ Public Class Frm1AcquisitionWays
         End With
 
         Dim idColumn As DataGridViewColumn = dgvAcquisitionWays.Columns("ID")
-        idColumn.Width = 0  ' just in case it becomes visible
+        idColumn.Width = idColumn.MinimumWidth  ' just in case it becomes visible
         ' ID is hidden rather than removed, because Edit and Delete read it by column index.
         idColumn.Visible = False
 

@@ -81,7 +81,7 @@ Public Class Frm1AnimalSpecies
         ' The ID column stays at index 0 while hidden; edit and delete read the ID from cell 0 and
         ' the name from cell 1, so the query must keep that column order.
         With dgvSpecies.Columns("ID")
-            .Width = 0
+            .Width = .MinimumWidth
             .Visible = False
         End With
 

@@ -71,7 +71,7 @@ Public Class Frm1Backups
                 .DataSource = dsBackups.Tables("dtBackups")
             End With
             With dgvBackups.Columns.Item("ID")
-                .Width = 0
+                .Width = .MinimumWidth
                 ' The ID column is hidden but still holds the record key that is read from cell 0.
                 .Visible = False
             End With

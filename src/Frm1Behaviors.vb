@@ -116,7 +116,7 @@ Public Class Frm1Behaviors
             ' ID stays column 0 while hidden; edit reads it by index 0 and delete reads the
             ' behavior text by index 1, so the query's column order must keep ID first and
             ' behavior second.
-            .Width = 0
+            .Width = .MinimumWidth
             .Visible = False
         End With
 

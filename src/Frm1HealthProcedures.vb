@@ -92,7 +92,7 @@ Public Class Frm1HealthProcedures
         With dgvProcedures.Columns("ID")
             ' ID stays as column 0 even though it is hidden. Edit and delete read the record ID
             ' from index 0 and the name from index 1, so this column order must be kept.
-            .Width = 0
+            .Width = .MinimumWidth
             .Visible = False
         End With
 

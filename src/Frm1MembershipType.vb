@@ -14,6 +14,7 @@ Public Class Frm1MembershipType
             Select Case g_mode
 
                 Case "addNew"
+                    BtnDelete.Enabled = False
                     ' Pressing Enter triggers Save in both modes.
                     Me.AcceptButton = Me.BtnSave
                     BtnSave.Focus()
@@ -192,16 +193,16 @@ Public Class Frm1MembershipType
 
     Private Sub BtnDelete_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnDelete.Click
         Me.lblMessage.Text = String.Empty
-        Dim deletedName As String = String.Empty
+        Dim deletedName As String = TxtboxMembershipType.Text.Trim
         Select Case MessageBox.Show("Confirm deletion of " & deletedName, "Are you sure?",
                                     MessageBoxButtons.OKCancel,
                                    MessageBoxIcon.Question)
             Case Windows.Forms.DialogResult.OK
-                ' Deletion always targets the first entry of g_recordIDs, which must hold at least
-                ' one id. It also overwrites g_recordID.
-                g_recordID = g_recordIDs(0)
+                ' Deletion targets g_recordID, the ID the list's Edit passed.
                 membershipDB.DeleteMembershipTypeRecord()
-                Me.lblMessage.Text = deletedName & " deleted"
+                g_message = deletedName & " deleted"
+                navigation.backwardNav()
+                Me.Close()
             Case Windows.Forms.DialogResult.Cancel
 
         End Select

@@ -56,7 +56,7 @@ Public Class Frm1MembershipTypes
         End With
         With dgvMembershipTypes.Columns("ID")
             ' The ID column is hidden but still bound, so its values stay readable by index 0.
-            .Width = 0
+            .Width = .MinimumWidth
             .Visible = False
         End With
         With dgvMembershipTypes.Columns("membershipType")

@@ -30,6 +30,7 @@ Public Class Frm1VaccinationType
                 ' The mode strings are compared exactly and are case sensitive. A value that
                 ' matches neither case sets no AcceptButton and loads no record.
                 Case "addNew"
+                    BtnDelete.Enabled = False
                     Me.AcceptButton = BtnSave
                     BtnSave.Focus()
                 Case "edit"

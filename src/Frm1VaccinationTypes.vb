@@ -98,7 +98,7 @@ Public Class Frm1VaccinationTypes
         ' BtnDelete and BtnEdit read cells by position, not name: column 0 must be the ID and
         ' column 1 the vaccinationType.
         With dgvVaccinationTypes.Columns("ID")
-            .Width = 0
+            .Width = .MinimumWidth
             .Visible = False
         End With
         With dgvVaccinationTypes.Columns("vaccinationType")

@@ -150,8 +150,8 @@ Public Class Frm1Vaccines
                         ' After a delete the form closes and navigates back instead of reloading
                         ' the grid, which is how the " Deleted" message reaches the previous
                         ' screen.
-                        Close()
                         backwardNav()
+                        Close()
                     Case DialogResult.Cancel
                         Exit Sub
                 End Select

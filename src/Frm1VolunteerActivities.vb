@@ -54,7 +54,7 @@ Public Class Frm1VolunteerActivities
         ' ID stays as column 0 even though it is hidden. Edit and Delete read Item(0, i) as the ID
         ' and Item(1, i) as the activity name, so the column order must not change.
         With dgvActivities.Columns("ID")
-            .Width = 0
+            .Width = .MinimumWidth
             .Visible = False
         End With
         ' If a named column is missing, the lookup gives Nothing and setting Width throws.

@@ -27,6 +27,7 @@ Public Class Frm1Vaccine
             Select Case g_mode
 
                 Case "addNew"
+                    BtnDelete.Enabled = False
                     Me.AcceptButton = BtnSave
                     BtnSave.Focus()
                     TxtboxKind.Select()

@@ -468,7 +468,7 @@ Module navigation
             Case "Frm1BackupDetail"
 
                 Dim frmBackupDetail = New Frm1BackupDetail
-                Call My.Forms.Frm1BackupDetail.Show()
+                frmBackupDetail.Show()
             Case "Frm1Groups"
 
                 Dim Frm1Groups = New Frm1Groups
