@@ -214,8 +214,7 @@ CREATE TABLE autoComplete_Table (
 );
 
 -- backups_Table  (SQL in: backupsDB.vb)
---   Column order matters: Frm1Backups.vb:268 reads cells 5 and 6 of `SELECT backups_Table.*` as
---   backupPath + backupFileName (the INSERT at backupsDB.vb:42 lists the columns in another order).
+--   Frm1Backups.vb reads backupPath + backupFileName of `SELECT backups_Table.*` by column name.
 CREATE TABLE backups_Table (
     ID                           INTEGER PRIMARY KEY AUTOINCREMENT,
     rescueID                     INTEGER,

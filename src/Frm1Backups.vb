@@ -66,8 +66,8 @@ Public Class Frm1Backups
         Try
             dgvBackups.ColumnHeadersDefaultCellStyle.Font = New Font(DefaultFont, FontStyle.Bold)
             With Me.dgvBackups
-                ' BtnDelete_Click reads cells 0, 5 and 6 by position, so the table must keep ID,
-                ' backupPath and backupFileName at those positions.
+                ' BtnDelete_Click reads cell 0 (ID) by position and backupPath and backupFileName
+                ' by column name.
                 .DataSource = dsBackups.Tables("dtBackups")
             End With
             With dgvBackups.Columns.Item("ID")
@@ -265,7 +265,7 @@ Public Class Frm1Backups
                 End If
                 ' Joins backupPath and backupFileName. A DBNull in either cell makes this line
                 ' throw.
-                Dim s_backupFilePath As String = CStr(dgvBackups.Item(5, i).Value + dgvBackups.Item(6, i).Value)
+                Dim s_backupFilePath As String = CStr(dgvBackups.Item("backupPath", i).Value + dgvBackups.Item("backupFileName", i).Value)
                 g_recordID = CType(dgvBackups.Item(0, i).Value, Long)
                 If Directory.Exists(s_backupFilePath) Then
                     result = MessageBox.Show("Confirm Deletion of " + s_backupFilePath, "Are you sure?", MessageBoxButtons.OKCancel, MessageBoxIcon.Question)

@@ -268,6 +268,9 @@ Partial Public Class Frm1Home
 
         Try
 
+            ' g_navChoices keeps the input form found by an earlier click, which may be closed by now.
+            g_navChoices = String.Empty
+
             'first check for open input forms 
             For Each oform In Application.OpenForms
 

@@ -25,6 +25,9 @@ Public Class Frm1PasswordChange
 
             End If
 
+            TxtboxName.Enabled = True
+            TxtboxPhone.Enabled = True
+            TxtboxEmail.Enabled = True
             TxtboxPassword.Enabled = True
             TxtboxConfirm.Enabled = True
 

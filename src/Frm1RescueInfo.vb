@@ -246,6 +246,8 @@ Public Class Frm1RescueInfo
             rescueInfo.twitter = IIf(String.IsNullOrEmpty(TxtboxTwitter.Text), String.Empty, TxtboxTwitter.Text.Trim)
             rescueInfo.petfinder = IIf(String.IsNullOrEmpty(TxtboxPetfinder.Text), String.Empty, TxtboxPetfinder.Text.Trim)
             rescueInfo.petfinderID = IIf(String.IsNullOrEmpty(TxtboxPetfinderID.Text), String.Empty, TxtboxPetfinderID.Text.Trim)
+            ' This screen has no box for the RescueGroups ID, so the stored value is written back.
+            rescueInfo.rescueGroupsID = rescueInfoDB.getRescueInfo("dtRescue").Tables("dtRescue").Rows(0)("rescueGroupsID").ToString
             Dim blnAns = rescueInfoDB.updateRescueInfo(rescueInfo)
             ' The record is re-read before navigating so the shared globals hold what was stored,
             ' not just what was typed.

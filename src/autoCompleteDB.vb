@@ -90,8 +90,7 @@ Module autoCompleteDB
     End Function
 
     ''' <summary>
-    ''' Targets g_recordIDs(0), the first ID collected, not the g_recordID used by getCityRec and
-    ''' DeleteCityRec, so index 0 must hold the intended row. Only the four address fields change.
+    ''' Targets g_recordID, like getCityRec and DeleteCityRec. Only the four address fields change.
     ''' Rescue, entry date and author stay as inserted.
     ''' </summary>
     Public Function updateCityRec(ByVal cityRec As cAutoComplete) As Boolean
@@ -103,7 +102,7 @@ Module autoCompleteDB
     " city = " & sqlStr(cityRec.city) & " , " &
     " state = " & sqlStr(cityRec.state) & " , " &
     " zip = " & sqlStr(cityRec.zip) &
-    " WHERE ID = " & g_recordIDs.Item(0)
+    " WHERE ID = " & g_recordID
 
             result = ExecuteNonQuery(query)
 

@@ -868,6 +868,14 @@ Module navigation
                 Dim Frm1Backups = New Frm1Backups
                 Frm1Backups.Show()
                 Exit Sub
+            Case "Frm1SearchesQueriesReports"
+                Dim Frm1SearchesQueriesReports = New Frm1SearchesQueriesReports
+                Frm1SearchesQueriesReports.Show()
+                Exit Sub
+            Case "Frm1RescueInfo"
+                Dim Frm1RescueInfo = New Frm1RescueInfo
+                Frm1RescueInfo.Show()
+                Exit Sub
             Case "Frm1Attachments"
                 Dim Frm1Attachments = New Frm1Attachments
                 Frm1Attachments.Show()
