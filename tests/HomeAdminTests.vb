@@ -402,4 +402,16 @@ Public Class HomeAdminTests
         Assert.False(MessageShown("Navigation Error"))
     End Sub
 
+    <Fact>
+    Public Sub UsersListsInactiveUsersOnToggle()
+        Query("INSERT INTO users_Table (rescueID, userName, role, active, dateActive, dateInactive, userID, userPassword) VALUES (1, 'Old Hand', 'Regular', 0, '2020-01-01', '2023-01-01', 'old', 'pw')")
+        Dim home = LogInHome()
+        home.BtnUsers.PerformClick()
+        Dim users = OpenForm(Of Frm1Users)()
+        Assert.Equal("admin", users.dgvUsers.Rows(0).Cells("userID").Value)
+        users.BtnUsersToggle.PerformClick()
+        Assert.Equal(1, users.dgvUsers.Rows.Count)
+        Assert.Equal("old", users.dgvUsers.Rows(0).Cells("userID").Value)
+    End Sub
+
 End Class
