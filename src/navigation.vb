@@ -468,7 +468,7 @@ Module navigation
             Case "Frm1BackupDetail"
 
                 Dim frmBackupDetail = New Frm1BackupDetail
-                Call My.Forms.Frm1BackupDetail.Show()
+                frmBackupDetail.Show()
             Case "Frm1Groups"
 
                 Dim Frm1Groups = New Frm1Groups
@@ -867,6 +867,14 @@ Module navigation
             Case "Frm1Backups"
                 Dim Frm1Backups = New Frm1Backups
                 Frm1Backups.Show()
+                Exit Sub
+            Case "Frm1SearchesQueriesReports"
+                Dim Frm1SearchesQueriesReports = New Frm1SearchesQueriesReports
+                Frm1SearchesQueriesReports.Show()
+                Exit Sub
+            Case "Frm1RescueInfo"
+                Dim Frm1RescueInfo = New Frm1RescueInfo
+                Frm1RescueInfo.Show()
                 Exit Sub
             Case "Frm1Attachments"
                 Dim Frm1Attachments = New Frm1Attachments
