@@ -27,8 +27,6 @@ Public Class Frm1AnimalReport
             ' Preview and print both use m_PrintDocument, so both run through
             ' m_PrintDocument_PrintPage.
             dlgPrintPreview.Document = m_PrintDocument
-            ' Paper width comes from dlgPrint's page settings, in hundredths of an inch.
-            m_paperWidth = dlgPrint.DefaultPageSettings.PaperSize.Width
 
 
         Catch ex As Exception
@@ -117,6 +115,9 @@ Public Class Frm1AnimalReport
 
         ymin = e.MarginBounds.Top
         m_pageNo += 1
+        ' Paper width of the page being drawn, in hundredths of an inch (read here, not at Load,
+        ' so the form opens on a machine with no printer installed).
+        m_paperWidth = e.PageBounds.Width
         cReports.allPageStuff(e, m_reportTitle, m_pageNo, m_paperWidth)
 
         If m_pageNo = 1 Then
@@ -163,6 +164,7 @@ Public Class Frm1AnimalReport
         animalInfo = reportsDB.GetAnimalInfo(g_animalIDs.Item(m_animalPointer))
         g_animal = animalInfo.animal
         fillBehaviorStructure()
+        m_personalityProfileFinished = (m_behaviorArrayCount = 0)
 
         If g_rescueAcronym = "AAA" Then
             printAdoptionDonationBlock(e)
@@ -201,7 +203,7 @@ Public Class Frm1AnimalReport
 
         Select Case g_rescueAcronym
             Case "VALTANOR"
-                dsBehaviorsByTypeOfAnimal = behaviorDB.GetLimitedBehaviorsByAnimalSpecificColumns("dtAnimalBehaviors", animalType, m_animalPointer)
+                dsBehaviorsByTypeOfAnimal = behaviorDB.GetLimitedBehaviorsByAnimalSpecificColumns("dtAnimalBehaviors", animalType, g_animalIDs(m_animalPointer))
             Case Else
                 dsBehaviorsByTypeOfAnimal = behaviorDB.GetAnimalBehaviors("dtAnimalBehaviors", animalType)
         End Select

@@ -164,7 +164,7 @@ Public Class Frm1AnimalSelection
             ' navigates and closes.
             Select Case MessageBox.Show(strAnimals + vbCrLf + vbCrLf & "Is this correct?", "Are you sure?", MessageBoxButtons.YesNoCancel)
                 Case Windows.Forms.DialogResult.Yes
-                    g_objectIdentification = "Multiple Animals Selected"
+                    g_animalIdentification = "Multiple Animals Selected"
                     forwardNav(g_navChoice)
                     Me.Close()
                     Exit Sub
@@ -233,7 +233,8 @@ Public Class Frm1AnimalSelection
             setAnimalGlobals()
         Else
             g_animalName = String.Empty
-            g_objectIdentification = String.Empty
+            g_animalIdentification = String.Empty
+            g_animalPhoto = Nothing
         End If
 
         g_fromReminder = False

@@ -43,13 +43,13 @@ Module reportsDB
 
                 ' A missing birth date becomes the current date and time, so the report shows
                 ' today rather than a blank.
-                softieInfo.dateOfBirth = IIf(Not IsDBNull(dtTable.Tables("dtSelectAnimal").Rows(0)("dateOfBirth")), dtTable.Tables("dtSelectAnimal").Rows(0)("dateOfBirth"), Date.Now)
+                softieInfo.dateOfBirth = CDate(IIf(Not IsDBNull(dtTable.Tables("dtSelectAnimal").Rows(0)("dateOfBirth")), dtTable.Tables("dtSelectAnimal").Rows(0)("dateOfBirth"), Date.Now))
                 softieInfo.howAcquired = IIf(Not IsDBNull(dtTable.Tables("dtSelectAnimal").Rows(0)("howAcquired")), dtTable.Tables("dtSelectAnimal").Rows(0)("howAcquired"), String.Empty)
                 softieInfo.otherRescue = IIf(Not IsDBNull(dtTable.Tables("dtSelectAnimal").Rows(0)("otherRescue")), dtTable.Tables("dtSelectAnimal").Rows(0)("otherRescue"), String.Empty)
                 softieInfo.otherRescueIDNo = IIf(Not IsDBNull(dtTable.Tables("dtSelectAnimal").Rows(0)("otherRescueIDNo")), dtTable.Tables("dtSelectAnimal").Rows(0)("otherRescueIDNo"), String.Empty)
 
                 ' A missing intake date becomes 1 January 1900.
-                softieInfo.dateOfIntake = IIf(Not IsDBNull(dtTable.Tables("dtSelectAnimal").Rows(0)("milestoneDate")), dtTable.Tables("dtSelectAnimal").Rows(0)("milestoneDate"), New Date(1900, 1, 1))
+                softieInfo.dateOfIntake = CDate(IIf(Not IsDBNull(dtTable.Tables("dtSelectAnimal").Rows(0)("milestoneDate")), dtTable.Tables("dtSelectAnimal").Rows(0)("milestoneDate"), New Date(1900, 1, 1)))
                 softieInfo.description = IIf(Not IsDBNull(dtTable.Tables("dtSelectAnimal").Rows(0)("description")), dtTable.Tables("dtSelectAnimal").Rows(0)("description"), String.Empty)
                 softieInfo.whereFound = IIf(Not IsDBNull(dtTable.Tables("dtSelectAnimal").Rows(0)("whereFound")), dtTable.Tables("dtSelectAnimal").Rows(0)("whereFound"), String.Empty)
                 softieInfo.problem = IIf(Not IsDBNull(dtTable.Tables("dtSelectAnimal").Rows(0)("problem")), dtTable.Tables("dtSelectAnimal").Rows(0)("problem"), String.Empty)
