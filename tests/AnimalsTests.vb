@@ -189,6 +189,26 @@ Public Class AnimalsTests
     End Sub
 
     <Fact>
+    Public Sub AnimalsListOpensTheScreensOfTheSelectedAnimal()
+        Dim animals = OpenAnimals(LogInHome())
+        animals = AddAnimal(animals, "Rex", "Dog", "Male")
+        animals = AddAnimal(animals, "Bella", "Cat", "Female")
+        SelectRows(animals.DgvAnimals, "animalName", "Rex", "Bella")
+        animals.CmbboxNav.SelectedItem = "Milestones*"
+        Assert.Equal("Please select only one animal", animals.lblMessage.Text)
+        Assert.Null(OpenForm(Of Frm1Milestones)())
+
+        SelectRows(animals.DgvAnimals, "animalName", "Rex")
+        animals.CmbboxNav.SelectedItem = "Health History*"
+        Assert.StartsWith("Rex -  ID No - 1", OpenForm(Of Frm1HealthHistory)().lblObjectIdentification.Text)
+        animals.CmbboxNav.SelectedItem = "Milestones*"
+        Dim milestones = OpenForm(Of Frm1Milestones)()
+        Assert.StartsWith("Rex -  ID No - 1", milestones.lblObjectIdentification.Text)
+        Assert.Equal(2, milestones.dgvMilestones.Rows.Count)
+        Assert.Equal("Rex", g_animalName)
+    End Sub
+
+    <Fact>
     Public Sub RelocateGivesTheSelectedAnimalsANewLocation()
         Dim animals = OpenAnimals(LogInHome())
         animals = AddAnimal(animals, "Rex", "Dog", "Male")
