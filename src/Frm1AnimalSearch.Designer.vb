@@ -32,6 +32,7 @@ Partial Class Frm1AnimalSearch
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.BtnEdit = New System.Windows.Forms.PictureBox()
+        Me.BtnHistory = New System.Windows.Forms.Button()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.lblHowAcquired = New System.Windows.Forms.Label()
         Me.lblOtherRescue = New System.Windows.Forms.Label()
@@ -117,6 +118,14 @@ Partial Class Frm1AnimalSearch
         Me.BtnEdit.TabIndex = 210
         Me.BtnEdit.TabStop = False
         Me.ToolTip1.SetToolTip(Me.BtnEdit, "Edit Animal")
+        '
+        'BtnHistory
+        '
+        Me.BtnHistory.Location = New System.Drawing.Point(1151, 141)
+        Me.BtnHistory.Name = "BtnHistory"
+        Me.BtnHistory.Size = New System.Drawing.Size(75, 30)
+        Me.BtnHistory.Text = "History"
+        Me.ToolTip1.SetToolTip(Me.BtnHistory, "Milestones of the animal")
         '
         'Label3
         '
@@ -276,6 +285,7 @@ Partial Class Frm1AnimalSearch
         Me.ClientSize = New System.Drawing.Size(1347, 646)
         Me.Controls.Add(Me.BtnCopySelection)
         Me.Controls.Add(Me.BtnEdit)
+        Me.Controls.Add(Me.BtnHistory)
         Me.Controls.Add(Me.BtnHelp)
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.lblMessage)
@@ -325,5 +335,6 @@ Partial Class Frm1AnimalSearch
     Friend WithEvents TxtboxAnimal As TextBox
     Friend WithEvents BtnHelp As Button
     Friend WithEvents BtnEdit As PictureBox
+    Friend WithEvents BtnHistory As Button
     Friend WithEvents BtnCopySelection As Button
 End Class

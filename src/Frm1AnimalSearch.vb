@@ -213,7 +213,7 @@ Public Class Frm1AnimalSearch
         BtnEdit_Click(sender, e)
     End Sub
 
-    Private Sub BtnHistory_Click(sender As Object, e As EventArgs)
+    Private Sub BtnHistory_Click(sender As Object, e As EventArgs) Handles BtnHistory.Click
         lblMessage.Text = String.Empty
         g_message = String.Empty
         PopulateAnimalIds()

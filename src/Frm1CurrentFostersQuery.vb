@@ -226,7 +226,7 @@ Public Class Frm1CurrentFostersQuery
             If g_recordID > 0 Then
                 Dim idx As Integer
                 For idx = 0 To dgvFosters.RowCount - 1
-                    If g_recordID = dgvFosters.Rows(idx).Cells(0).Value Then
+                    If g_recordID = dgvFosters.Rows(idx).Cells(2).Value Then
                         dgvFosters.Rows(idx).Selected = True
                         Exit For
                     End If

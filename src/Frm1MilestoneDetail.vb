@@ -12,9 +12,10 @@ Public Class Frm1MilestoneDetail
     ''' </summary>
     Private dsPeople As New DataSet
     ''' <summary>
-    ''' Captured at load, before BtnEdit_Click_1 overwrites g_requestingForm with this form's name.
+    ''' Captured at load, before BtnEdit_Click_1 overwrites g_requestingForm with this form's name;
+    ''' shared, so it is kept when the person screen reopens this form.
     ''' </summary>
-    Dim m_requestingForm As String = String.Empty
+    Shared m_requestingForm As String = String.Empty
     Dim m_initialPerson As Integer = 0
     ''' <summary>
     ''' Placeholder only; SetInitialValues replaces it at the end of load.
@@ -116,7 +117,7 @@ Public Class Frm1MilestoneDetail
         picboxPhoto.Image = g_animalPhoto
         ' Enter closes the form unless edit mode later makes Save the accept button.
         Me.AcceptButton = BtnClose
-        m_requestingForm = g_requestingForm
+        If g_requestingForm <> Me.Name Then m_requestingForm = g_requestingForm
         lblMessage.Text = g_message
         g_inputForms.Add(Me.Name)
         'set icon
@@ -154,7 +155,6 @@ Public Class Frm1MilestoneDetail
             .DataSource = dsPeople.Tables("dtPeople")
         End With
         With DgvPeople.Columns("ID")
-            .Width = 0
             .Visible = False
         End With
         With DgvPeople.Columns("lastName")
@@ -418,7 +418,7 @@ Public Class Frm1MilestoneDetail
         Select Case g_milestoneType
             Case "Birth", "Death", "Note", "Lost", "Released", "Found"
                 g_peopleIDs.Add(g_IDofSystemRecord)
-            Case "Intake", "Adoption", "Adoption Return", "Foster", "Foster Return", "Returned to Owner", "ReIntake"
+            Case "Intake", "Adoption", "Adoption Return", "Foster", "Foster Return", "Returned to Owner", "ReIntake", "Transfer"
                 'use the first selected person
                 For i = 0 To DgvPeople.RowCount - 1
                     If DgvPeople.Rows(i).Selected Then
@@ -430,6 +430,8 @@ Public Class Frm1MilestoneDetail
                 Next i
             Case Else
         End Select
+        ' With no row selected the milestone keeps its stored person.
+        If g_peopleIDs.Count = 0 Then g_peopleIDs.Add(animalMilestoneDB.GetSingleAnimalMilestone("dtAnimalMilestoneRec", g_recordID).Tables("dtAnimalMilestoneRec").Rows(0)("personID"))
         Return g_peopleIDs.Item(0)
     End Function
     Private Sub TxtboxLastName_TextChanged(sender As Object, e As System.EventArgs) Handles TxtboxLastName.TextChanged
@@ -505,6 +507,7 @@ Public Class Frm1MilestoneDetail
                                      g_gender & " - Birth Date (" & g_birthDate & ")"
             g_message = g_milestoneType & " Record Modified "
             ' Called before Close so navigation leaves this form before it is disposed.
+            g_requestingForm = m_requestingForm
             backwardNav()
             Close()
         End If
@@ -632,6 +635,7 @@ Public Class Frm1MilestoneDetail
             Exit Sub
         End If
         ' Reached only after OK with both the delete and the refresh succeeding.
+        g_requestingForm = m_requestingForm
         backwardNav()
         Close()
     End Sub

@@ -23,7 +23,6 @@ Public Class Frm1MilestoneQuery
 
             TxtboxAnimalName.Select()
 
-            rbIntakes.Checked = True
             BtnClose.Focus()
             ' Enter activates Close.
             AcceptButton = BtnClose
@@ -45,9 +44,6 @@ Public Class Frm1MilestoneQuery
             lblTotalDollars.Text = mQscreenVar.lblTotalDollarsText
             dtpBeginDate.Value = mQscreenVar.beginDate
             dtpEndDate.Value = mQscreenVar.endDate
-            ' Setting the item can raise SelectedIndexChanged, which reruns the query through
-            ' getRecords.
-            CmbboxAnimalTypes.SelectedItem = mQscreenVar.animalPlural
 
             ' The query takes "All" as the singular form when no animal type is chosen.
             If mQscreenVar.animalPlural = "All" Then
@@ -72,7 +68,18 @@ Public Class Frm1MilestoneQuery
                 rbReIntakes.Checked = True
             ElseIf mQscreenVar.milestone = "Transfer" Then
                 rbTransfers.Checked = True
+            ElseIf mQscreenVar.milestone = "Foster" Then
+                rbFosters.Checked = True
+            ElseIf mQscreenVar.milestone = "Foster Return" Then
+                rbFosterReturns.Checked = True
+            ElseIf mQscreenVar.milestone = "Returned to Owner" Then
+                rbReturnsToOwner.Checked = True
             End If
+            ' Setting the item can raise SelectedIndexChanged, which reruns the query through
+            ' getRecords; the milestone is restored first so that query is the saved one.
+            CmbboxAnimalTypes.SelectedItem = mQscreenVar.animalPlural
+            ' Filling the grid clears its selection, so the rows are reselected afterwards.
+            getQueryRecords(mQscreenVar.milestone, mQscreenVar.animalSingular, mQscreenVar.beginDate, mQscreenVar.endDate)
 
             ' Only g_animalIDs(0) is matched, because the outer loop exits after its first pass.
             ' Column 0 holds the record ID and column 1 the animal ID.
@@ -110,10 +117,9 @@ Public Class Frm1MilestoneQuery
                 Next
             End If
 
-            getQueryRecords(mQscreenVar.milestone, mQscreenVar.animalSingular, mQscreenVar.beginDate, mQscreenVar.endDate)
-
 
         Else
+            rbIntakes.Checked = True
             dgvMilestones.ClearSelection()
             lblResults.Text = String.Empty
             lblTotalDollars.Text = String.Empty

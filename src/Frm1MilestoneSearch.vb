@@ -111,11 +111,9 @@ Public Class Frm1MilestoneSearch
         ' ID and animalID are hidden but must stay in the grid. The edit code reads columns 0, 1,
         ' 3 and 4 by index, and reordering columns by the user does not change those indexes.
         col = dgvMilestones.Columns("ID")
-        col.Width = 0
         col.Visible = False
 
         col = dgvMilestones.Columns("animalID")
-        col.Width = 0
         col.Visible = False
 
         col = dgvMilestones.Columns("milestoneDate")
@@ -398,6 +396,7 @@ Public Class Frm1MilestoneSearch
 
         g_requestingForm = Me.Name
         g_message = String.Empty
+        g_mode = "edit"
 
         setMilestoneSearchScreenVariables()
 

@@ -457,6 +457,7 @@ Public Class Frm1Milestones
                 ' Set before navigating back so the message is shown next time, and so that Load
                 ' marks the animals list for a refresh.
                 g_message = "Milestone Deleted"
+                g_requestingForm = Me.Name
                 backwardNav()
                 Close()
                 Exit For

@@ -309,7 +309,6 @@ Public Class Frm1NewMilestone
         ' Every named column must exist in dtPeople. A missing name gives Nothing here, and the
         ' With block throws.
         With DgvPeople.Columns("ID")
-            .Width = 0
             .Visible = False
         End With
 

@@ -215,6 +215,7 @@ Public Class Frm1PeopleMilestoneDetail
     End Sub
 
     Private Sub BtnDelete_Click(sender As Object, e As EventArgs) Handles BtnDelete.Click
+        g_animalID = CLng(g_animalIDs(0))
         ' A refused delete does not stop here: the form still goes back and closes, carrying the
         ' reason in g_message.
         If CanDeleteMilestone(CInt(g_animalIDs(0)), g_milestoneType, CInt(g_recordID)) Then ' if can delete is true then can only delete last record

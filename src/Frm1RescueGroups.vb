@@ -313,7 +313,6 @@ Public Class Frm1RescueGroups
         End With
 
         With dgvRescueGroups.Columns("status")
-            .Width = 0
             .Visible = False
         End With
 
@@ -579,6 +578,8 @@ Public Class Frm1RescueGroups
                             End If
                         Next
 
+                        ' Read again so the row carries the photo names just written.
+                        ds_rescueGroupsRecordInfo = rescueGroupsDB.GetRescueGroupsInfo("dtRescueGroupsRecord", g_recordID)
                         For Each dr_row As DataRow In ds_rescueGroupsRecordInfo.Tables("dtRescueGroupsRecord").Rows
                             For w As Integer = 0 To totalColumnCount - 1
                                 ' Each value is quoted and embedded quotes are doubled, as CSV

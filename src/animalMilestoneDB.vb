@@ -1052,7 +1052,7 @@ Module animalMilestoneDB
         Dim ds_milestone As System.Data.DataSet = Nothing
 
         Try
-            s_sql = "SELECT * FROM animalMilestones_Table WHERE rectype = " _
+            s_sql = "SELECT * FROM animalMilestones_Table WHERE milestoneType = " _
                     & CommonHelper.sqlStr("Intake") _
                     & " And ID = " & s_recorId & ""
 

@@ -127,7 +127,7 @@ Partial Class frm1PetSites
         Me.Controls.Add(Me.lblObjectIdentification)
         Me.Controls.Add(Me.lblTitle)
         Me.Margin = New System.Windows.Forms.Padding(4)
-        Me.Name = "frm1PetSites"
+        Me.Name = "Frm1PetSites"
         Me.Text = "frm1PetSites"
         Me.ResumeLayout(False)
         Me.PerformLayout()

@@ -187,7 +187,7 @@ Partial Class frm1Petfinder
         Me.Controls.Add(Me.btnClose)
         Me.Controls.Add(Me.lblTitle)
         Me.Margin = New System.Windows.Forms.Padding(4)
-        Me.Name = "frm1Petfinder"
+        Me.Name = "Frm1Petfinder"
         Me.Text = "frm1Petfinder"
         CType(Me.BtnEdit, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.dgvPetfinder, System.ComponentModel.ISupportInitialize).EndInit()

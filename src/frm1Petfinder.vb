@@ -281,7 +281,6 @@ Public Class frm1Petfinder
         col.HeaderText = "Secondary Breed"
         col = Nothing
         col = dgvPetfinder.Columns("Status")
-        col.Width = 0
         col.Visible = False
         col = Nothing
         col = dgvPetfinder.Columns("gender")
@@ -490,6 +489,21 @@ Public Class frm1Petfinder
                                     End If
                                     m_fileName = sFileName & "." & extension
                                     downloadArtifat(m_fileName, image500, filePathToPhotos)
+                                    ' The listing's photo columns name the files written here.
+                                    Select Case j
+                                        Case 0
+                                            petfinderDB.updatePetfinderPhoto1Name(m_fileName)
+                                        Case 1
+                                            petfinderDB.updatePetfinderPhoto2Name(m_fileName)
+                                        Case 2
+                                            petfinderDB.updatePetfinderPhoto3Name(m_fileName)
+                                        Case 3
+                                            petfinderDB.UpdatePetfinderPhoto4Name(m_fileName)
+                                        Case 4
+                                            petfinderDB.UpdatePetfinderPhoto5Name(m_fileName)
+                                        Case 5
+                                            petfinderDB.UpdatePetfinderPhoto6Name(m_fileName)
+                                    End Select
 
                                 End If
                             Else

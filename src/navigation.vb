@@ -790,6 +790,10 @@ Module navigation
                 Dim Frm1EditIntake = New Frm1EditIntake
                 Frm1EditIntake.Show()
                 Exit Sub
+            Case "Frm1MilestoneDetail"
+                Dim Frm1MilestoneDetail = New Frm1MilestoneDetail
+                Frm1MilestoneDetail.Show()
+                Exit Sub
             Case "Frm1HealthHistory"
                 Dim Frm1HealthHistory = New Frm1HealthHistory
                 Frm1HealthHistory.Show()

@@ -1,0 +1,382 @@
+Imports System.Reflection
+
+''' <summary>
+''' Milestones: the adoption, foster, surrender and return screens opened from Frm1People's action
+''' list, an animal's history, the milestone detail and intake screens, the query, the search and
+''' the current-fosters list, on a fresh database.
+''' </summary>
+Public Class MilestonesTests
+
+    Public Sub New()
+        FreshDatabase()
+    End Sub
+
+    ''' <summary>An animal as Frm1Animal adds one: the animal row, a Birth and an Intake milestone.</summary>
+    Private Function AddAnimal(name As String) As Long
+        Dim a As New cAnimals With {.animalID = animalsDB.GetAnimalIDToAssign(), .animal = "Dog", .animalName = name,
+            .breed = "Beagle", .color = "Black", .gender = "Male", .description = "Friendly",
+            .lastMilestone = "Intake", .lastMilestoneDate = #1/10/2024#, .dateOfBirth = #1/1/2020#}
+        Assert.True(animalsDB.AddNewAnimal(a))
+        Dim id As Long = animalsDB.GetIDJustAssigned()
+        For Each m In {New cAnimalMilestones With {.milestoneType = "Birth", .milestoneDate = #1/1/2020#},
+                       New cAnimalMilestones With {.milestoneType = "Intake", .milestoneDate = #1/10/2024#, .howAcquired = "Stray"}}
+            m.personID = 1
+            m.animalID = CInt(id)
+            m.animal = "Dog"
+            m.animalName = name
+            Assert.True(animalMilestoneDB.InsertAnimalMilestone(m))
+        Next
+        Return id
+    End Function
+
+    Private Function AddPerson(lastName As String, Optional rescue As Boolean = False) As Long
+        Assert.True(peopleDB.InsertPerson(New cPeople With {.firstName = "Ann", .lastName = lastName, .entityType = "Person", .rescue = rescue}))
+        Return CLng(Scalar("SELECT max(ID) FROM people_Table"))
+    End Function
+
+    ''' <summary>Selects the person's row in Frm1People and picks an item of its action list.</summary>
+    Private Sub PeopleAction(personID As Long, action As String)
+        forwardNav("Frm1People")
+        Dim people = OpenForm(Of Frm1People)()
+        For Each row As DataGridViewRow In people.DgvPeople.Rows
+            row.Selected = (CLng(row.Cells(0).Value) = personID)
+        Next
+        people.CmbboxNav.SelectedItem = action
+        Pump()
+    End Sub
+
+    Private Sub SelectRow(grid As DataGridView, column As String, value As Object)
+        grid.ClearSelection()
+        For Each row As DataGridViewRow In grid.Rows
+            If row.Cells(column).Value.ToString = value.ToString Then row.Selected = True
+        Next
+    End Sub
+
+    Private Sub ClickControl(c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+        Pump()
+    End Sub
+
+    Private Function AnimalRow(id As Long) As DataRow
+        Return Query("SELECT available, lastMilestone, location, personID FROM animals_Table WHERE ID = @p0", id).Rows(0)
+    End Function
+
+    Private Function LastMilestone(id As Long) As DataRow
+        Return Query("SELECT * FROM animalMilestones_Table WHERE animalID = @p0 ORDER BY ID DESC", id).Rows(0)
+    End Function
+
+    Private Sub Adopt(personID As Long, animalID As Long, Optional amount As String = "")
+        PeopleAction(personID, "Adopt an Animal*")
+        Dim adoption = OpenForm(Of Frm1Adoption)()
+        SelectRow(adoption.DgvAnimals, "ID", animalID)
+        adoption.TxtboxAmount.Text = amount
+        adoption.BtnSave.PerformClick()
+        Pump()
+    End Sub
+
+    <Fact>
+    Public Sub AdoptionFromPeopleRecordsTheMilestoneAndTheAnimalLeaves()
+        LogInHome()
+        Dim rex = AddAnimal("Rex")
+        Dim smith = AddPerson("Smith")
+        Adopt(smith, rex, "150")
+        Dim m = LastMilestone(rex)
+        Assert.Equal("Adoption", m("milestoneType"))
+        Assert.Equal(smith, CLng(m("personID")))
+        Assert.Equal(150D, CDec(m("amount")))
+        Dim a = AnimalRow(rex)
+        Assert.False(CBool(a("available")))
+        Assert.Equal("Adoption", a("lastMilestone"))
+        Assert.Equal("Smith, Ann", a("location"))
+        Assert.Equal("Adoption of Rex recorded", OpenForm(Of Frm1People)().lblMessage.Text)
+        Assert.Null(OpenForm(Of Frm1Adoption)())
+    End Sub
+
+    <Fact>
+    Public Sub FosterAndFosterReturnFromPeople()
+        LogInHome()
+        Dim rex = AddAnimal("Rex")
+        Dim smith = AddPerson("Smith")
+        PeopleAction(smith, "Foster an Animal*")
+        Dim foster = OpenForm(Of Frm1Foster)()
+        SelectRow(foster.DgvAnimals, "ID", rex)
+        foster.BtnSave.PerformClick()
+        Pump()
+        Assert.Equal("Foster", LastMilestone(rex)("milestoneType"))
+        Assert.Equal("Foster", AnimalRow(rex)("lastMilestone"))
+        Assert.Equal("Smith, Ann", AnimalRow(rex)("location"))
+        Assert.Equal("Foster of Rex recorded", OpenForm(Of Frm1People)().lblMessage.Text)
+
+        PeopleAction(smith, "Foster Return*")
+        Dim ret = OpenForm(Of Frm1Return)()
+        Assert.Equal("Foster Return", ret.lblTitle.Text)
+        Assert.Equal(1, ret.DgvAnimals.Rows.Count)
+        ret.BtnSave.PerformClick()
+        Pump()
+        Assert.Equal("Foster Return", LastMilestone(rex)("milestoneType"))
+        Assert.Equal(smith, CLng(LastMilestone(rex)("personID")))
+        Assert.True(CBool(AnimalRow(rex)("available")))
+        Assert.Equal("At Rescue", AnimalRow(rex)("location"))
+        Assert.Equal("Return of Rex recorded", OpenForm(Of Frm1People)().lblMessage.Text)
+    End Sub
+
+    <Fact>
+    Public Sub AdoptionReturnNeedsNotesAndBringsTheAnimalBack()
+        LogInHome()
+        Dim rex = AddAnimal("Rex")
+        Dim smith = AddPerson("Smith")
+        Adopt(smith, rex)
+        PeopleAction(smith, "Adoption Return*")
+        Dim ret = OpenForm(Of Frm1Return)()
+        ret.BtnSave.PerformClick()
+        Assert.Equal("You must enter notes", ret.lblMessage.Text)
+        ret.TxtboxNotes.Text = "Allergic"
+        ret.BtnSave.PerformClick()
+        Pump()
+        Assert.Equal("Adoption Return", LastMilestone(rex)("milestoneType"))
+        Assert.True(CBool(AnimalRow(rex)("available")))
+        Assert.Equal("Adoption Return", AnimalRow(rex)("lastMilestone"))
+    End Sub
+
+    <Fact>
+    Public Sub SurrenderAddsTheAnimalWithItsIntakeByThePerson()
+        LogInHome()
+        Dim smith = AddPerson("Smith")
+        PeopleAction(smith, "Surrender an Animal*")
+        Dim surrender = OpenForm(Of Frm1Surrender)()
+        surrender.CmbboxAnimal.SelectedItem = "Cat"
+        surrender.TxtboxAnimalName.Text = "Tom"
+        surrender.dtpBirthDate.Value = #6/1/2022#
+        surrender.TxtboxAmount.Text = "20"
+        surrender.BtnSave.PerformClick()
+        Pump()
+        Dim tom = CLng(Scalar("SELECT ID FROM animals_Table WHERE animalName = 'Tom'"))
+        Dim intake = LastMilestone(tom)
+        Assert.Equal("Intake", intake("milestoneType"))
+        Assert.Equal("Surrender", intake("howAcquired"))
+        Assert.Equal(smith, CLng(intake("personID")))
+        Assert.Equal(20D, CDec(intake("amount")))
+        Assert.Equal("2022-06-01", Scalar("SELECT milestoneDate FROM animalMilestones_Table WHERE animalID = @p0 AND milestoneType = 'Birth'", tom))
+        Assert.True(CBool(AnimalRow(tom)("available")))
+        Assert.Equal("At Rescue", AnimalRow(tom)("location"))
+        Assert.Equal("Surrender of Tom recorded", OpenForm(Of Frm1People)().lblMessage.Text)
+    End Sub
+
+    <Fact>
+    Public Sub SavesCheckTheSequenceOfMilestones()
+        LogInHome()
+        Dim rex = AddAnimal("Rex")
+        Dim smith = AddPerson("Smith")
+        PeopleAction(smith, "Adopt an Animal*")
+        Dim adoption = OpenForm(Of Frm1Adoption)()
+        adoption.BtnSave.PerformClick()
+        Assert.Equal("Please select an animal", adoption.lblMessage.Text)
+        SelectRow(adoption.DgvAnimals, "ID", rex)
+        adoption.dtpDate.Value = #1/5/2024#
+        adoption.BtnSave.PerformClick()
+        Assert.Equal("Date must be greater than the previous last milestone date", adoption.lblMessage.Text)
+        adoption.dtpDate.Value = Today
+        adoption.TxtboxAmount.Text = "lots"
+        adoption.BtnSave.PerformClick()
+        Assert.Equal("Invalid Amount", adoption.lblMessage.Text)
+        Assert.Equal(2L, CLng(Scalar("SELECT count(*) FROM animalMilestones_Table WHERE animalID = @p0", rex)))
+
+        ' An edited date must stay between its neighbours; Birth and Intake cannot be deleted.
+        adoption.TxtboxAmount.Text = ""
+        adoption.BtnSave.PerformClick()
+        Pump()
+        g_recordID = CLng(LastMilestone(rex)("ID"))
+        g_milestoneType = "Adoption"
+        g_mode = "edit"
+        g_animalIDs.Clear()
+        g_animalIDs.Add(CStr(rex))
+        g_requestingForm = "Frm1People"
+        forwardNav("Frm1MilestoneDetail")
+        Dim detail = OpenForm(Of Frm1MilestoneDetail)()
+        detail.dtpDate.Value = #1/9/2024#
+        detail.BtnSave.PerformClick()
+        Assert.Equal("Error - Date is outside of acceptable range", detail.lblMessage.Text)
+        detail.Close()
+        g_recordID = CLng(Scalar("SELECT ID FROM animalMilestones_Table WHERE animalID = @p0 AND milestoneType = 'Intake'", rex))
+        g_milestoneType = "Intake"
+        forwardNav("Frm1MilestoneDetail")
+        detail = OpenForm(Of Frm1MilestoneDetail)()
+        detail.BtnDelete.PerformClick()
+        Assert.Equal("You cannot delete a birth or intake milestone", detail.lblMessage.Text)
+    End Sub
+
+    <Fact>
+    Public Sub AnimalSearchHistoryListsMilestonesAndDeletesTheLastOne()
+        LogInHome()
+        Dim rex = AddAnimal("Rex")
+        Dim smith = AddPerson("Smith")
+        Adopt(smith, rex)
+        forwardNav("Frm1AnimalSearch")
+        Dim search = OpenForm(Of Frm1AnimalSearch)()
+        SelectRow(search.DgvAnimals, "ID", rex)
+        search.BtnHistory.PerformClick()
+        Dim history = OpenForm(Of Frm1Milestones)()
+        Assert.Equal(3, history.dgvMilestones.Rows.Count)
+        history.dgvMilestones.ClearSelection()
+        history.dgvMilestones.Rows(1).Selected = True
+        ClickControl(history.BtnDelete)
+        Assert.Equal("You can only delete the last milestone", history.lblMessage.Text)
+        history.dgvMilestones.ClearSelection()
+        history.dgvMilestones.Rows(2).Selected = True
+        ClickControl(history.BtnDelete)
+        Pump()
+        Assert.Equal(2L, CLng(Scalar("SELECT count(*) FROM animalMilestones_Table WHERE animalID = @p0", rex)))
+        Assert.Equal("Intake", AnimalRow(rex)("lastMilestone"))
+        Assert.True(CBool(AnimalRow(rex)("available")))
+        history = OpenForm(Of Frm1Milestones)()
+        Assert.Equal("Milestone Deleted", history.lblMessage.Text)
+        Assert.Equal(2, history.dgvMilestones.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub TransferRecordedFromTheHistoryCanBeEdited()
+        LogInHome()
+        Dim rex = AddAnimal("Rex")
+        Dim other = AddPerson("Other Rescue", rescue:=True)
+        forwardNav("Frm1AnimalSearch")
+        Dim search = OpenForm(Of Frm1AnimalSearch)()
+        SelectRow(search.DgvAnimals, "ID", rex)
+        search.BtnHistory.PerformClick()
+        ClickControl(OpenForm(Of Frm1Milestones)().BtnAddNew)
+        Dim newMilestone = OpenForm(Of Frm1NewMilestone)()
+        newMilestone.rbTransfer.Checked = True
+        SelectRow(newMilestone.DgvPeople, "ID", other)
+        newMilestone.BtnSave.PerformClick()
+        Pump()
+        Assert.Equal("Transfer", LastMilestone(rex)("milestoneType"))
+
+        Dim history = OpenForm(Of Frm1Milestones)()
+        history.dgvMilestones.ClearSelection()
+        history.dgvMilestones.Rows(2).Selected = True
+        ClickControl(history.BtnEdit)
+        Dim detail = OpenForm(Of Frm1MilestoneDetail)()
+        detail.TxtboxNotes.Text = "To a partner"
+        detail.BtnSave.PerformClick()
+        Pump()
+        Assert.Equal("To a partner", LastMilestone(rex)("notes"))
+        Assert.Equal(other, CLng(LastMilestone(rex)("personID")))
+        Assert.Equal("Transfer Record Modified ", OpenForm(Of Frm1Milestones)().lblMessage.Text)
+    End Sub
+
+    <Fact>
+    Public Sub QueryFindsAdoptionsAndComesBackAfterAnEdit()
+        LogInHome()
+        Dim rex = AddAnimal("Rex")
+        Dim smith = AddPerson("Smith")
+        Adopt(smith, rex, "150")
+        g_requestingForm = "Frm1Home"
+        forwardNav("Frm1MilestoneQuery")
+        Dim query = OpenForm(Of Frm1MilestoneQuery)()
+        query.rbAdoption.Checked = True
+        query.dtpBeginDate.Value = Today
+        query.dtpEndDate.Value = Today.AddDays(-1)
+        ClickControl(query.lblGo)
+        Assert.Equal("End Date cannot be before Begin Date", query.lblMessage.Text)
+        query.dtpBeginDate.Value = #1/1/2024#
+        query.dtpEndDate.Value = Today
+        ClickControl(query.lblGo)
+        Assert.Equal(1, query.dgvMilestones.Rows.Count)
+        Assert.StartsWith("There were 1 animals adopted between", query.lblResults.Text)
+        Assert.StartsWith("There were $150 in adoption fees", query.lblTotalDollars.Text)
+
+        query.dgvMilestones.Rows(0).Selected = True
+        ClickControl(query.BtnEdit)
+        Dim detail = OpenForm(Of Frm1MilestoneDetail)()
+        detail.TxtboxAmount.Text = "175"
+        detail.BtnSave.PerformClick()
+        Pump()
+        Assert.Equal(175D, CDec(LastMilestone(rex)("amount")))
+        query = OpenForm(Of Frm1MilestoneQuery)()
+        Assert.True(query.rbAdoption.Checked)
+        Assert.Equal("Adoption Record Modified ", query.lblMessage.Text)
+        Assert.Equal(1, query.dgvMilestones.Rows.Count)
+
+    End Sub
+
+    <Fact>
+    Public Sub SearchFindsTheIntakeAndEditIntakeSavesIt()
+        LogInHome()
+        Dim rex = AddAnimal("Rex")
+        AddAnimal("Max")
+        forwardNav("Frm1MilestoneSearch")
+        Dim search = OpenForm(Of Frm1MilestoneSearch)()
+        Assert.Equal(4, search.dgvMilestones.Rows.Count)
+        search.TxtboxMilestoneType.Text = "Int"
+        search.TxtboxName.Text = "Re"
+        Assert.Equal(1, search.dgvMilestones.Rows.Count)
+        search.dgvMilestones.Rows(0).Selected = True
+        ClickControl(search.BtnEdit)
+        Dim intake = OpenForm(Of Frm1EditIntake)()
+        Assert.Equal("Stray", intake.TxtboxHowAcquired.Text)
+        intake.TxtboxAmount.Text = "x"
+        intake.BtnSave.PerformClick()
+        Assert.Equal("Invalid Amount", intake.lblMessage.Text)
+        intake.TxtboxAmount.Text = "30"
+        intake.TxtboxNotes.Text = "Found on Main St"
+        intake.dtpDate.Value = #1/12/2024#
+        intake.BtnSave.PerformClick()
+        Pump()
+        Dim row = Query("SELECT * FROM animalMilestones_Table WHERE animalID = @p0 AND milestoneType = 'Intake'", rex).Rows(0)
+        Assert.Equal(30D, CDec(row("amount")))
+        Assert.Equal("Found on Main St", row("notes"))
+        Assert.Equal("2024-01-12", row("milestoneDate"))
+        Assert.Equal(1L, CLng(row("personID")))
+        search = OpenForm(Of Frm1MilestoneSearch)()
+        Assert.Equal("Intake Record Modified ", search.lblMessage.Text)
+
+    End Sub
+
+    <Fact>
+    Public Sub CurrentFostersListsTheFosterAndOpensItsMilestone()
+        LogInHome()
+        Dim rex = AddAnimal("Rex")
+        AddAnimal("Max")
+        Dim smith = AddPerson("Smith")
+        PeopleAction(smith, "Foster an Animal*")
+        Dim foster = OpenForm(Of Frm1Foster)()
+        SelectRow(foster.DgvAnimals, "ID", rex)
+        foster.BtnSave.PerformClick()
+        Pump()
+        forwardNav("Frm1CurrentFostersQuery")
+        Dim fosters = OpenForm(Of Frm1CurrentFostersQuery)()
+        Assert.Equal(1, fosters.dgvFosters.Rows.Count)
+        Assert.Equal("Animals in Foster Care - 1", fosters.lblResults.Text)
+        ClickControl(fosters.BtnEdit)
+        Dim detail = OpenForm(Of Frm1MilestoneDetail)()
+        Assert.Equal("Foster", detail.lblTitle.Text)
+        detail.TxtboxNotes.Text = "Until June"
+        detail.BtnSave.PerformClick()
+        Pump()
+        Assert.Equal("Until June", LastMilestone(rex)("notes"))
+        Assert.Equal("Foster Record Modified ", OpenForm(Of Frm1CurrentFostersQuery)().lblMessage.Text)
+    End Sub
+
+    <Fact>
+    Public Sub PeopleMilestoneDetailDeleteRecomputesItsOwnAnimal()
+        LogInHome()
+        Dim rex = AddAnimal("Rex")
+        Dim max = AddAnimal("Max")
+        Dim smith = AddPerson("Smith")
+        Adopt(smith, rex)
+        ' As Frm1History opens it for one PCO's Adoption row; g_animalID still names another animal.
+        g_animalID = max
+        g_recordID = CLng(LastMilestone(rex)("ID"))
+        g_milestoneType = "Adoption"
+        g_peopleIDs.Clear()
+        g_peopleIDs.Add(CStr(smith))
+        g_requestingForm = "Frm1History"
+        forwardNav("Frm1PeopleMilestoneDetail")
+        Dim detail = OpenForm(Of Frm1PeopleMilestoneDetail)()
+        detail.BtnDelete.PerformClick()
+        Pump()
+        Assert.Equal("Milestone Deleted", g_message)
+        Assert.Equal("Intake", AnimalRow(rex)("lastMilestone"))
+        Assert.True(CBool(AnimalRow(rex)("available")))
+    End Sub
+
+End Class
