@@ -295,7 +295,6 @@ Public Class MilestonesTests
         Assert.True(query.rbAdoption.Checked)
         Assert.Equal("Adoption Record Modified ", query.lblMessage.Text)
         Assert.Equal(1, query.dgvMilestones.Rows.Count)
-
     End Sub
 
     <Fact>
@@ -328,7 +327,6 @@ Public Class MilestonesTests
         Assert.Equal(1L, CLng(row("personID")))
         search = OpenForm(Of Frm1MilestoneSearch)()
         Assert.Equal("Intake Record Modified ", search.lblMessage.Text)
-
     End Sub
 
     <Fact>
