@@ -255,6 +255,7 @@ Public Class MilestonesTests
         history.dgvMilestones.Rows(2).Selected = True
         ClickControl(history.BtnEdit)
         Dim detail = OpenForm(Of Frm1MilestoneDetail)()
+        Assert.Equal("", String.Join(";", MessagesShown))
         detail.TxtboxNotes.Text = "To a partner"
         detail.BtnSave.PerformClick()
         Pump()
