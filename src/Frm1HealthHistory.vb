@@ -226,6 +226,7 @@ Public Class Frm1HealthHistory
                 medsDB.DeleteMedPrescriptionRecords()
                 g_message = IIf(deleted.Equals(True), g_animalNames(0) & " " & healthEntryType & " and related reminder records deleted", g_animalNames(0) & " Note Not Deleted")
             Case "Vaccination"
+                healthDB.DeleteReminderRecords()
                 g_message = IIf(deleted.Equals(True), g_animalNames(0) & " " & healthEntryType & " and related reminder records deleted", g_animalNames(0))
             Case Else
                 g_message = IIf(deleted.Equals(True), g_animalNames(0) & " " & healthEntryType & " Deleted", g_animalNames(0) & " Note Not Deleted")

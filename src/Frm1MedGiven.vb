@@ -38,7 +38,7 @@ Public Class Frm1MedGiven
             ' record uses an other medicine.
             chkboxAddToSavedMeds.Enabled = False
 
-            dtpDateGiven.Value = Today.Date
+            If g_mode = "addNew" Then dtpDateGiven.Value = Today.Date
             ' Limits the picker to the range from g_birthDate to today. ValidData still rejects
             ' future dates.
             dtpDateGiven.MaxDate = Today.Date
@@ -120,7 +120,7 @@ Public Class Frm1MedGiven
             med = ds.Tables("dtMed").Rows(0).Item("medicineName")
             TxtboxAdministeredBy.Text = ds.Tables("dtMed").Rows(0).Item("administeredBy")
             TxtboxDosage.Text = ds.Tables("dtMed").Rows(0).Item("thisDosageAndPrescription")
-            dtpDateGiven.Text = ds.Tables("dtMed").Rows(0).Item("dateAdministered")
+            dtpDateGiven.Value = CDate(ds.Tables("dtMed").Rows(0).Item("dateAdministered"))
             TxtboxNotes.Text = ds.Tables("dtMed").Rows(0).Item("notes")
         End If
 

@@ -212,6 +212,33 @@ Public Class Frm1MedReminders
         End If
     End Sub
 
+    ''' <summary>
+    ''' Deletes the reminders whose Given box is ticked, the rows the screen lets the user pick.
+    ''' </summary>
+    Private Sub BtnDelete_Click(sender As Object, e As EventArgs) Handles BtnDelete.Click
+        lblMessage.Text = String.Empty
+        Dim ids As New List(Of Integer)
+        For Each row As DataGridViewRow In dgvMedReminders.Rows
+            Dim checkBoxCell As DataGridViewCheckBoxCell = TryCast(row.Cells("Given"), DataGridViewCheckBoxCell)
+            If checkBoxCell IsNot Nothing AndAlso checkBoxCell.Value IsNot Nothing AndAlso CBool(checkBoxCell.Value) = True Then
+                ids.Add(row.Cells("ID").Value)
+            End If
+        Next
+        If ids.Count = 0 Then
+            lblMessage.Text = "You must check at least one reminder"
+            Exit Sub
+        End If
+        If MessageBox.Show("Are you sure you want to delete this reminder(s)?", "Are you sure?", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question) = DialogResult.Yes Then
+            For Each id As Integer In ids
+                g_recordID = id
+                MedsDB.DeleteMedReminders()
+            Next
+            g_message = "Med reminder(s) deleted"
+            backwardNav()
+            Me.Close()
+        End If
+    End Sub
+
     Private Sub BtnHelp_Click(sender As Object, e As EventArgs) Handles BtnHelp.Click
         lblMessage.Text = String.Empty
         g_message = String.Empty

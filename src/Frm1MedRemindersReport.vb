@@ -19,7 +19,7 @@ Public Class Frm1MedRemindersReport
             ' The preview shows m_PrintDocument, whose PrintPage handler draws the report.
             ' dlgPrint only supplies the paper width below.
             dlgPrintPreview.Document = m_PrintDocument
-            m_paperWidth = dlgPrint.DefaultPageSettings.PaperSize.Width
+            m_paperWidth = If(dlgPrint.PrinterSettings.IsValid, dlgPrint.DefaultPageSettings.PaperSize.Width, 850)
 
         Catch ex As Exception
             CommonHelper.WriteErrorLog("Error occurred:  Frm1MedRemindersReport.Frm1MedRemindersReport_Load: " & ex.Message & " : " & ex.StackTrace)
@@ -198,13 +198,15 @@ Public Class Frm1MedRemindersReport
     End Sub
 
     ''' <summary>
-    ''' Starts the rows of a new page below the header, with the column headings.
+    ''' Starts the rows of a new page below the header, with the date and the column headings.
     ''' </summary>
     Private Sub printNewPageStuff(ByVal e As PrintPageEventArgs)
         Dim left As Integer = e.MarginBounds.Left
         ymin = 175
         m_charactersToPrint = 0
         Using headingFont As New Font("Times New Roman", 13, FontStyle.Bold, GraphicsUnit.Point)
+            e.Graphics.DrawString("Med Reminders for " & g_dateForTodaysMeds.ToShortDateString, headingFont, Brushes.Black, left, ymin)
+            ymin += 25
             e.Graphics.DrawString("Animal", headingFont, Brushes.Black, left, ymin)
             e.Graphics.DrawString("Name", headingFont, Brushes.Black, left + 110, ymin)
             e.Graphics.DrawString("Medicine", headingFont, Brushes.Black, left + 260, ymin)

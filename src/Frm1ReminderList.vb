@@ -348,7 +348,7 @@ Public Class Frm1ReminderList
                     g_navChoice = "Frm1SingleProcedure"
                     Exit For
                 ElseIf dgvReminders.Item(8, ctr).Value = "Medicine" Then
-                    g_navChoice = "Frm1MedSchedule"
+                    g_navChoice = "Frm1Meds"
                     Exit For
                 Else
                     MessageBox.Show("Error in type")

@@ -45,7 +45,7 @@ Public Class Frm1ReminderReport
             ' Preview and the print button share m_PrintDocument, so both go through the same
             ' PrintPage handler and page counters.
             dlgPrintPreview.Document = m_PrintDocument
-            m_paperWidth = dlgPrint.DefaultPageSettings.PaperSize.Width
+            m_paperWidth = If(dlgPrint.PrinterSettings.IsValid, dlgPrint.DefaultPageSettings.PaperSize.Width, 850)
 
         Catch ex As Exception
             WriteErrorLog("Error occurred:  Frm1ReminderReport.Frm1ReminderReport_Load: " & ex.Message & " : " & ex.StackTrace)

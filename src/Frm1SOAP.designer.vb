@@ -47,6 +47,7 @@ Partial Class Frm1SOAP
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.picboxPhoto = New System.Windows.Forms.PictureBox()
         Me.BtnDelete = New System.Windows.Forms.Button()
+        Me.cmdMeds = New System.Windows.Forms.Button()
         Me.pnCenterContent.SuspendLayout()
         CType(Me.picboxPhoto, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -306,11 +307,23 @@ Partial Class Frm1SOAP
         Me.BtnDelete.TextAlign = System.Drawing.ContentAlignment.BottomRight
         Me.BtnDelete.UseVisualStyleBackColor = True
         '
+        'cmdMeds
+        '
+        Me.cmdMeds.Location = New System.Drawing.Point(805, 669)
+        Me.cmdMeds.Margin = New System.Windows.Forms.Padding(4)
+        Me.cmdMeds.Name = "cmdMeds"
+        Me.cmdMeds.Size = New System.Drawing.Size(100, 38)
+        Me.cmdMeds.TabIndex = 300
+        Me.cmdMeds.Text = "Prescribe"
+        Me.ToolTip1.SetToolTip(Me.cmdMeds, "Save the SOAP and add a prescription")
+        Me.cmdMeds.UseVisualStyleBackColor = True
+        '
         'Frm1SOAP
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1347, 713)
+        Me.Controls.Add(Me.cmdMeds)
         Me.Controls.Add(Me.BtnDelete)
         Me.Controls.Add(Me.BtnHelp)
         Me.Controls.Add(Me.lblMessage)
@@ -353,4 +366,5 @@ Partial Class Frm1SOAP
     Friend WithEvents picboxPhoto As PictureBox
     Friend WithEvents BtnHelp As Button
     Friend WithEvents BtnDelete As Button
+    Friend WithEvents cmdMeds As Button
 End Class

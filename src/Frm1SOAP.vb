@@ -193,7 +193,7 @@ Public Class Frm1SOAP
         m_intialWeight = TxtboxWeight.Text.Trim()
     End Sub
 
-    Private Sub cmdMeds_Click(sender As Object, e As EventArgs)
+    Private Sub cmdMeds_Click(sender As Object, e As EventArgs) Handles cmdMeds.Click
         lblMessage.Text = String.Empty
         g_message = String.Empty
         If ValidData() = True Then

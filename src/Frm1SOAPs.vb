@@ -174,6 +174,7 @@ Public Class Frm1SOAPs
             Case 0
                 lblMessage.Text = "Please select a SOAP"
             Case 1
+                g_navChoice = "Frm1SOAP"
                 For row As Integer = 0 To dgvSOAPs.RowCount - 1
                     If dgvSOAPs.Rows(row).Selected = True Then   'If this row is selected
                         g_recordID = CType(dgvSOAPs.Item(0, row).Value, Long)

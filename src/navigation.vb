@@ -794,6 +794,18 @@ Module navigation
                 Dim Frm1HealthHistory = New Frm1HealthHistory
                 Frm1HealthHistory.Show()
                 Exit Sub
+            Case "Frm1SOAP"
+                Dim Frm1SOAP = New Frm1SOAP
+                Frm1SOAP.Show()
+                Exit Sub
+            Case "Frm1HealthQuery"
+                Dim Frm1HealthQuery = New Frm1HealthQuery
+                Frm1HealthQuery.Show()
+                Exit Sub
+            Case "Frm1SearchesQueriesReports"
+                Dim Frm1SearchesQueriesReports = New Frm1SearchesQueriesReports
+                Frm1SearchesQueriesReports.Show()
+                Exit Sub
             Case "Frm1Users"
                 Dim Frm1Users = New Frm1Users
                 Frm1Users.Show()

@@ -1,0 +1,5 @@
+Public Class RemindersTests
+    Public Sub New()
+        FreshDatabase()
+    End Sub
+End Class
