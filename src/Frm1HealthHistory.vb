@@ -60,7 +60,6 @@ Public Class Frm1HealthHistory
         ' The ID column stays in the grid but hidden, because edit and delete read the record ID
         ' from cell 0.
         With dgvIndividualHealthEntries.Columns("ID")
-            .Width = 0
             .Visible = False
         End With
 

@@ -22,7 +22,7 @@ Public Class Frm1SingleVaccReminder
                 getReminder()
             End If
 
-            cmbboxKind.Enabled = False
+            If g_mode = "edit" Then cmbboxKind.Enabled = False
 
             BtnSave.Focus()
             Me.AcceptButton = BtnSave

@@ -113,17 +113,14 @@ Public Class Frm1Vaccinations
         With dgvVaccinations.Columns("ID")
             ' Hidden columns stay in the grid, so the index-based reads of columns 0 and 2 still
             ' see them.
-            .Width = 0
             .Visible = False
         End With
 
         With dgvVaccinations.Columns("animalID")
-            .Width = 0
             .Visible = False
         End With
 
         With dgvVaccinations.Columns("status")
-            .Width = 0
             .Visible = False
         End With
 

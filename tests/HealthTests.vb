@@ -16,6 +16,8 @@ Public Class HealthTests
         Dim noteID = AddHealthRecord(rex, "Note", "", "Complete", notes:="Limps a little")
         Dim history = OpenForAnimal(Of Frm1HealthHistory)("Frm1HealthHistory", rex)
         Assert.Equal(2, history.dgvIndividualHealthEntries.Rows.Count)
+        Assert.False(history.dgvIndividualHealthEntries.Columns("ID").Visible)
+        Assert.False(MessageShown("Error occurred"))
 
         SelectRow(history.dgvIndividualHealthEntries, "ID", noteID)
         Press(history.BtnEdit)
