@@ -33,6 +33,21 @@ Public Class RemindersTests
     End Sub
 
     <Fact>
+    Public Sub MedsMarkedGivenFromTheSearchesScreenReturnThere()
+        Dim rex = AddAnimal("Rex")
+        AddMedReminder(rex, Today)
+        Dim home = LogInHome()
+        Press(home.BtnSQRs)
+        Press(OpenForm(Of Frm1SearchesQueriesReports)().BtnMedReminders)
+        Dim meds = OpenForm(Of Frm1MedReminders)()
+        meds.dgvMedReminders.Rows(0).Cells("Given").Value = True
+        Press(meds.BtnSave)
+
+        Assert.False(MessageShown("Navigation Error"))
+        Assert.Equal("Med records updated", OpenForm(Of Frm1SearchesQueriesReports)().lblMessage.Text)
+    End Sub
+
+    <Fact>
     Public Sub TickedMedReminderIsDeleted()
         Dim rex = AddAnimal("Rex")
         Dim keptID = AddMedReminder(rex, Today)
