@@ -60,7 +60,6 @@ Public Class Frm1HealthHistory
         ' The ID column stays in the grid but hidden, because edit and delete read the record ID
         ' from cell 0.
         With dgvIndividualHealthEntries.Columns("ID")
-            .Width = 0
             .Visible = False
         End With
 
@@ -226,6 +225,7 @@ Public Class Frm1HealthHistory
                 medsDB.DeleteMedPrescriptionRecords()
                 g_message = IIf(deleted.Equals(True), g_animalNames(0) & " " & healthEntryType & " and related reminder records deleted", g_animalNames(0) & " Note Not Deleted")
             Case "Vaccination"
+                healthDB.DeleteReminderRecords()
                 g_message = IIf(deleted.Equals(True), g_animalNames(0) & " " & healthEntryType & " and related reminder records deleted", g_animalNames(0))
             Case Else
                 g_message = IIf(deleted.Equals(True), g_animalNames(0) & " " & healthEntryType & " Deleted", g_animalNames(0) & " Note Not Deleted")
