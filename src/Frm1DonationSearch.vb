@@ -105,6 +105,8 @@ Public Class Frm1DonationSearch
         dgvDonations.ColumnHeadersDefaultCellStyle.Font = New Font(DefaultFont, FontStyle.Bold)
         ' Without this, the grid would also add a column for every field in the table.
         dgvDonations.AutoGenerateColumns = False
+        ' Each check box tick fills the grid again, so the columns of the last fill go first.
+        dgvDonations.Columns.Clear()
         Dim ColumnHeadings() As String = {"ID", "personID", "Donation Date", "Last Name", "First Name", "Electronic", "In Kind", "Amount", "Notes"}
 
         Dim ColumnDataNames() As String = {"ID", "personID", "donationDate", "lastName", "firstName", "electronic",

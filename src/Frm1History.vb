@@ -251,28 +251,25 @@ Public Class Frm1History
         ' ID is hidden but kept in the grid, because edit and delete read the record ID from
         ' column 0.
         With dgvTransactions.Columns("ID")
-            .Width = 0
             .Visible = False
         End With
 
-        ' Column lookup by name in the grid is case-insensitive, so "date" finds the "Date"
-        ' column.
-        With dgvTransactions.Columns("date")
+        With dgvTransactions.Columns("Date")
             .Width = 80
             .HeaderText = "Date"
         End With
 
-        With dgvTransactions.Columns("type")
+        With dgvTransactions.Columns("Type")
             .Width = 100
             .HeaderText = "Type"
         End With
 
-        With dgvTransactions.Columns("amount")
+        With dgvTransactions.Columns("Amount")
             .Width = 85
             .HeaderText = "Amount"
         End With
 
-        With dgvTransactions.Columns("animal")
+        With dgvTransactions.Columns("Animal")
             .Width = 50
             .HeaderText = "Animal"
         End With
@@ -293,7 +290,7 @@ Public Class Frm1History
             .HeaderText = "Event"
         End With
 
-        With dgvTransactions.Columns("notes")
+        With dgvTransactions.Columns("Notes")
             .HeaderText = "Notes"
         End With
 
@@ -589,7 +586,7 @@ Public Class Frm1History
                     g_navChoice = "Frm1PeopleMilestoneDetail"
                     Call forwardNav(g_navChoice)
                 Case "S/N Voucher"
-                    g_navChoice = "Frm1SpayNeuter"
+                    g_navChoice = "Frm1Voucher"
                     Call forwardNav(g_navChoice)
                 Case "Volunteer"
                     g_navChoice = "Frm1Volunteer"

@@ -31,6 +31,7 @@ Partial Class Frm1MailLists
         Me.lblCount = New System.Windows.Forms.Label()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.BtnCopySelection = New System.Windows.Forms.Button()
+        Me.BtnExportToExcel = New System.Windows.Forms.Button()
         Me.BtnRemoveMailList = New System.Windows.Forms.Button()
         Me.BtnMailList = New System.Windows.Forms.Button()
         Me.TxtboxLastName = New System.Windows.Forms.TextBox()
@@ -72,6 +73,7 @@ Partial Class Frm1MailLists
         Me.pnCenterContent.Controls.Add(Me.lblCount)
         Me.pnCenterContent.Controls.Add(Me.Label1)
         Me.pnCenterContent.Controls.Add(Me.BtnCopySelection)
+        Me.pnCenterContent.Controls.Add(Me.BtnExportToExcel)
         Me.pnCenterContent.Controls.Add(Me.BtnRemoveMailList)
         Me.pnCenterContent.Controls.Add(Me.BtnMailList)
         Me.pnCenterContent.Controls.Add(Me.TxtboxLastName)
@@ -140,6 +142,18 @@ Partial Class Frm1MailLists
         Me.BtnCopySelection.Text = "Copy Selection**"
         Me.BtnCopySelection.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.BtnCopySelection.UseVisualStyleBackColor = True
+        '
+        'BtnExportToExcel
+        '
+        Me.BtnExportToExcel.Location = New System.Drawing.Point(974, 291)
+        Me.BtnExportToExcel.Margin = New System.Windows.Forms.Padding(4)
+        Me.BtnExportToExcel.Name = "BtnExportToExcel"
+        Me.BtnExportToExcel.Padding = New System.Windows.Forms.Padding(0, 0, 0, 4)
+        Me.BtnExportToExcel.Size = New System.Drawing.Size(164, 31)
+        Me.BtnExportToExcel.TabIndex = 175
+        Me.BtnExportToExcel.Text = "Export to Excel"
+        Me.BtnExportToExcel.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.BtnExportToExcel.UseVisualStyleBackColor = True
         '
         'BtnRemoveMailList
         '
@@ -241,6 +255,7 @@ Partial Class Frm1MailLists
     Friend WithEvents BtnClose As Button
     Friend WithEvents BtnHelp As Button
     Friend WithEvents BtnCopySelection As Button
+    Friend WithEvents BtnExportToExcel As Button
     Friend WithEvents BtnRemoveMailList As Button
     Friend WithEvents BtnMailList As Button
     Friend WithEvents TxtboxLastName As TextBox

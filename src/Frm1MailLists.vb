@@ -237,6 +237,10 @@ Public Class Frm1MailLists
 
         DgvPeople.ColumnHeadersDefaultCellStyle.Font = New Font(DefaultFont, FontStyle.Bold)
 
+        ' The columns added by the last fill go before binding, so the new binding generates its own
+        ' mailList and notes columns.
+        If DgvPeople.Columns.Contains("chk") Then DgvPeople.Columns.Remove("chk")
+        If DgvPeople.Columns.Contains("notesColumn") Then DgvPeople.Columns.Remove("notesColumn")
         With DgvPeople
             If cMailListQuery.additionalFilters Then
                 .DataSource = dtResults
@@ -248,12 +252,10 @@ Public Class Frm1MailLists
         ' SelectRows and PopulatePeopleIds read the ID through Cells(0), so ID must stay the first
         ' grid column even while hidden.
         With DgvPeople.Columns("ID")
-            .Width() = 0
             .Visible = False
         End With
 
         With DgvPeople.Columns("dateEntered")
-            .Width() = 0
             .Visible = False
         End With
 
@@ -337,7 +339,6 @@ Public Class Frm1MailLists
         With DgvPeople.Columns("mailList")
             .Visible = False
             .Width() = 60
-            .Width() = 0
             .HeaderText = "Mail List"
         End With
 
@@ -365,7 +366,6 @@ Public Class Frm1MailLists
         With DgvPeople.Columns("notes")
             .Visible = False
             .Width() = 200
-            .Width() = 0
             .HeaderText = "Notes"
         End With
 
@@ -515,13 +515,16 @@ Public Class Frm1MailLists
             Select Case MessageBox.Show("Put the selected PCOs on the mail list?", "Are you sure?", MessageBoxButtons.OKCancel, MessageBoxIcon.Question)
                 Case Windows.Forms.DialogResult.OK
                     ' Mark record(s) in database
-                    Dim status As Boolean = peopleDB.PutOnMailList(globals.g_peopleIDs(0))
+                    ' Every selected PCO is changed, not only the first.
+                    For Each personID As String In globals.g_peopleIDs
+                    Dim status As Boolean = peopleDB.PutOnMailList(personID)
 
                     ' Check status of peopleDB.PutOnMailList
                     If status = False Then
                         MessageBox.Show("Error occurred modifying record", "Error", MessageBoxButtons.OK)
                         Exit Sub
                     End If
+                    Next
 
                     GetInfo()
 
@@ -569,13 +572,16 @@ Public Class Frm1MailLists
 
                     Dim reason As String = String.Empty
                     ' Mark record(s) in database
-                    Dim status As Boolean = peopleDB.RemoveFromMailList(reason, globals.g_peopleIDs(0))
+                    ' Every selected PCO is changed, not only the first.
+                    For Each personID As String In globals.g_peopleIDs
+                    Dim status As Boolean = peopleDB.RemoveFromMailList(reason, personID)
 
                     ' Check status of peopleDB.RemoveFromMailList
                     If status = False Then
                         MessageBox.Show("Error occurred modifying record", "Error", MessageBoxButtons.OK)
                         Exit Sub
                     End If
+                    Next
 
                     GetInfo()
 
@@ -609,7 +615,7 @@ Public Class Frm1MailLists
         End If
     End Sub
 
-    Private Sub BtnExportToExcel_Click(sender As Object, e As EventArgs)
+    Private Sub BtnExportToExcel_Click(sender As Object, e As EventArgs) Handles BtnExportToExcel.Click
         ' Exports grid to Excel
         Try
             globals.g_recordID = 0

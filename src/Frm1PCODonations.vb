@@ -104,7 +104,6 @@ Public Class Frm1PCODonations
         ' The column names must match the table's columns. ID is hidden, but edit and delete still
         ' read it from cell index 0.
         With dgvPCODonations.Columns("ID")
-            .Width = 0
             .Visible = False
         End With
 

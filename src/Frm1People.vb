@@ -190,12 +190,15 @@ Partial Public Class Frm1People
         DgvPeople.ClearSelection()
         DgvPeople.ColumnHeadersDefaultCellStyle.Font = New Font(DefaultFont, FontStyle.Bold)
 
+        ' The columns added by the last fill go before binding, so the new binding generates its own
+        ' mailList and notes columns.
+        If DgvPeople.Columns.Contains("chk") Then DgvPeople.Columns.Remove("chk")
+        If DgvPeople.Columns.Contains("notesColumn") Then DgvPeople.Columns.Remove("notesColumn")
         With DgvPeople
             .DataSource = dsPeople.Tables("dtPeople")
         End With
         If DgvPeople.Columns.Count > 0 Then
             With DgvPeople.Columns("ID")
-                .Width = 0
                 .Visible = False
                 .SortMode = DataGridViewColumnSortMode.Automatic
             End With
@@ -264,7 +267,6 @@ Partial Public Class Frm1People
 
             With DgvPeople.Columns("mailList")
                 .Visible = False
-                .Width = 0
                 .HeaderText = "Mail List"
             End With
 
@@ -285,13 +287,11 @@ Partial Public Class Frm1People
 
             With DgvPeople.Columns("notes")
                 .Visible = False
-                .Width = 0
                 .HeaderText = "Notes"
             End With
 
             With DgvPeople.Columns("flag")
                 .Visible = False
-                .Width = 0
             End With
         End If
 
@@ -338,7 +338,6 @@ Partial Public Class Frm1People
             ' thumbnail.
             picboxPhoto.Image = Nothing
             g_recordID = CType(DgvPeople(0, index).Value, Long)
-            artifactType = CType(DgvPeople(4, index).Value, String)
             'Choose which photo to show in thumbnail Window Pane
             If artifactType = "Web" Then
                 'pic is shown from Web source

@@ -75,7 +75,6 @@ Public Class Frm1PeopleSearch
         DgvPeople.DataSource = dsPeople.Tables("dtPeople")
 
         With DgvPeople.Columns("ID")
-            .Width = 0
             .Visible = False
         End With
 
@@ -352,6 +351,7 @@ Public Class Frm1PeopleSearch
 
         peopleDB.SetPCOGlobals()
 
+        g_requestingForm = Me.Name
         g_navChoice = "Frm1History"
         navigation.forwardNav(g_navChoice)
     End Sub

@@ -266,7 +266,8 @@ Public Class Frm1Volunteer
             If rbActive.Checked Then objVolunteer.active = True
             If rbInactive.Checked Then objVolunteer.active = False
             objVolunteer.dateActive = dtpDateActive.Value.Date
-            objVolunteer.dateInactive = dtpDateInactive.Value.Date
+            ' An active volunteer keeps the 1900-01-01 of cVolunteer, which GetInfo shows as no date.
+            If rbInactive.Checked Then objVolunteer.dateInactive = dtpDateInactive.Value.Date
 
             ' Any mode other than "edit" inserts a new record.
             If g_mode = "edit" Then

@@ -40,7 +40,6 @@ Partial Public Class Frm1VolunteerReport
             ' The preview renders m_PrintDocument, the same document the print button sends.
             ' dlgPrint only supplies the paper width.
             dlgPrintPreview.Document = m_PrintDocument
-            m_paperWidth = dlgPrint.DefaultPageSettings.PaperSize.Width
 
         Catch ex As Exception
             CommonHelper.WriteErrorLog("Error occurred:  Frm1VolunteerReport.Frm1VolunteerReport_Load: " & ex.Message & " : " & ex.StackTrace)
@@ -129,6 +128,9 @@ Partial Public Class Frm1VolunteerReport
     Private Sub m_PrintDocument_PrintPage(sender As Object, e As PrintPageEventArgs) Handles m_PrintDocument.PrintPage
         ymin = e.MarginBounds.Top
         m_pageNo += 1
+        ' Paper width of the page being drawn (read here, not at Load, so the form opens on a
+        ' machine with no printer installed).
+        m_paperWidth = e.PageBounds.Width
 
         Call cReports.allPageStuff(e, m_reportTitle, m_pageNo, m_paperWidth)
         ' z is reset only on page one. On later pages the loop resumes at the row that did not fit
@@ -183,10 +185,24 @@ Partial Public Class Frm1VolunteerReport
     ''' </summary>
     Private Sub printPageOneStuff(ByVal e As PrintPageEventArgs)
         ymin += 75
+        printHeadings(e)
     End Sub
 
     Private Sub printAdditionalPageStuff(ByVal e As PrintPageEventArgs)
         ymin += 75
+        printHeadings(e)
+    End Sub
+
+    ''' <summary>
+    ''' Column headings above the rows, at the positions printIt uses.
+    ''' </summary>
+    Private Sub printHeadings(ByVal e As PrintPageEventArgs)
+        Dim left As Integer = e.MarginBounds.Left
+        e.Graphics.DrawString("Name", subHeading_font, Brushes.Black, left, ymin)
+        e.Graphics.DrawString("Phone", subHeading_font, Brushes.Black, left + 200, ymin)
+        e.Graphics.DrawString("Other Phone", subHeading_font, Brushes.Black, left + 320, ymin)
+        e.Graphics.DrawString("Email", subHeading_font, Brushes.Black, left + 440, ymin)
+        ymin += 10
     End Sub
 
     ''' <summary>

@@ -361,9 +361,8 @@ Module donationsDB
             ' The match is exact and case-sensitive. Any other value, including Nothing, takes the
             ' unfiltered branch.
             If choice = "NOT_ALL" Then
-                ' Both donations_Table.ID and people_Table.ID are selected without aliases, so the
-                ' result holds two columns with the same name.
-                s_sql = "SELECT donations_Table.ID, people_Table.ID, donations_Table.donationDate, " &
+                ' people_Table.ID is named personID, the column the search grid reads.
+                s_sql = "SELECT donations_Table.ID, people_Table.ID AS personID, donations_Table.donationDate, " &
                         "people_Table.lastName, people_Table.firstName, donations_Table.electronic, " &
                         "donations_Table.inKind, donations_Table.amount, " &
                         "donations_Table.notes FROM people_Table INNER JOIN " &
@@ -371,7 +370,7 @@ Module donationsDB
                         "WHERE donations_Table.rescueID = " & g_rescueID & " " &
                         "AND donations_Table.electronic = 1 "
             Else
-                s_sql = "SELECT donations_Table.ID, people_Table.ID, donations_Table.donationDate, " &
+                s_sql = "SELECT donations_Table.ID, people_Table.ID AS personID, donations_Table.donationDate, " &
                         "people_Table.lastName, people_Table.firstName, donations_Table.electronic, " &
                         "donations_Table.inKind, donations_Table.amount, " &
                         "donations_Table.notes FROM people_Table INNER JOIN " &
@@ -396,7 +395,7 @@ Module donationsDB
         Try
 
             If choice = "NOT_ALL" Then
-                s_sql = "SELECT donations_Table.ID, people_Table.ID, donations_Table.donationDate, " &
+                s_sql = "SELECT donations_Table.ID, people_Table.ID AS personID, donations_Table.donationDate, " &
                         "people_Table.lastName, people_Table.firstName, donations_Table.electronic, " &
                         "donations_Table.inKind, donations_Table.amount, donations_Table.notes " &
                         "FROM people_Table " &
@@ -404,7 +403,7 @@ Module donationsDB
                         "WHERE donations_Table.rescueID = " & g_rescueID & " " &
                         "AND donations_Table.inKind = '" & 1 & "'"
             Else
-                s_sql = "SELECT donations_Table.ID, people_Table.ID, donations_Table.donationDate, " &
+                s_sql = "SELECT donations_Table.ID, people_Table.ID AS personID, donations_Table.donationDate, " &
                         "people_Table.lastName, people_Table.firstName, donations_Table.electronic, " &
                         "donations_Table.inKind, donations_Table.amount, donations_Table.notes " &
                         "FROM people_Table " &

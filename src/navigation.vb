@@ -776,6 +776,9 @@ Module navigation
             Case "Frm1MailLists"
                 Dim Frm1MailLists = New Frm1MailLists
                 Frm1MailLists.Show()
+            Case "Frm1MilestoneDetail"
+                Dim Frm1MilestoneDetail = New Frm1MilestoneDetail
+                Frm1MilestoneDetail.Show()
             Case "Frm1NewMilestone"
                 Dim Frm1NewMilestone = New Frm1NewMilestone
                 Frm1NewMilestone.Show()
