@@ -24,7 +24,6 @@ Partial Class Frm1Donations
         Me.BtnAddNew = New System.Windows.Forms.Button()
         Me.BtnEdit = New System.Windows.Forms.Button()
         Me.BtnDelete = New System.Windows.Forms.Button()
-        Me.BtnHistory = New System.Windows.Forms.Button()
         Me.lblCountOfDonations = New System.Windows.Forms.Label()
         Me.lblDonationCount = New System.Windows.Forms.Label()
         Me.lblTotalOfDonations = New System.Windows.Forms.Label()
@@ -82,15 +81,6 @@ Partial Class Frm1Donations
         Me.BtnDelete.Size = New System.Drawing.Size(100, 38)
         Me.BtnDelete.TabIndex = 4
         Me.BtnDelete.Text = "Delete"
-        '
-        'BtnHistory
-        '
-        Me.BtnHistory.UseVisualStyleBackColor = True
-        Me.BtnHistory.Name = "BtnHistory"
-        Me.BtnHistory.Location = New System.Drawing.Point(340, 520)
-        Me.BtnHistory.Size = New System.Drawing.Size(100, 38)
-        Me.BtnHistory.TabIndex = 5
-        Me.BtnHistory.Text = "History"
         '
         'lblCountOfDonations
         '
@@ -157,7 +147,6 @@ Partial Class Frm1Donations
         Me.Controls.Add(Me.BtnAddNew)
         Me.Controls.Add(Me.BtnEdit)
         Me.Controls.Add(Me.BtnDelete)
-        Me.Controls.Add(Me.BtnHistory)
         Me.Controls.Add(Me.lblCountOfDonations)
         Me.Controls.Add(Me.lblDonationCount)
         Me.Controls.Add(Me.lblTotalOfDonations)
@@ -177,7 +166,6 @@ Partial Class Frm1Donations
     Friend WithEvents BtnAddNew As Button
     Friend WithEvents BtnEdit As Button
     Friend WithEvents BtnDelete As Button
-    Friend WithEvents BtnHistory As Button
     Friend WithEvents lblCountOfDonations As Label
     Friend WithEvents lblDonationCount As Label
     Friend WithEvents lblTotalOfDonations As Label

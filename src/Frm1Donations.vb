@@ -1,7 +1,6 @@
 ''' <summary>
 ''' Home's Donations: every regular donation of the rescue with its donor, the count and the total.
-''' Add, Edit and Delete work through Frm1Donation and return here; History opens the donor's
-''' history.
+''' Add, Edit and Delete work through Frm1Donation and return here.
 ''' </summary>
 Public Class Frm1Donations
     Private m_requestingForm As String = String.Empty
@@ -179,15 +178,6 @@ Public Class Frm1Donations
             g_requestingForm = Me.Name
             backwardNav()
         End If
-    End Sub
-
-    Private Sub BtnHistory_Click(sender As Object, e As EventArgs) Handles BtnHistory.Click
-        Dim index As Integer = SelectedDonation()
-        If index < 0 Then Exit Sub
-        SetDonor(index)
-        g_peopleMode = "view"
-        g_navChoice = "Frm1History"
-        forwardNav(g_navChoice)
     End Sub
 
     Private Sub BtnClose_Click(sender As Object, e As EventArgs) Handles BtnClose.Click

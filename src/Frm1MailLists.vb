@@ -633,6 +633,7 @@ Public Class Frm1MailLists
                 Dim dt As DataTable = dsPeople.Tables(0)
 
                 Dim ColumnHeaderText() As String = {"ID",
+                                                    "DateEntered",
                                                     "LastName",
                                                     "FirstName",
                                                     "Street",

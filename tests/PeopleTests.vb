@@ -267,9 +267,9 @@ Public Class PeopleTests
         Pump()
         Dim lines = File.ReadAllLines("d:\mail-Excel.xls")
         Assert.Equal(2, lines.Length)
-        Assert.StartsWith("ID" & vbTab, lines(0))
+        Assert.StartsWith("ID" & vbTab & "DateEntered" & vbTab & "LastName" & vbTab, lines(0))
         Assert.Contains("ann@example.org", lines(1))
-        Assert.Contains(vbTab & "Baker" & vbTab, lines(1))
+        Assert.Equal("Baker", lines(1).Split(CChar(vbTab))(2))
         Assert.Equal("Excel import completed to d:\mail-Excel.xls folder.", OpenForm(Of Frm1MailLists)().lblMessage.Text)
     End Sub
 
