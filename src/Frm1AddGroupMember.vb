@@ -89,7 +89,7 @@ Public Class Frm1AddGroupMember
         ' The ID must stay the first column. ValidData and PopulatePeopleIds read cell 0 by index,
         ' and reordering columns only changes their display order.
         With DgvPeople.Columns("ID")
-            .Width = 0
+            .Width = .MinimumWidth
             .Visible = False
         End With
 

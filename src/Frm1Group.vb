@@ -169,8 +169,8 @@ Public Class Frm1Group
 
                 c.groupName = TxtboxGroupName.Text.Trim
                 c.notes = TxtboxNotes.Text.Trim
-                ' Only name, notes and activation date are copied; the deactivation picker is not
-                ' read when saving.
+                ' Name, notes and activation date are copied; the deactivation picker is read
+                ' only when an existing group is modified.
                 c.dateActive = dtpDateActive.Value.Date
 
                 If g_mode = "addNew" Then
@@ -185,6 +185,7 @@ Public Class Frm1Group
                     ' Runs whether or not the insert reported success.
                     g_groupID = groupsDB.GetIDOfGroupJustAdded()
                 Else
+                    c.dateInactive = dtpDateInactive.Value.Date
                     Dim saved As Boolean = groupsDB.UpdateGroup(c, g_groupID)
                     If saved Then
                         g_message = c.groupName + " modified"

@@ -258,7 +258,7 @@ Public Class Frm1GroupMember
                     .notes = TxtboxNotes.Text.Trim
                 End With
 
-                If g_mode = "addNew" Then
+                If g_peopleMode = "addNew" Then
 
                     Dim status As Boolean = InsertDetailRecord(PlaceholderOneToUpdate)
 

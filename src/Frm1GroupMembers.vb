@@ -96,13 +96,14 @@ Public Class Frm1GroupMembers
         'this is a read only form
         DgvPeople.ColumnHeadersDefaultCellStyle.Font = New Font(DefaultFont, FontStyle.Bold)
 
-        'fill the grid
+        'fill the grid (the columns of an earlier listing are dropped first)
+        DgvPeople.Columns.Clear()
         With DgvPeople
             .DataSource = dsGroupMembers.Tables("dtGroupMembers")
         End With
 
         With DgvPeople.Columns("ID")
-            .Width = 0
+            .Width = .MinimumWidth
             .Visible = False
         End With
         With DgvPeople.Columns("personID")
@@ -154,7 +155,7 @@ Public Class Frm1GroupMembers
 
         With DgvPeople.Columns("mailList")
             .Visible = False
-            .Width = 0
+            .Width = .MinimumWidth
             .HeaderText = "Mail List"
         End With
 
@@ -176,7 +177,7 @@ Public Class Frm1GroupMembers
 
         With DgvPeople.Columns("notes")
             .Visible = False
-            .Width = 0
+            .Width = .MinimumWidth
             .HeaderText = "Notes"
         End With
 
@@ -387,6 +388,8 @@ Public Class Frm1GroupMembers
 
         ElseIf g_peopleIDs.Count = 1 Then
             peopleDB.SetPCOGlobals()
+            ' Frm1GroupMember reads a Detail row: the member's latest entry.
+            g_recordID = groupsDB.GetGroupMemberDetailRecords("dtGroupMemberDetailRecords", g_groupID, g_peopleIDs(0)).Tables("dtGroupMemberDetailRecords").Rows(0)("ID")
 
             g_peopleMode = "edit"
             g_requestingForm = Me.Name

@@ -105,11 +105,11 @@ Public Class Frm1GroupMembershipHistory
         ' These column names must match the columns of dtGroupMemberHistory. If a name is missing,
         ' Columns returns Nothing and setting its properties throws.
         With dgvGroupMemberHistory.Columns("ID")
-            .Width = 0
+            .Width = .MinimumWidth
             .Visible = False
         End With
         With dgvGroupMemberHistory.Columns("groupID")
-            .Width = 0
+            .Width = .MinimumWidth
             .Visible = False
         End With
         With dgvGroupMemberHistory.Columns("active")
@@ -172,7 +172,7 @@ Public Class Frm1GroupMembershipHistory
 #Region "Navigation  - edit button processing"
 
     Private Sub BtnEdit_Click(sender As Object, e As EventArgs) Handles BtnEdit.Click
-        g_mode = "edit"
+        g_peopleMode = "edit"
         lblMessage.Text = String.Empty
         g_message = String.Empty
 

@@ -263,11 +263,12 @@ Public Class Frm1Membership
             '-- Check to see if the membership type and expiration date combination currently exists
             '-- (instead of a foreign key constraint in the db)
             If cnt = 1 Then
-                ' A type and expiry date already stored for g_peopleIDs(0) blocks the save. A
-                ' Nothing result is treated as no duplicate.
+                ' A type and expiry date already stored for g_peopleIDs(0) blocks the save; in
+                ' edit mode the record being edited does not count. A Nothing result is treated as
+                ' no duplicate.
                 Dim dsTest = membershipDB.CheckForExistingMembership("dtMembershipDetailRecords", chosenRadioButton, chosenExpirationDate, g_peopleIDs(0))
                 If dsTest IsNot Nothing Then
-                    If dsTest.Tables("dtMembershipDetailRecords").Rows.Count > 0 Then
+                    If dsTest.Tables("dtMembershipDetailRecords").Select(IIf(g_mode = "edit", "ID <> " & g_recordID, "")).Length > 0 Then
                         If cnt = 1 Then
                             lblMessage.Text = "Membership record already exists"
                             Return False
@@ -477,6 +478,7 @@ Public Class Frm1Membership
         Dim result As DialogResult = MessageBox.Show("Confirm Deletion of membership", "Are you sure?", MessageBoxButtons.OKCancel, MessageBoxIcon.Question)
         If result = DialogResult.OK Then
             Dim myReturn As Boolean = membershipDB.DeleteMembership(g_recordID)
+            cMemberShip.updateTheMasterRecord()
             g_message = "Membership Deleted"
             navigation.backwardNav()
             Me.Close()

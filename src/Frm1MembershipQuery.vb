@@ -386,11 +386,9 @@ Public Class Frm1MembershipQuery
                 If s_notes = "" Then
                     lblMessage.Text = "Notes are required - renewal(s) cancelled"
                     Exit Sub
-                Else
-                    s_notes = s_default
                 End If
 
-                renewMemberships(s_default)
+                renewMemberships(s_notes)
                 Me.lblMessage.Text = "Membership(s) comp'ed"
             Case DialogResult.Cancel
                 Exit Sub
@@ -707,6 +705,7 @@ Public Class Frm1MembershipQuery
                 End If
 
                 cMemberShip.notes = CStr(s_notes)
+                cMemberShip.personID = CLng(g_peopleIDs(0))
                 InsertMembershipRecord(cMemberShip)
                 cMemberShip.updateTheMasterRecord()
             End If

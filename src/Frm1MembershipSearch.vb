@@ -78,11 +78,11 @@ Public Class Frm1MembershipSearch
         With Me.dgvMembers.Columns("ID")
             ' ID and personID are hidden but must stay in the grid. Edit and History read them by
             ' column index 0 and 1.
-            .Width = 0
+            .Width = .MinimumWidth
             .Visible = 0
         End With
         With Me.dgvMembers.Columns("personID")
-            .Width = 0
+            .Width = .MinimumWidth
             .Visible = 0
         End With
         With Me.dgvMembers.Columns("lastName")

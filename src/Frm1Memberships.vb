@@ -108,7 +108,7 @@ Public Class Frm1Memberships
         End With
         If DgvPeople.Columns.Count > 0 Then
             With DgvPeople.Columns("ID")
-                .Width = 0
+                .Width = .MinimumWidth
                 .Visible = False
                 .SortMode = DataGridViewColumnSortMode.Automatic
             End With
@@ -175,7 +175,7 @@ Public Class Frm1Memberships
             newCol.Width = 68
             With DgvPeople.Columns("mailList")
                 .Visible = False
-                .Width = 0
+                .Width = .MinimumWidth
                 .HeaderText = "Mail List"
             End With
             ' Same removal as for "chk", so the notes column exists once.
@@ -193,7 +193,7 @@ Public Class Frm1Memberships
             newNotesCol.Width = 200
             With DgvPeople.Columns("notes")
                 .Visible = False
-                .Width = 0
+                .Width = .MinimumWidth
                 .HeaderText = "Notes"
             End With
             DgvPeople.ClearSelection()

@@ -67,7 +67,7 @@ Public Class Frm1PCOMemberships
         ' The ID column is hidden, not removed, because Edit and Delete read the record ID from
         ' it.
         With dgvPCOMemberships.Columns("ID")
-            .Width = 0
+            .Width = .MinimumWidth
             .Visible = False
         End With
         With dgvPCOMemberships.Columns("membershipType")
@@ -209,6 +209,7 @@ Public Class Frm1PCOMemberships
                                              MessageBoxButtons.OKCancel, MessageBoxIcon.Question)
                     If result = DialogResult.OK Then
                         Dim returnCode As Boolean = membershipDB.DeleteMembership(g_recordID)
+                        cMemberShip.updateTheMasterRecord()
                         g_message = "Membership Deleted"
                         ' Navigation happens before Close, and this form is closed rather than
                         ' refreshed after a delete. g_message carries "Membership Deleted" to the

@@ -215,7 +215,7 @@ Public Class Frm1SpayNeuterVoucher
 
         'Don't show or specify column widths on these items
         With DgvVouchers.Columns("ID")
-            .Width = 0
+            .Width = .MinimumWidth
             .Visible = False
         End With
         ' The leading space in the header text is kept as it stands.
@@ -243,7 +243,7 @@ Public Class Frm1SpayNeuterVoucher
         End With
         'Hide person ID Column
         With DgvVouchers.Columns("personID")
-            .Width = 0
+            .Width = .MinimumWidth
             .Visible = False
         End With
         With DgvVouchers.Columns("lastName")

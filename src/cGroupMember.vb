@@ -86,8 +86,7 @@ Public Class cGroupMember
                 '-- one detail record, so a master record should be present
                 r.rectype = "Master"
 
-                ' With one detail row and a master already present, nothing is written and the
-                ' existing master keeps its values.
+                ' With one detail row and a master already present, the master is updated from it.
                 If countOfMasterRecords = 0 Then
                     '-- master record has to be created
                     updateTheMasterRecord = groupsDB.InsertMasterRecord(r)
@@ -96,6 +95,8 @@ Public Class cGroupMember
                         MessageBox.Show("Error occurred creating the master record", "Error",
                             MessageBoxButtons.OK)
                     End If
+                Else
+                    updateTheMasterRecord = groupsDB.UpdateMasterRecord(r)
                 End If
             Case Else
                 '-- more than one detail record, so a master record should be present and should reflect current data state
