@@ -256,4 +256,234 @@ Public Class MembershipsTests
 
 #End Region
 
+#Region "Vouchers"
+
+    ''' <summary>Fills the voucher screen with a valid open voucher for the pet.</summary>
+    Private Shared Sub FillVoucher(voucher As Frm1Voucher, petsName As String, number As String)
+        voucher.dtpAppReceivedDate.Value = Today.AddDays(-10)
+        voucher.TxtboxPetsName.Text = petsName
+        voucher.rbDog.Checked = True
+        voucher.rbFemale.Checked = True
+        voucher.TxtboxFeeReceived.Text = "10"
+        voucher.chkboxApproved.Checked = True
+        voucher.TxtboxVoucherNumber.Text = number
+        voucher.TxtboxAmount.Text = "75"
+        voucher.dtpSentDate.Value = Today.AddDays(-5)
+    End Sub
+
+    ''' <summary>Home's Spay/Neuter Vouchers button, Add, the PCO picked on the voucher screen.</summary>
+    Private Shared Function AddVoucher(home As Frm1Home, personID As String, petsName As String, number As String) As Frm1SpayNeuterVoucher
+        home.BtnSpayNeuterVouchers.PerformClick()
+        Click(OpenForm(Of Frm1SpayNeuterVoucher)().BtnAddNew)
+        Dim voucher = OpenForm(Of Frm1Voucher)()
+        SelectRow(voucher.DgvPeople, "ID", personID)
+        FillVoucher(voucher, petsName, number)
+        Click(voucher.BtnSave)
+        Return OpenForm(Of Frm1SpayNeuterVoucher)()
+    End Function
+
+    <Fact>
+    Public Sub VoucherIsAddedFromTheVoucherList()
+        Dim home = LogInHome()
+        Dim ann = NewPerson("Archer", "Ann")
+        Dim list = AddVoucher(home, ann, "Rex", "V-100")
+        Assert.Equal("Voucher saved", list.lblMessage.Text)
+        Assert.Equal(1, list.DgvVouchers.Rows.Count)
+        Dim row = Query("SELECT * FROM spayNeuterVouchers_Table").Rows(0)
+        Assert.Equal(CLng(ann), CLng(row("personID")))
+        Assert.Equal("Open", row("status"))
+        Assert.Equal("Dog", row("animal"))
+        Assert.Equal("Female", row("gender"))
+        Assert.Equal(75D, Convert.ToDecimal(row("amount")))
+        Assert.Equal(Today.AddDays(-5).ToString("yyyy-MM-dd"), row("sentDate"))
+        AssertNoErrorShown()
+    End Sub
+
+    <Fact>
+    Public Sub VoucherIsAddedForAPersonAndEditedFromTheList()
+        Dim home = LogInHome()
+        Dim ann = NewPerson("Archer", "Ann")
+        PeopleAction(home, ann, "Spay/Neuter Voucher*")
+        Dim voucher = OpenForm(Of Frm1Voucher)()
+        Assert.False(voucher.DgvPeople.Visible)
+        Assert.Equal("0 voucher(s) sent to this PCO in the past year", voucher.lblCertsInPastYear.Text)
+        FillVoucher(voucher, "Rex", "V-100")
+        Click(voucher.BtnSave)
+        Assert.Equal(1L, Scalar("SELECT COUNT(*) FROM spayNeuterVouchers_Table WHERE personID = @p0 AND status = 'Open'", ann))
+        Assert.Equal("Voucher saved", OpenForm(Of Frm1People)().lblMessage.Text)
+        CloseAllForms()
+        MessagesShown.Clear() ' the people list reopened above reports its own load
+
+        home = LogInHome()
+        home.BtnSpayNeuterVouchers.PerformClick()
+        Dim list = OpenForm(Of Frm1SpayNeuterVoucher)()
+        list.DgvVouchers.Rows(0).Selected = True
+        Click(list.BtnEdit)
+        voucher = OpenForm(Of Frm1Voucher)()
+        Assert.Equal("Rex", voucher.TxtboxPetsName.Text)
+        Assert.Equal("1 voucher(s) sent to this PCO in the past year", voucher.lblCertsInPastYear.Text)
+        voucher.TxtboxPetsName.Text = "Rexy"
+        Click(voucher.BtnSave)
+        Assert.Equal("Voucher modified", OpenForm(Of Frm1SpayNeuterVoucher)().lblMessage.Text)
+        Assert.Equal("Rexy", Scalar("SELECT petsName FROM spayNeuterVouchers_Table"))
+        AssertNoErrorShown()
+    End Sub
+
+    <Fact>
+    Public Sub VoucherIsClosedEditedAndReopened()
+        Dim home = LogInHome()
+        Dim ann = NewPerson("Archer", "Ann")
+        Dim list = AddVoucher(home, ann, "Rex", "V-100")
+
+        list.DgvVouchers.Rows(0).Selected = True
+        list.CmbboxNav.SelectedItem = "Close Voucher"
+        Pump()
+        Dim close = OpenForm(Of Frm1VoucherClose)()
+        Assert.True(close.rbUsed.Checked)
+        close.TxtboxClinic.Text = "Main Street Vet"
+        close.TxtboxAmountPaid.Text = "70"
+        close.TxtboxCheckNumber.Text = "1001"
+        Click(close.BtnSave)
+        list = OpenForm(Of Frm1SpayNeuterVoucher)()
+        Assert.Equal("Voucher closed", list.lblMessage.Text)
+        Dim row = Query("SELECT * FROM spayNeuterVouchers_Table").Rows(0)
+        Assert.Equal("Closed", row("status"))
+        Assert.True(CBool(row("used")))
+        Assert.Equal("Main Street Vet", row("clinic"))
+        Assert.Equal(Today.ToString("yyyy-MM-dd"), row("datePaid"))
+
+        list.rbClosed.Checked = True
+        list.DgvVouchers.Rows(0).Selected = True
+        Click(list.BtnEdit)
+        close = OpenForm(Of Frm1VoucherClose)()
+        Assert.Equal("Main Street Vet", close.TxtboxClinic.Text)
+        close.TxtboxAmountPaid.Text = "72.50"
+        Click(close.BtnSave)
+        list = OpenForm(Of Frm1SpayNeuterVoucher)()
+        Assert.Equal("Voucher modified", list.lblMessage.Text)
+        Assert.Equal(72.5D, Convert.ToDecimal(Scalar("SELECT amountPaid FROM spayNeuterVouchers_Table")))
+
+        list.rbAll.Checked = True
+        list.DgvVouchers.Rows(0).Selected = True
+        list.CmbboxNav.SelectedItem = "Reopen Voucher"
+        Pump()
+        Assert.True(MessageShown("Do you want to reopen this voucher?"))
+        Assert.Equal("Voucher reopened", list.lblMessage.Text)
+        Assert.Equal("Open", Scalar("SELECT status FROM spayNeuterVouchers_Table"))
+        Assert.Equal(1, list.DgvVouchers.Rows.Count)
+        AssertNoErrorShown()
+    End Sub
+
+    <Fact>
+    Public Sub VoucherIsFoundInTheSearchAndTheQuery()
+        Dim home = LogInHome()
+        Dim ann = NewPerson("Archer", "Ann")
+        Dim bob = NewPerson("Baker", "Bob")
+        AddVoucher(home, ann, "Rex", "V-100").Close()
+        AddVoucher(home, bob, "Tom", "V-101").Close()
+
+        home.SpayNeuterVouchersToolStripMenuItem.PerformClick()
+        Dim search = OpenForm(Of Frm1VoucherSearch)()
+        Assert.Equal(2, search.dgvVouchers.Rows.Count)
+        search.TxtboxPetsName.Text = "To"
+        Assert.Equal(1, search.dgvVouchers.Rows.Count)
+        search.dgvVouchers.Rows(0).Selected = True
+        Click(search.BtnEdit)
+        Dim voucher = OpenForm(Of Frm1Voucher)()
+        Assert.Equal("Tom", voucher.TxtboxPetsName.Text)
+        voucher.TxtboxNotes.Text = "Needs a follow-up call"
+        Click(voucher.BtnSave)
+        search = OpenForm(Of Frm1VoucherSearch)()
+        Assert.Equal("Voucher modified", search.lblMessage.Text)
+        Assert.Equal("To", search.TxtboxPetsName.Text)
+        Assert.Equal(1, search.dgvVouchers.Rows.Count)
+        Assert.Equal("Needs a follow-up call", Scalar("SELECT notes FROM spayNeuterVouchers_Table WHERE personID = @p0", bob))
+        search.Close()
+
+        home.SpayNeuterVouchersToolStripMenuItem1.PerformClick()
+        Dim query = OpenForm(Of Frm1VoucherQuery)()
+        Click(query.BtnQuery)
+        Assert.Equal(2, query.dgvVouchers.Rows.Count)
+        query.rbMale.Checked = True
+        Click(query.BtnQuery)
+        Assert.Equal(0, query.dgvVouchers.Rows.Count)
+        query.rbFemale.Checked = True
+        query.rbUsed.Checked = True
+        Click(query.BtnQuery)
+        Assert.Equal("There are no vouchers for this query", query.lblResults.Text)
+        query.rbIssued.Checked = True
+        Click(query.BtnQuery)
+        SelectRow(query.dgvVouchers, "personID", ann)
+        Click(query.BtnEdit)
+        Assert.Equal("Rex", OpenForm(Of Frm1Voucher)().TxtboxPetsName.Text)
+        AssertNoErrorShown()
+    End Sub
+
+    <Fact>
+    Public Sub UnreadableVouchersOpenTheExplainer()
+        Dim home = LogInHome()
+        Query("DROP TABLE spayNeuterVouchers_Table")
+        home.SpayNeuterVouchersToolStripMenuItem.PerformClick()
+        Assert.NotNull(OpenForm(Of Frm1VoucherExplainer)())
+        Assert.Null(OpenForm(Of Frm1VoucherSearch)())
+    End Sub
+
+    <Fact>
+    Public Sub VoucherSavesCheckTheirMessages()
+        Dim home = LogInHome()
+        Dim ann = NewPerson("Archer", "Ann")
+        home.BtnSpayNeuterVouchers.PerformClick()
+        Click(OpenForm(Of Frm1SpayNeuterVoucher)().BtnAddNew)
+        Dim voucher = OpenForm(Of Frm1Voucher)()
+        Dim expect = Sub(message As String, change As Action)
+                         Click(voucher.BtnSave)
+                         Assert.Equal(message, voucher.lblMessage.Text)
+                         change()
+                     End Sub
+        expect("Please select a PCO", Sub() SelectRow(voucher.DgvPeople, "ID", ann))
+        expect("You must enter the pet's name", Sub() voucher.TxtboxPetsName.Text = "Rex")
+        expect("You must indicate cat or dog", Sub() voucher.rbCat.Checked = True)
+        expect("You must indicate male or female", Sub() voucher.rbMale.Checked = True)
+        expect("You must enter the fee received", Sub() voucher.TxtboxFeeReceived.Text = "ten")
+        expect("Fee is not numeric", Sub() voucher.TxtboxFeeReceived.Text = "10")
+        expect("You must enter the voucher number", Sub() voucher.TxtboxVoucherNumber.Text = "V-1")
+        expect("You must enter the voucher amount", Sub() voucher.TxtboxAmount.Text = "lots")
+        expect("Amount is not numeric", Sub() voucher.TxtboxAmount.Text = "75")
+        voucher.dtpAppReceivedDate.Value = Today
+        voucher.dtpSentDate.Value = Today.AddDays(-2)
+        expect("Sent date cannot be before application received date", Sub() voucher.dtpSentDate.Value = Today)
+        Click(voucher.BtnSave)
+        Dim list = OpenForm(Of Frm1SpayNeuterVoucher)()
+        Assert.Equal("Voucher saved", list.lblMessage.Text)
+
+        list.DgvVouchers.Rows(0).Selected = True
+        list.CmbboxNav.SelectedItem = "Close Voucher"
+        Pump()
+        Dim close = OpenForm(Of Frm1VoucherClose)()
+        Dim expectClose = Sub(message As String, change As Action)
+                              Click(close.BtnSave)
+                              Assert.Equal(message, close.lblMessage.Text)
+                              change()
+                          End Sub
+        expectClose("You must enter a clinic", Sub() close.TxtboxClinic.Text = "Main Street Vet")
+        expectClose("You must enter an amount", Sub() close.TxtboxAmountPaid.Text = "a lot")
+        expectClose("Amount is not numeric", Sub() close.TxtboxAmountPaid.Text = "70")
+        close.dtpDatePaid.Value = Today.AddDays(1)
+        expectClose("Date paid cannot be in the future", Sub() close.dtpDatePaid.Value = Today.AddDays(-1))
+        expectClose("Date paid cannot be before sent date", Sub() close.rbUnused.Checked = True)
+        expectClose("You must enter notes", Sub() close.TxtboxNotes.Text = "Owner moved away")
+        Click(close.BtnSave)
+        list = OpenForm(Of Frm1SpayNeuterVoucher)()
+        Assert.Equal("Voucher closed", list.lblMessage.Text)
+        Assert.False(CBool(Scalar("SELECT used FROM spayNeuterVouchers_Table")))
+
+        list.rbClosed.Checked = True
+        list.DgvVouchers.Rows(0).Selected = True
+        list.CmbboxNav.SelectedItem = "Close Voucher"
+        Pump()
+        Assert.Equal("Voucher already closed", list.lblMessage.Text)
+    End Sub
+
+#End Region
+
 End Class
