@@ -204,6 +204,7 @@ Public Class DataAccess
             cmd.Parameters.Add("@image500", DbType.Binary).Value = artifact.image500
             cmd.Parameters.Add("@imageThumbnail", DbType.Binary).Value = artifact.imageThumbnail
             cmd.Parameters.Add("@documents", DbType.Binary).Value = artifact.documents
+            cmd.Parameters.Add("@sequenceNo", DbType.Int32).Value = artifact.sequenceNo
 
             cmd.Connection = cn
             cmd.CommandText = sql

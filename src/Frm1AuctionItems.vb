@@ -77,12 +77,10 @@ Public Class Frm1AuctionItems
         With dgvItems.Columns("ID")
             ' ID stays in the grid, only hidden, because other code reads Cells(0) as the item ID.
             ' It must remain the first column.
-            .Width = 0
             .Visible = False
         End With
         '
         With dgvItems.Columns("personID")
-            .Width = 0
             .Visible = False
         End With
         '
@@ -341,8 +339,8 @@ Public Class Frm1AuctionItems
             ' SetFormCommonCode does on load.
             g_message = "Donation of auction item item deleted"
             g_requestingForm = Name
-            Me.Close()
             backwardNav()
+            Me.Close()
         Else
             'display a message
             lblMessage.Text = "Please select only one item"

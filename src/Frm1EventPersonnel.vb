@@ -105,7 +105,6 @@ Public Class Frm1EventPersonnel
 
         End With
         With DgvPeople.Columns("ID")
-            .Width = 0
             .Visible = False
 
         End With
@@ -171,7 +170,6 @@ Public Class Frm1EventPersonnel
         'mailList data
         With DgvPeople.Columns("mailList")
             .Visible = False
-            .Width = 0
             .HeaderText = "Mail List"
         End With
 
@@ -302,9 +300,8 @@ Public Class Frm1EventPersonnel
                     local_dsArtifacts = artifactsDB.GetArtifactsByIDAndEntity("dtArtifacts", "Person", g_peopleIDs(0))
                     If local_dsArtifacts IsNot Nothing Then
                         If local_dsArtifacts.Tables("dtArtifacts").Rows.Count > 0 Then
-                            ' Only the first artifact row's imageThumblin is taken, so only one
-                            ' file is removed from disk.
-                            tmpImagethumbLin = local_dsArtifacts.Tables("dtArtifacts").Rows(0)("imageThumblin")
+                            ' The thumbnail is held in the row's imageThumbnail BLOB, not in a file
+                            ' on disk, so no path is read here: DeleteArtifactByPeopleId removes it.
                         End If
                     End If
 

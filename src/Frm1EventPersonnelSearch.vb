@@ -201,18 +201,15 @@ Public Class Frm1EventPersonnelSearch
 
             ' The ID columns are hidden but kept, because the edit path reads them by index.
             With .Columns("eventTableID")
-                .Width = 0
                 .Visible = False
             End With
 
 
             With .Columns("peopleTableID")
-                .Width = 0
                 .Visible = False
             End With
 
             With .Columns("eventID")
-                .Width = 0
                 .Visible = False
             End With
 
@@ -336,6 +333,7 @@ Public Class Frm1EventPersonnelSearch
             setEventPersonnelSearchScreenVariables()
 
             g_peopleIDs.Clear()
+            g_peopleNames.Clear()
 
             ' Only the first selected row is used because of Exit For.
             For rowID = 0 To DgvPeople.Rows.Count - 1
@@ -350,6 +348,7 @@ Public Class Frm1EventPersonnelSearch
                     g_peopleIDs.Add(DgvPeople.Item(1, rowID).Value)
                     g_peopleNames.Add(DgvPeople.Item(3, rowID).Value)
                     g_eventID = DgvPeople.Item(2, rowID).Value
+                    eventsDB.setEventGlobals()
                     SetPCOGlobals()
 
                     ' The role must equal "Donor" or "Attendee" exactly. Any other value opens the

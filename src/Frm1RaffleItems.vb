@@ -63,11 +63,9 @@ Public Class Frm1RaffleItems
         ' ID and personID are hidden but must stay in the table, because Cells(0) and Cells(1) are
         ' read from them.
         With dgvItems.Columns("ID")
-            .Width = 0
             .Visible = False
         End With
         With dgvItems.Columns("personID")
-            .Width = 0
             .Visible = False
         End With
         With dgvItems.Columns("lastName")
@@ -332,9 +330,9 @@ Public Class Frm1RaffleItems
             ' copies g_message into lblMessage on load.
             g_message = "Donation of raffle item deleted"
             g_requestingForm = Me.Name
-            ' After a delete the form closes and navigates back instead of reloading its list.
-            Me.Close()
+            ' After a delete the form navigates back (reopening itself) instead of reloading its list.
             navigation.backwardNav()
+            Me.Close()
         Else
             lblMessage.Text = "Please select only one item"
         End If

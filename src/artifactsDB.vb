@@ -5,9 +5,8 @@ Module artifactsDB
         Dim s_sql As String = String.Empty
         Dim result As Boolean = False
         Try
-            ' sequenceNo is not among the inserted columns; GetSequenceNoToAssign reads that
-            ' column to number artifacts.
-            s_sql = "INSERT INTO artifacts_Table(rescueID, rescueAcronym, dateEntered, enteredBy, lastModifiedDate, lastModifiedBy, source, artifactEntity, fileName, fileExtension, artifactDate, personID, animalID, eventID, resqID, artifactType, publicityRank, title, link, notes,image500,imageThumbnail,documents) VALUES (@rescueID,@rescueAcronym,@dateEntered,@enteredBy,@lastModifiedDate,@lastModifiedBy,@source,@artifactEntity,@fileName,@fileExtension,@artifactDate,@personID,@animalID,@eventID,@resqID,@artifactType,@publicityRank,@title,@link,@notes,@image500,@imageThumbnail,@documents)"
+            ' sequenceNo is written here so GetSequenceNoToAssign can number the next artifact.
+            s_sql = "INSERT INTO artifacts_Table(rescueID, rescueAcronym, dateEntered, enteredBy, lastModifiedDate, lastModifiedBy, source, artifactEntity, fileName, fileExtension, artifactDate, personID, animalID, eventID, resqID, artifactType, publicityRank, title, link, notes,image500,imageThumbnail,documents,sequenceNo) VALUES (@rescueID,@rescueAcronym,@dateEntered,@enteredBy,@lastModifiedDate,@lastModifiedBy,@source,@artifactEntity,@fileName,@fileExtension,@artifactDate,@personID,@animalID,@eventID,@resqID,@artifactType,@publicityRank,@title,@link,@notes,@image500,@imageThumbnail,@documents,@sequenceNo)"
             result = ExecuteNonQuerySql(s_sql, artifact, "")
         Catch ex As Exception
             WriteErrorLog("Error occurred: artifactsDB.InsertArtifact: " & ex.Message & " : " & ex.StackTrace & Environment.NewLine & s_sql)

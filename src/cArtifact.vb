@@ -53,5 +53,6 @@ Public Class cArtifact
     Public imageThumbnail() As Byte
     Public documents() As Byte
     Public source As String = String.Empty
+    Public sequenceNo As Integer = 0
 
 End Class

@@ -809,6 +809,7 @@ Module eventsDB
             ' The row is matched on the global g_recordID, not on a field of attendee. The caller
             ' must set g_recordID to the attendee's eventsPersonnel ID before calling.
             s_SQL = "UPDATE eventsPersonnel_Table SET" &
+                        " role = " & sqlStr(attendee.role) & " , " &
                         " amount = " & attendee.amount & " , " &
                         " donationDate = " & sqlStr(attendee.donationDate.ToString("yyyy-MM-dd")) & " , " &
                         " electronic = " & i_electronic & " , " &
