@@ -57,11 +57,11 @@ Public Class Frm1Attachments
         If dsArtifacts Is Nothing Then Exit Sub
         dgvAttachments.ColumnHeadersDefaultCellStyle.Font = New Font(DefaultFont, FontStyle.Bold)
         dgvAttachments.DataSource = dsArtifacts.Tables("dtArtifacts")
-        ' ID stays as the hidden column 0; Edit, Delete and Open read it from there.
-        dgvAttachments.Columns("ID").Visible = False
-        dgvAttachments.Columns("image500").Visible = False
-        dgvAttachments.Columns("imageThumbnail").Visible = False
-        dgvAttachments.Columns("source").Visible = False
+        ' ID stays as the hidden column 0; Edit, Delete and Open read it from there. A grid may
+        ' make no column for the image BLOBs, so each is hidden only where it exists.
+        For Each hidden As String In {"ID", "image500", "imageThumbnail", "source"}
+            If dgvAttachments.Columns.Contains(hidden) Then dgvAttachments.Columns(hidden).Visible = False
+        Next
         dgvAttachments.Columns("artifactDate").HeaderText = "Date"
         dgvAttachments.Columns("artifactType").HeaderText = "Type"
         dgvAttachments.Columns("title").HeaderText = "Title"

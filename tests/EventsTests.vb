@@ -319,4 +319,105 @@ Public Class EventsTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub EventSavesShowTheMessagesTheyCheckFor()
+        Dim home = LogInHome()
+        NewEvent("Spring Gala")
+        NewPerson("Donor", "Dana")
+        Dim events = OpenEvents(home, "Spring Gala")
+        events.BtnAddNew.PerformClick()
+        Dim detail = OpenForm(Of Frm1Event)()
+        detail.BtnSave.PerformClick()
+        Assert.Equal("Event Name is required", detail.lblMessage.Text)
+        detail.Close()
+
+        SelectRow(events.dgvEvents, "eventName", "Spring Gala")
+        events.BtnSponsorshipLevels.PerformClick()
+        Dim levels = OpenForm(Of Frm1EventSponsorshipLevels)()
+        levels.BtnAddNew.PerformClick()
+        Assert.Equal("Sponsorship level name is required", levels.lblMessage.Text)
+
+        SelectRow(events.dgvEvents, "eventName", "Spring Gala")
+        events.BtnPersonnel.PerformClick()
+        Dim personnel = OpenForm(Of Frm1EventPersonnel)()
+        SelectRow(personnel.DgvPeople, "lastName", "Donor")
+        personnel.CmbboxNav.SelectedItem = "Record Donation*"
+        Dim donation = OpenForm(Of Frm1EventDonation)()
+        donation.rbAuctionItem.Checked = True
+        donation.TxtboxAmount.Text = "10"
+        donation.BtnSave.PerformClick()
+        Assert.Equal("You must enter the auction item(s)", donation.lblMessage.Text)
+        donation.Close()
+
+        personnel.CmbboxNav.SelectedItem = "Make Attendee/Participant*"
+        Dim attendee = OpenForm(Of Frm1EventAttendee)()
+        attendee.TxtboxAmount.Text = "ten"
+        attendee.BtnSave.PerformClick()
+        Assert.Equal("Amount is not numeric", attendee.lblMessage.Text)
+        attendee.Close()
+
+        personnel.CmbboxNav.SelectedItem = "Other Contributor*"
+        Dim other = OpenForm(Of Frm1EventOther)()
+        other.rbVendor.Checked = True
+        other.BtnSave.PerformClick()
+        Assert.Equal("Notes are required", other.lblMessage.Text)
+
+        Assert.Equal(1L, Scalar("SELECT COUNT(*) FROM events_Table"))
+        Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM sponsorshipLevels_Table"))
+        Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM eventsPersonnel_Table"))
+    End Sub
+
+    <Fact>
+    Public Sub ActionsOnAWrongSelectionAreRefused()
+        Dim home = LogInHome()
+        Dim gala = NewEvent("Spring Gala")
+        NewEvent("Fall Fair")
+        Connect(gala, NewPerson("Donor", "Dana"), "Donor", "Auction Item", item:="Quilt")
+        Connect(gala, NewPerson("Guest", "Gus"), "Donor", "Auction Item", item:="Vase")
+
+        Dim events = OpenEvents(home, "Spring Gala")
+        events.BtnPersonnel.PerformClick()
+        Dim personnel = OpenForm(Of Frm1EventPersonnel)()
+        personnel.DgvPeople.ClearSelection()
+        personnel.CmbboxNav.SelectedItem = "Record Donation*"
+        Assert.Equal("Please select a PCO", personnel.lblMessage.Text)
+
+        SelectRow(events.dgvEvents, "eventName", "Spring Gala")
+        events.BtnAuctionItems.PerformClick()
+        Dim auction = OpenForm(Of Frm1AuctionItems)()
+        auction.dgvItems.Rows(0).Selected = True
+        auction.dgvItems.Rows(1).Selected = True
+        ClickOn(auction.BtnEdit)
+        Assert.Equal("Please select only one item", auction.lblMessage.Text)
+        events.dgvEvents.ClearSelection()
+        events.BtnRaffleItems.PerformClick()
+        Assert.Equal("Please select an event", events.lblMessage.Text)
+
+        home.EventPersonnelToolStripMenuItem.PerformClick()
+        Dim search = OpenForm(Of Frm1EventPersonnelSearch)()
+        search.DgvPeople.ClearSelection()
+        ClickOn(search.BtnEdit)
+        Assert.Equal("You must select a person", search.lblMessage.Text)
+
+        ' As at the program's start: no role chosen by an earlier query.
+        g_radioButtonSelected = String.Empty
+        cEventQueryScreenVariables.active = False
+        cEventQueryScreenVariables.typeOfPersonnel = String.Empty
+        home.EventPersonnelToolStripMenuItem1.PerformClick()
+        Dim query = OpenForm(Of Frm1EventQuery)()
+        query.lstboxEvents.SelectedItem = "Spring Gala"
+        ClickOn(query.lblGo)
+        Assert.Equal("Please select an event role", query.lblMessage.Text)
+
+        home.BtnPCOs.PerformClick()
+        Dim people = OpenForm(Of Frm1People)()
+        MessagesShown.Clear()
+        SelectRow(people.DgvPeople, "lastName", "Guest")
+        people.CmbboxNav.SelectedItem = "Connect to Event*"
+        Dim connection = OpenForm(Of Frm1EventConnection)()
+        connection.CmbboxNav.SelectedItem = "Record Donation*"
+        Assert.Equal("You must select an event", connection.lblMessage.Text)
+        Assert.Null(OpenForm(Of Frm1EventDonation)())
+    End Sub
+
 End Class
