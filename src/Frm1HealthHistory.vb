@@ -290,6 +290,7 @@ Public Class Frm1HealthHistory
     End Sub
 
     Private Sub BtnAttachments_Click(sender As Object, e As EventArgs) Handles BtnAttachments.Click
+        g_artifactEntity = "Animal"
         g_navChoice = "Frm1Attachments"
         navigation.forwardNav(g_navChoice)
     End Sub

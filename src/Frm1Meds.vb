@@ -368,6 +368,7 @@ Public Class Frm1Meds
     End Sub
 
     Private Sub BtnAttachments_Click(sender As Object, e As EventArgs) Handles BtnAttachments.Click
+        g_artifactEntity = "Animal"
         g_navChoice = "Frm1Attachments"
         Call navigation.forwardNav(g_navChoice)
     End Sub

@@ -189,6 +189,7 @@ Public Class Frm1SOAPs
         End Select
     End Sub
     Private Sub BtnAttachments_Click(sender As Object, e As EventArgs) Handles BtnAttachments.Click
+        g_artifactEntity = "Animal"
         g_navChoice = "Frm1Attachments"
         forwardNav(g_navChoice)
     End Sub

@@ -491,6 +491,7 @@ Public Class Frm1Vaccinations
     End Sub
 
     Private Sub PicboxAttachments_Click(sender As Object, e As EventArgs) Handles PicboxAttachments.Click
+        g_artifactEntity = "Animal"
         g_navChoice = "Frm1Attachments"
         forwardNav(g_navChoice)
     End Sub

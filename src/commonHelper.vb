@@ -347,6 +347,8 @@ Public Class CommonHelper
             End If
 
             Dim thumbnailImage As Bitmap = New Bitmap(sourceImage, resizedWidth, resizedHeight)
+            ' Releases the copy, so the next call for the same file can delete and replace it.
+            sourceImage.Dispose()
             thumbnailImage.Save(newFolder)
             Return thumbnailImage
         Catch ex As Exception

@@ -104,6 +104,11 @@ Public Class AttachmentsTests
         animalsDB.setAnimalGlobals()
         g_requestingForm = "Frm1Animals"
         forwardNav("Frm1SOAPs")
+        ' A PCO looked up meanwhile (as Frm1NewMilestone does) leaves the person's globals set.
+        Assert.True(peopleDB.InsertPerson(New cPeople With {.lastName = "Owner", .firstName = "Olga"}))
+        g_peopleIDs.Clear()
+        g_peopleIDs.Add(CStr(Scalar("SELECT MAX(ID) FROM people_Table")))
+        peopleDB.SetPCOGlobals()
         ClickOn(OpenForm(Of Frm1SOAPs)().BtnAttachments)
 
         Dim attachments = OpenForm(Of Frm1Attachments)()
