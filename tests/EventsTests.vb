@@ -83,6 +83,9 @@ Public Class EventsTests
         Assert.Equal("Gold saved", levels.lblMessage.Text)
         Assert.Equal(1, levels.dgvLevels.RowCount)
         Assert.Equal("Gold", Scalar("SELECT name FROM sponsorshipLevels_Table WHERE eventID = @p0 AND level = 1", row("ID")))
+        levels.BtnDelete.PerformClick()
+        Assert.Equal("Sponsorship levels deleted", levels.lblMessage.Text)
+        Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM sponsorshipLevels_Table"))
     End Sub
 
     <Fact>
@@ -194,6 +197,32 @@ Public Class EventsTests
         Dim attendee = OpenForm(Of Frm1EventAttendee)()
         Assert.Equal("Donor, Dana - Gold", attendee.cmbboxSponsor.SelectedItem)
         Assert.Equal(2D, attendee.numupdSpaces.Value)
+        attendee.numupdSpaces.Value = 3
+        attendee.BtnSave.PerformClick()
+        Assert.Equal("Guest as Attendee modified", OpenForm(Of Frm1EventQuery)().lblMessage.Text)
+        Dim row = TestSupport.Query("SELECT role, spacesEncumbered, sponsor, donationRecordID FROM eventsPersonnel_Table WHERE personID = @p0", guest).Rows(0)
+        Assert.Equal({"Attendee", "3", CStr(donor), CStr(donation)}, row.ItemArray.Select(Function(v) CStr(v)).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub DeletedDonationReleasesTheAttendeeItSponsored()
+        Dim home = LogInHome()
+        Dim gala = NewEvent("Spring Gala")
+        Dim donor = NewPerson("Donor", "Dana")
+        Dim guest = NewPerson("Guest", "Gus")
+        Dim donation = Connect(gala, donor, "Donor", "Money", "Gold", amount:=500)
+        Dim attendance = Connect(gala, guest, "Attendee", sponsor:=donor, donationRecordID:=donation)
+        home.EventPersonnelToolStripMenuItem.PerformClick()
+        Dim search = OpenForm(Of Frm1EventPersonnelSearch)()
+        search.TxtboxRole.Text = "Donor"
+        search.DgvPeople.Rows(0).Selected = True
+        ClickOn(search.BtnEdit)
+
+        OpenForm(Of Frm1EventDonation)().BtnDelete.PerformClick()
+        Assert.True(MessageShown("Confirm Deletion of this donation"))
+        Assert.Equal("Donor donation deleted", OpenForm(Of Frm1EventPersonnelSearch)().lblMessage.Text)
+        Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM eventsPersonnel_Table WHERE ID = @p0", donation))
+        Assert.Equal(0L, Scalar("SELECT sponsor + donationRecordID FROM eventsPersonnel_Table WHERE ID = @p0", attendance))
     End Sub
 
     <Fact>
