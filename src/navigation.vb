@@ -793,10 +793,6 @@ Module navigation
                 Dim Frm1EditIntake = New Frm1EditIntake
                 Frm1EditIntake.Show()
                 Exit Sub
-            Case "Frm1MilestoneDetail"
-                Dim Frm1MilestoneDetail = New Frm1MilestoneDetail
-                Frm1MilestoneDetail.Show()
-                Exit Sub
             Case "Frm1HealthHistory"
                 Dim Frm1HealthHistory = New Frm1HealthHistory
                 Frm1HealthHistory.Show()
@@ -886,10 +882,6 @@ Module navigation
             Case "Frm1Backups"
                 Dim Frm1Backups = New Frm1Backups
                 Frm1Backups.Show()
-                Exit Sub
-            Case "Frm1SearchesQueriesReports"
-                Dim Frm1SearchesQueriesReports = New Frm1SearchesQueriesReports
-                Frm1SearchesQueriesReports.Show()
                 Exit Sub
             Case "Frm1RescueInfo"
                 Dim Frm1RescueInfo = New Frm1RescueInfo

@@ -45,6 +45,7 @@ Public Module TestSupport
         g_connShelterConnectionString = ConfigurationManager.ConnectionStrings("SQLDBConnection").ConnectionString
         g_message = String.Empty
         g_requestingForm = String.Empty
+        g_birthDate = #1/1/1900#
         MessagesShown.Clear()
         MessageBoxAnswer = DialogResult.OK
         StartAnsweringMessageBoxes()
