@@ -200,11 +200,11 @@ Public Class Frm1EventQuery
         'Find out which view is needs to be shown and set colummns accordingly
         ' Hide the ID for now 
         With DgvPeople.Columns("ID")
-            .Width = 0
+            .Width = .MinimumWidth
             .Visible = False
         End With
         With DgvPeople.Columns("personID")
-            .Width = 0
+            .Width = .MinimumWidth
             .Visible = False
         End With
         With DgvPeople.Columns("lastName")
@@ -229,7 +229,7 @@ Public Class Frm1EventQuery
                 End With
             Case Else
                 With DgvPeople.Columns("sponsorshipLevel")
-                    .Width = 0
+                    .Width = .MinimumWidth
                     .HeaderText = String.Empty
                 End With
         End Select
