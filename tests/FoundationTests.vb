@@ -46,6 +46,9 @@ Public Class FoundationTests
         Query("INSERT INTO people_Table (ID, rescueID, firstName, lastName) VALUES (2, 1, 'Ann', 'Lee')")
         Query("INSERT INTO donations_Table (personID, donationDate, amount, thankYou) VALUES (2, @p0, 10, 0)", today)
         Query("INSERT INTO eventsPersonnel_Table (personID, eventID, role, amount, thankYou) VALUES (2, 1, 'Donor', 5, 0)")
+        ' not counted: a med due another day, a donation already thanked
+        Query("INSERT INTO meds_Table (animalID, medicineName, thisDosageAndPrescription, notes, dueDate, administered) VALUES (5, 'Drops', '1 ml', '', '2030-01-01', 0)")
+        Query("INSERT INTO donations_Table (personID, donationDate, amount, thankYou) VALUES (2, @p0, 20, 1)", today)
         Dim home = LogInHome()
         Assert.Equal("Vaccinations and Procedures - 1", home.BtnVaccProcReminders.Text)
         Assert.Equal("Pending Thank Yous - 2", home.BtnPendingTYs.Text)

@@ -54,8 +54,11 @@ Public Class HomeAdminTests
 
     <Fact>
     Public Sub HomeButtonsAndMenusReachTheirScreens()
-        Query("INSERT INTO membershipTypes_Table (rescueID, membershipType) VALUES (1, 'Family')")
         Dim home = LogInHome()
+        home.BtnMemberships.PerformClick()
+        Assert.Equal("No membership types exist", home.lblMessage.Text)
+        Assert.Null(OpenForm(Of Frm1Memberships)())
+        Query("INSERT INTO membershipTypes_Table (rescueID, membershipType) VALUES (1, 'Family')")
         Dim skip = {"BtnClose", "BtnHelp", "BtnUserGuide", "BtnAdHocs", "HomeToolStripMenuItem", "UserGuideToolStripMenuItem"}
         Dim targets As New List(Of Object)
         For Each p In GetType(Frm1Home).GetProperties(BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.DeclaredOnly)
@@ -68,20 +71,6 @@ Public Class HomeAdminTests
         Assert.True(targets.Count > 80, targets.Count.ToString)
         Assert.Empty(ClickEach(home, targets))
         Assert.False(home.BtnAdHocs.Visible)
-    End Sub
-
-    <Fact>
-    Public Sub HomeCountsRemindersThankYousAndTodaysMeds()
-        Query("INSERT INTO animals_Table (ID, rescueID, animalName, animal, available) VALUES (5, 1, 'Rex', 'Dog', 1)")
-        Query("INSERT INTO animalHealth_Table (animalID, reminder, status, dueDate, type, kind) VALUES (5, 1, 'Pending', '2030-01-01', 'Vaccination', 'Rabies')")
-        Query("INSERT INTO meds_Table (rescueID, animalID, medicineName, dueDate, administered) VALUES (1, 5, 'Amoxicillin', @p0, 0)", Today.ToString("yyyy-MM-dd"))
-        Query("INSERT INTO meds_Table (rescueID, animalID, medicineName, dueDate, administered) VALUES (1, 5, 'Amoxicillin', '2030-01-01', 0)")
-        Query("INSERT INTO donations_Table (rescueID, personID, amount, thankYou) VALUES (1, 1, 10, 0)")
-        Query("INSERT INTO donations_Table (rescueID, personID, amount, thankYou) VALUES (1, 1, 20, 1)")
-        Dim home = LogInHome()
-        Assert.Equal("Vaccinations and Procedures - 1", home.BtnVaccProcReminders.Text)
-        Assert.Equal("Pending Thank Yous - 1", home.BtnPendingTYs.Text)
-        Assert.Equal("Today's Meds - 1", home.BtnTodaysMedsReminders.Text)
     End Sub
 
     <Fact>
