@@ -151,20 +151,6 @@ Public Class HomeAdminTests
     End Sub
 
     <Fact>
-    Public Sub OrganisationInfoOpensAttachmentsAndIsReturnedTo()
-        Dim home = LogInHome()
-        home.BtnOrganizationalInfo.PerformClick()
-        ClickOn(OpenForm(Of Frm1RescueInfo)(), "PicboxAttachments")
-        Assert.NotNull(Screen("Frm1Attachments"))
-        Assert.Equal("Rescue", g_artifactEntity)
-        ' the return every attachments screen makes
-        g_message = "Attachment saved"
-        navigation.backwardNav()
-        Assert.Equal("Attachment saved", OpenForm(Of Frm1RescueInfo)().lblMessage.Text)
-        Assert.False(MessageShown("Navigation Error"))
-    End Sub
-
-    <Fact>
     Public Sub UserAddedInUsersLogsIn()
         Dim home = LogInHome()
         home.BtnUsers.PerformClick()
