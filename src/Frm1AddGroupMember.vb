@@ -245,7 +245,8 @@ Public Class Frm1AddGroupMember
                 'Grab the last masterCreated
                 Call getLastMasterRecordCreated()
 
-                'Return to calling form
+                'Return to calling form (its only opener; a trip to Frm1Person leaves this form's name)
+                g_requestingForm = "Frm1GroupMembers"
                 backwardNav()
 
                 Me.Close()

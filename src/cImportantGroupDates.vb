@@ -18,6 +18,9 @@ Public Class cImportantGroupDates
 
         '-- dates the member became active and inactive in this group
         Dim ds2 As DataSet = GetGroupMemberDetailRecords("dtGroupMemberDetailRecords", g_groupID, g_peopleIDs.Item(0))
+        ' The dates are Shared: clear the previous member's before reading this member's.
+        memberDateActive = CDate("1900-01-01")
+        memberDateInactive = CDate("1900-01-01")
         ' Each later row overwrites the earlier ones, so the dates kept come from the last active
         ' row and the last inactive row in the order returned.
         For i As Integer = 0 To ds2.Tables("dtGroupMemberDetailRecords").Rows.Count - 1

@@ -153,6 +153,73 @@ Public Class GroupsTests
     End Sub
 
     <Fact>
+    Public Sub NewPcoMadeFromTheAddMemberScreenIsAddedAndTheMembersListShowsHim()
+        Dim members = OpenMembers(CreateGroup(LogInHome(), "Walkers"), "Walkers")
+        Click(members.BtnAddNew)
+        Click(OpenForm(Of Frm1AddGroupMember)().BtnAddNew)
+        Dim person = OpenForm(Of Frm1Person)()
+        person.TxtboxFirstName.Text = "Ned"
+        person.TxtboxLastName.Text = "Newby"
+        Click(person.BtnSave)
+        Dim add = OpenForm(Of Frm1AddGroupMember)()
+        Assert.Equal("Newby, Ned added", add.lblMessage.Text)
+        SelectRow(add.DgvPeople, "lastName", "Newby")
+        Click(add.BtnSave)
+        Assert.Null(OpenForm(Of Frm1AddGroupMember)())
+        members = OpenForm(Of Frm1GroupMembers)()
+        Assert.Equal("Group Member Added", members.lblMessage.Text)
+        Assert.Equal(1, members.DgvPeople.Rows.Count)
+        AssertNoErrorShown()
+    End Sub
+
+    <Fact>
+    Public Sub MemberEditedAfterAnotherLeftKeepsHisJoinDate()
+        Dim home = LogInHome()
+        Dim ann = NewPerson("Archer", "Ann")
+        Dim bob = NewPerson("Baker", "Bob")
+        home.BtnGroups.PerformClick()
+        Click(OpenForm(Of Frm1Groups)().BtnAddNew)
+        Dim group = OpenForm(Of Frm1Group)()
+        group.TxtboxGroupName.Text = "Walkers"
+        group.dtpDateActive.Value = Today.AddDays(-30)
+        Click(group.BtnSave)
+        Dim members = OpenMembers(OpenForm(Of Frm1Groups)(), "Walkers")
+        For Each joiner In {New With {.id = ann, .days = -20}, New With {.id = bob, .days = -5}}
+            Click(members.BtnAddNew)
+            Dim add = OpenForm(Of Frm1AddGroupMember)()
+            SelectRow(add.DgvPeople, "ID", joiner.id)
+            add.dtpActionDate.Value = Today.AddDays(joiner.days)
+            Click(add.BtnSave)
+            members = OpenForm(Of Frm1GroupMembers)()
+            If joiner.id = ann Then
+                ' Ann leaves before Bob joins.
+                SelectRow(members.DgvPeople, "personID", ann)
+                Click(members.BtnDeactiveGroupMember)
+                Dim deactivate = OpenForm(Of Frm1DeactivateGroupMember)()
+                deactivate.dtpDateInactive.Value = Today.AddDays(-10)
+                deactivate.TxtboxNotes.Text = "Moved away"
+                Click(deactivate.BtnSave)
+                members = OpenForm(Of Frm1GroupMembers)()
+            End If
+        Next
+
+        ' Ann's entry is looked at from the former members, then Bob's is edited.
+        Click(members.BtnStatusChange)
+        SelectRow(members.DgvPeople, "personID", ann)
+        Click(members.BtnEdit)
+        OpenForm(Of Frm1GroupMember)().Close()
+        Click(members.BtnStatusChange)
+        SelectRow(members.DgvPeople, "personID", bob)
+        Click(members.BtnEdit)
+        Dim entry = OpenForm(Of Frm1GroupMember)()
+        Assert.Equal(Today.AddDays(-5), entry.dtpActionDate.Value.Date)
+        entry.TxtboxPositionInGroup.Text = "Walker"
+        Click(entry.BtnSave)
+        Assert.Equal(Today.AddDays(-5).ToString("yyyy-MM-dd"), Scalar("SELECT actionDate FROM groupMembers_Table WHERE personID = @p0 AND rectype = 'Detail'", bob))
+        AssertNoErrorShown()
+    End Sub
+
+    <Fact>
     Public Sub ActiveMemberIsFoundInTheGroupMembersSearch()
         Dim home = LogInHome()
         Dim ann = NewPerson("Archer", "Ann")
