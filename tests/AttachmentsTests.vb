@@ -95,15 +95,20 @@ Public Class AttachmentsTests
 
     <Fact>
     Public Sub DocumentAttachedToAnAnimalIsWrittenOutWhenOpened()
-        LogInHome()
-        Query("INSERT INTO animals_Table (rescueID, animalName, animal, animalID, gender, breed, color) VALUES (1, 'Rex', 'Dog', 'A-1', 'Male', 'Beagle', 'Brown')")
+        ' An animal added from Frm1Animals, then its SOAPs from the animals' action list.
+        LogInHome().BtnAnimals.PerformClick()
+        OpenForm(Of Frm1Animals)().BtnAddNew.PerformClick()
+        Dim add = OpenForm(Of Frm1Animal)()
+        add.CmbboxAnimal.SelectedItem = "Dog"
+        add.CmbboxGender.SelectedItem = "Male"
+        add.TxtboxAnimalName.Text = "Rex"
+        add.TxtboxBreed.Text = "Beagle"
+        add.BtnSave.PerformClick()
         Dim animalID = CLng(Scalar("SELECT MAX(ID) FROM animals_Table"))
-        ' An animal's SOAPs, opened as Frm1Animals opens them.
-        g_animalIDs.Clear()
-        g_animalIDs.Add(CStr(animalID))
-        animalsDB.setAnimalGlobals()
-        g_requestingForm = "Frm1Animals"
-        forwardNav("Frm1SOAPs")
+        Dim animals = OpenForm(Of Frm1Animals)()
+        animals.DgvAnimals.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("animalName").Value) = "Rex").Selected = True
+        animals.CmbboxNav.SelectedItem = "SOAPs*"
+        Pump()
         ' A PCO looked up meanwhile (as Frm1NewMilestone does) leaves the person's globals set.
         Assert.True(peopleDB.InsertPerson(New cPeople With {.lastName = "Owner", .firstName = "Olga"}))
         g_peopleIDs.Clear()
@@ -128,6 +133,30 @@ Public Class AttachmentsTests
         attachments.dgvAttachments.Rows(0).Selected = True
         attachments.BtnOpen.PerformClick()
         Assert.Equal(content, File.ReadAllBytes(written))
+    End Sub
+
+    <Fact>
+    Public Sub PhotoAttachedToAnAnimalShowsInHisScreens()
+        LogInHome().BtnAnimals.PerformClick()
+        OpenForm(Of Frm1Animals)().BtnAddNew.PerformClick()
+        Dim add = OpenForm(Of Frm1Animal)()
+        add.CmbboxAnimal.SelectedItem = "Cat"
+        add.CmbboxGender.SelectedItem = "Female"
+        add.TxtboxAnimalName.Text = "Tabby"
+        add.TxtboxBreed.Text = "Mixed Breed"
+        add.BtnSave.PerformClick()
+        Dim animals = OpenForm(Of Frm1Animals)()
+        Dim row = animals.DgvAnimals.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("animalName").Value) = "Tabby")
+        row.Selected = True
+        animals.CmbboxNav.SelectedItem = "Attachments*"
+        Pump()
+        AddAttachment(OpenForm(Of Frm1Attachments)(), "Photo", "Tabby", "At intake", NewPhotoFile("tabby.png", 300, 260)).Close()
+
+        animals.DgvAnimals.ClearSelection()
+        row.Selected = True
+        animals.CmbboxNav.SelectedItem = "Health History*"
+        Pump()
+        Assert.Equal(New Size(150, 130), OpenForm(Of Frm1HealthHistory)().picboxPhoto.Image.Size)
     End Sub
 
     <Fact>
