@@ -49,7 +49,8 @@ Public Class Frm1PetfinderValidation
             If dsPhotos IsNot Nothing Then
                 DgvPhotos.DataSource = dsPhotos.Tables("dtArtifacts")
                 DgvPhotos.Columns("ID").Visible = False
-                DgvPhotos.Columns("imageThumbnail").Visible = False
+                ' Mono adds no column for the image bytes while the animal has no photo.
+                If DgvPhotos.Columns.Contains("imageThumbnail") Then DgvPhotos.Columns("imageThumbnail").Visible = False
                 DgvPhotos.ClearSelection()
             End If
             AcceptButton = BtnSave

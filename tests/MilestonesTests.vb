@@ -265,6 +265,46 @@ Public Class MilestonesTests
     End Sub
 
     <Fact>
+    Public Sub AdoptionFromTheAnimalsListWithAPersonAddedOnTheWay()
+        LogInHome().BtnAnimals.PerformClick()
+        Dim animals = OpenForm(Of Frm1Animals)()
+        animals.BtnAddNew.PerformClick()
+        Dim add = OpenForm(Of Frm1Animal)()
+        add.CmbboxAnimal.SelectedItem = "Dog"
+        add.CmbboxGender.SelectedItem = "Male"
+        add.TxtboxAnimalName.Text = "Rex"
+        add.BtnSave.PerformClick()
+        animals = OpenForm(Of Frm1Animals)()
+        SelectRow(animals.DgvAnimals, "animalName", "Rex")
+        animals.CmbboxNav.SelectedItem = "Milestones*"
+        ClickControl(OpenForm(Of Frm1Milestones)().BtnAddNew)
+        Dim newMilestone = OpenForm(Of Frm1NewMilestone)()
+        newMilestone.rbAdoption.Checked = True
+        ClickControl(newMilestone.BtnAddNew)
+        Dim person = OpenForm(Of Frm1Person)()
+        person.TxtboxLastName.Text = "Smith"
+        person.BtnSave.PerformClick()
+        Pump()
+
+        newMilestone = OpenForm(Of Frm1NewMilestone)()
+        Assert.True(newMilestone.rbAdoption.Checked)
+        Assert.Equal("Smith added", newMilestone.lblMessage.Text)
+        SelectRow(newMilestone.DgvPeople, "lastName", "Smith")
+        newMilestone.BtnSave.PerformClick()
+        Pump()
+        Dim rex = CLng(Scalar("SELECT ID FROM animals_Table WHERE animalName = 'Rex'"))
+        Assert.Equal("Adoption", LastMilestone(rex)("milestoneType"))
+        Assert.Equal(Scalar("SELECT ID FROM people_Table WHERE lastName = 'Smith'"), AnimalRow(rex)("personID"))
+        Dim history = OpenForm(Of Frm1Milestones)()
+        Assert.Equal("Adoption of Rex recorded", history.lblMessage.Text)
+        Assert.Equal(3, history.dgvMilestones.Rows.Count)
+        history.BtnClose.PerformClick()
+        Pump()
+        Assert.Equal(0, OpenForm(Of Frm1Animals)().DgvAnimals.Rows.Count)
+        Assert.Empty(MessagesShown)
+    End Sub
+
+    <Fact>
     Public Sub QueryFindsAdoptionsAndComesBackAfterAnEdit()
         LogInHome()
         Dim rex = AddAnimal("Rex")

@@ -59,8 +59,12 @@ Public Class PetSitesTests
         Next
     End Sub
 
+    ''' <summary>Home's Animals button, then the list's "Wide Exposure" item, then the site's button.</summary>
     Private Function OpenSite(button As String) As Form
-        forwardNav("Frm1PetSites")
+        OpenForm(Of Frm1Home)().BtnAnimals.PerformClick()
+        Dim animals = OpenForm(Of Frm1Animals)()
+        animals.CmbboxNav.SelectedIndex = -1
+        animals.CmbboxNav.SelectedItem = "Wide Exposure"
         Dim sites = OpenForm(Of frm1PetSites)()
         If button = "Petfinder" Then sites.btnPetfinder.PerformClick() Else sites.btnRescueGroups.PerformClick()
         Pump()
@@ -110,6 +114,21 @@ Public Class PetSitesTests
         Assert.Contains(",""" & tom & "-1.jpg"",", lines.Single(Function(l) l.StartsWith("""" & tom & """")))
         Assert.Equal("image of rex side.png", File.ReadAllText("C:\import\photos\" & rex & "-2.png"))
         Assert.Equal("image of tom.jpg", File.ReadAllText("C:\import\photos\" & tom & "-1.jpg"))
+    End Sub
+
+    <Fact>
+    Public Sub ValidationScreensLoadForAnAnimalWithNoPhoto()
+        Dim petfinder = CType(OpenSite("Petfinder"), frm1Petfinder)
+        petfinder.rbFails.Checked = True
+        SelectAnimals(petfinder.dgvPetfinder, 1, odd)
+        ClickControl(petfinder.BtnEdit)
+        Assert.Equal("Odd, friendly", OpenForm(Of Frm1PetfinderValidation)().TxtboxDescription.Text)
+        Dim rescueGroups = CType(OpenSite("RescueGroups"), Frm1RescueGroups)
+        rescueGroups.rbFails.Checked = True
+        SelectAnimals(rescueGroups.dgvRescueGroups, 1, odd)
+        ClickControl(rescueGroups.BtnEdit)
+        Assert.Equal("Odd, friendly", OpenForm(Of Frm1RescueGroupsValidation)().TxtboxDescription.Text)
+        Assert.Empty(MessagesShown)
     End Sub
 
     <Fact>
