@@ -402,14 +402,12 @@ Public Class MilestonesTests
         Dim max = AddAnimal("Max")
         Dim smith = AddPerson("Smith")
         Adopt(smith, rex)
-        ' As Frm1History opens it for one PCO's Adoption row; g_animalID still names another animal.
+        ' The person's history opens the Adoption row while g_animalID still names another animal.
+        PeopleAction(smith, "History*")
+        Dim history = OpenForm(Of Frm1History)()
+        SelectRow(history.dgvTransactions, "Type", "Adoption")
         g_animalID = max
-        g_recordID = CLng(LastMilestone(rex)("ID"))
-        g_milestoneType = "Adoption"
-        g_peopleIDs.Clear()
-        g_peopleIDs.Add(CStr(smith))
-        g_requestingForm = "Frm1History"
-        forwardNav("Frm1PeopleMilestoneDetail")
+        ClickControl(history.BtnEdit)
         Dim detail = OpenForm(Of Frm1PeopleMilestoneDetail)()
         detail.BtnDelete.PerformClick()
         Pump()
