@@ -265,6 +265,46 @@ Public Class MilestonesTests
     End Sub
 
     <Fact>
+    Public Sub AdoptionFromTheAnimalsListWithAPersonAddedOnTheWay()
+        LogInHome().BtnAnimals.PerformClick()
+        Dim animals = OpenForm(Of Frm1Animals)()
+        animals.BtnAddNew.PerformClick()
+        Dim add = OpenForm(Of Frm1Animal)()
+        add.CmbboxAnimal.SelectedItem = "Dog"
+        add.CmbboxGender.SelectedItem = "Male"
+        add.TxtboxAnimalName.Text = "Rex"
+        add.BtnSave.PerformClick()
+        animals = OpenForm(Of Frm1Animals)()
+        SelectRow(animals.DgvAnimals, "animalName", "Rex")
+        animals.CmbboxNav.SelectedItem = "Milestones*"
+        ClickControl(OpenForm(Of Frm1Milestones)().BtnAddNew)
+        Dim newMilestone = OpenForm(Of Frm1NewMilestone)()
+        newMilestone.rbAdoption.Checked = True
+        ClickControl(newMilestone.BtnAddNew)
+        Dim person = OpenForm(Of Frm1Person)()
+        person.TxtboxLastName.Text = "Smith"
+        person.BtnSave.PerformClick()
+        Pump()
+
+        newMilestone = OpenForm(Of Frm1NewMilestone)()
+        Assert.True(newMilestone.rbAdoption.Checked)
+        Assert.Equal("Smith added", newMilestone.lblMessage.Text)
+        SelectRow(newMilestone.DgvPeople, "lastName", "Smith")
+        newMilestone.BtnSave.PerformClick()
+        Pump()
+        Dim rex = CLng(Scalar("SELECT ID FROM animals_Table WHERE animalName = 'Rex'"))
+        Assert.Equal("Adoption", LastMilestone(rex)("milestoneType"))
+        Assert.Equal(Scalar("SELECT ID FROM people_Table WHERE lastName = 'Smith'"), AnimalRow(rex)("personID"))
+        Dim history = OpenForm(Of Frm1Milestones)()
+        Assert.Equal("Adoption of Rex recorded", history.lblMessage.Text)
+        Assert.Equal(3, history.dgvMilestones.Rows.Count)
+        history.BtnClose.PerformClick()
+        Pump()
+        Assert.Equal(0, OpenForm(Of Frm1Animals)().DgvAnimals.Rows.Count)
+        Assert.Empty(MessagesShown)
+    End Sub
+
+    <Fact>
     Public Sub QueryFindsAdoptionsAndComesBackAfterAnEdit()
         LogInHome()
         Dim rex = AddAnimal("Rex")
@@ -362,14 +402,12 @@ Public Class MilestonesTests
         Dim max = AddAnimal("Max")
         Dim smith = AddPerson("Smith")
         Adopt(smith, rex)
-        ' As Frm1History opens it for one PCO's Adoption row; g_animalID still names another animal.
+        ' The person's history opens the Adoption row while g_animalID still names another animal.
+        PeopleAction(smith, "History*")
+        Dim history = OpenForm(Of Frm1History)()
+        SelectRow(history.dgvTransactions, "Type", "Adoption")
         g_animalID = max
-        g_recordID = CLng(LastMilestone(rex)("ID"))
-        g_milestoneType = "Adoption"
-        g_peopleIDs.Clear()
-        g_peopleIDs.Add(CStr(smith))
-        g_requestingForm = "Frm1History"
-        forwardNav("Frm1PeopleMilestoneDetail")
+        ClickControl(history.BtnEdit)
         Dim detail = OpenForm(Of Frm1PeopleMilestoneDetail)()
         detail.BtnDelete.PerformClick()
         Pump()
