@@ -14,7 +14,7 @@ Public Class HealthTests
         Dim rex = AddAnimal("Rex")
         AddHealthRecord(rex, "Vaccination", "Rabies", "Complete")
         Dim noteID = AddHealthRecord(rex, "Note", "", "Complete", notes:="Limps a little")
-        Dim history = OpenForAnimal(Of Frm1HealthHistory)("Frm1HealthHistory", rex)
+        Dim history = OpenForAnimal(Of Frm1HealthHistory)("Health History*", rex)
         Assert.Equal(2, history.dgvIndividualHealthEntries.Rows.Count)
         Assert.False(history.dgvIndividualHealthEntries.Columns("ID").Visible)
         Assert.False(MessageShown("Error occurred"))
@@ -36,7 +36,7 @@ Public Class HealthTests
         Dim rex = AddAnimal("Rex")
         Dim vaccinationID = AddHealthRecord(rex, "Vaccination", "Rabies", "Complete")
         AddHealthRecord(rex, "Vaccination", "Rabies", "Pending", reminder:=1, dueDate:=Today.AddYears(1), recordIDForReminder:=vaccinationID)
-        Dim history = OpenForAnimal(Of Frm1HealthHistory)("Frm1HealthHistory", rex)
+        Dim history = OpenForAnimal(Of Frm1HealthHistory)("Health History*", rex)
 
         SelectRow(history.dgvIndividualHealthEntries, "ID", vaccinationID)
         Press(history.BtnDelete)
@@ -49,7 +49,7 @@ Public Class HealthTests
     Public Sub SoapAddedFromSoapsIsSavedForTheAnimal()
         LogInHome()
         Dim rex = AddAnimal("Rex")
-        Dim soaps = OpenForAnimal(Of Frm1SOAPs)("Frm1SOAPs", rex)
+        Dim soaps = OpenForAnimal(Of Frm1SOAPs)("SOAPs*", rex)
         Press(soaps.BtnAddNewSOAP)
         Dim soap = OpenForm(Of Frm1SOAP)()
         FillSoap(soap)
@@ -75,7 +75,7 @@ Public Class HealthTests
         Query("UPDATE animalHealth_Table SET subjective='s', objective='o', assessment='a', soapPlan='rest', weight=30 WHERE ID=@p0", soapID)
         ' The last screen opened from Home decides nothing: Edit opens the SOAP.
         g_navChoice = "Frm1Attachments"
-        Dim soaps = OpenForAnimal(Of Frm1SOAPs)("Frm1SOAPs", rex)
+        Dim soaps = OpenForAnimal(Of Frm1SOAPs)("SOAPs*", rex)
         SelectRow(soaps.dgvSOAPs, "ID", soapID)
         Press(soaps.BtnEdit)
 
@@ -96,7 +96,7 @@ Public Class HealthTests
         LogInHome()
         Dim rex = AddAnimal("Rex")
         Dim soapID = AddHealthRecord(rex, "SOAP", "", "Complete")
-        Dim soaps = OpenForAnimal(Of Frm1SOAPs)("Frm1SOAPs", rex)
+        Dim soaps = OpenForAnimal(Of Frm1SOAPs)("SOAPs*", rex)
         SelectRow(soaps.dgvSOAPs, "ID", soapID)
         MessageBoxAnswer = DialogResult.Yes
         Press(soaps.BtnDelete)
@@ -109,7 +109,7 @@ Public Class HealthTests
     Public Sub PrescribingFromASoapSavesBothAndNamesThePrescriptionInThePlan()
         LogInHome()
         Dim rex = AddAnimal("Rex")
-        Dim soaps = OpenForAnimal(Of Frm1SOAPs)("Frm1SOAPs", rex)
+        Dim soaps = OpenForAnimal(Of Frm1SOAPs)("SOAPs*", rex)
         Press(soaps.BtnAddNewSOAP)
         Dim soap = OpenForm(Of Frm1SOAP)()
         FillSoap(soap)
@@ -140,7 +140,7 @@ Public Class HealthTests
         LogInHome()
         Dim rex = AddAnimal("Rex")
         Query("INSERT INTO medicines_Table (rescueID, medicineName, monthlyMed) VALUES (1, 'Heartgard', 1)")
-        Dim list = OpenForAnimal(Of Frm1Prescriptions)("Frm1Prescriptions", rex)
+        Dim list = OpenForAnimal(Of Frm1Prescriptions)("Prescriptions*", rex)
         Press(list.BtnAddNewEvent)
         Dim prescription = OpenForm(Of Frm1Prescription)()
         prescription.lstboxMedicines.SelectedItem = "Heartgard"
@@ -173,7 +173,7 @@ Public Class HealthTests
         LogInHome()
         Dim rex = AddAnimal("Rex")
         Query("INSERT INTO medicines_Table (rescueID, medicineName, monthlyMed) VALUES (1, 'Carprofen', 0)")
-        Dim meds = OpenForAnimal(Of Frm1Meds)("Frm1Meds", rex)
+        Dim meds = OpenForAnimal(Of Frm1Meds)("Meds*", rex)
         Press(meds.BtnAddNew)
         Dim given = OpenForm(Of Frm1MedGiven)()
         given.lstboxMedicines.SelectedItem = "Carprofen"
@@ -196,7 +196,7 @@ Public Class HealthTests
         LogInHome()
         Dim rex = AddAnimal("Rex")
         Query("INSERT INTO meds_Table (rescueID, animalID, animalName, medicineName, thisDosageAndPrescription, notes, administered, dateAdministered, administeredBy) VALUES (1, @p0, 'Rex', 'Carprofen', '25 mg', '', 1, '2024-05-01', 'Sam')", rex)
-        Dim meds = OpenForAnimal(Of Frm1Meds)("Frm1Meds", rex)
+        Dim meds = OpenForAnimal(Of Frm1Meds)("Meds*", rex)
         meds.dgvMeds.Rows(0).Selected = True
         Press(meds.BtnEdit)
         Dim given = OpenForm(Of Frm1MedGiven)()
@@ -215,7 +215,7 @@ Public Class HealthTests
         LogInHome()
         Dim rex = AddAnimal("Rex")
         Query("INSERT INTO meds_Table (rescueID, animalID, animalName, medicineName, thisDosageAndPrescription, notes, administered, dateAdministered, administeredBy) VALUES (1, @p0, 'Rex', 'Carprofen', '25 mg', '', 1, '2024-05-01', 'Sam')", rex)
-        Dim meds = OpenForAnimal(Of Frm1Meds)("Frm1Meds", rex)
+        Dim meds = OpenForAnimal(Of Frm1Meds)("Meds*", rex)
         meds.dgvMeds.Rows(0).Selected = True
         MessageBoxAnswer = DialogResult.Yes
         Press(meds.BtnDelete)
@@ -230,7 +230,7 @@ Public Class HealthTests
         Dim rex = AddAnimal("Rex")
         AddMedReminder(rex, Today)
         AddMedReminder(rex, Today.AddDays(1))
-        Dim meds = OpenForAnimal(Of Frm1Meds)("Frm1Meds", rex)
+        Dim meds = OpenForAnimal(Of Frm1Meds)("Meds*", rex)
         meds.rbReminders.Checked = True
         Assert.Equal(2, meds.dgvMeds.Rows.Count)
         meds.dgvMeds.Rows(0).Cells("Given").Value = True
@@ -295,14 +295,14 @@ Public Class HealthTests
     Public Sub HealthSavesCheckTheirFields()
         LogInHome()
         Dim rex = AddAnimal("Rex")
-        Dim soaps = OpenForAnimal(Of Frm1SOAPs)("Frm1SOAPs", rex)
+        Dim soaps = OpenForAnimal(Of Frm1SOAPs)("SOAPs*", rex)
         Press(soaps.BtnAddNewSOAP)
         Dim soap = OpenForm(Of Frm1SOAP)()
         Press(soap.BtnSave)
         Assert.Equal("Subjective is required", soap.lblMessage.Text)
         soap.Close()
 
-        Dim meds = OpenForAnimal(Of Frm1Meds)("Frm1Meds", rex)
+        Dim meds = OpenForAnimal(Of Frm1Meds)("Meds*", rex)
         meds.rbReminders.Checked = True
         Press(meds.BtnSave)
         Assert.Equal("You must check at least one 'Given' check box", meds.lblMessage.Text)
@@ -317,7 +317,7 @@ Public Class HealthTests
         Press(given.BtnSave)
         Assert.Equal("Administered By is required", given.lblMessage.Text)
 
-        Dim list = OpenForAnimal(Of Frm1Prescriptions)("Frm1Prescriptions", rex)
+        Dim list = OpenForAnimal(Of Frm1Prescriptions)("Prescriptions*", rex)
         Press(list.BtnAddNewEvent)
         Dim prescription = OpenForm(Of Frm1Prescription)()
         Press(prescription.BtnSave)
@@ -339,7 +339,7 @@ Public Class HealthTests
         LogInHome()
         Dim rex = AddAnimal("Rex")
         Dim prescriptionID = AddHealthRecord(rex, "Prescription", "Amoxicillin - 50 mg", "Complete")
-        Dim list = OpenForAnimal(Of Frm1Prescriptions)("Frm1Prescriptions", rex)
+        Dim list = OpenForAnimal(Of Frm1Prescriptions)("Prescriptions*", rex)
         list.dgvPrescriptions.Rows(0).Selected = True
         Press(list.BtnEdit)
         Dim view = OpenForm(Of Frm1ViewPrescription)()
@@ -387,21 +387,19 @@ Friend Module HealthTestData
     End Function
 
     ''' <summary>
-    ''' Sets the globals as Frm1Animals does for one selected animal, then opens the screen.
+    ''' Opens a screen for one animal as a user does: Home's Animals button, the animal's row in
+    ''' Frm1Animals, then the item of its action list (e.g. "SOAPs*").
     ''' </summary>
-    Function OpenForAnimal(Of T As Form)(screen As String, animalID As Long) As T
-        g_animalIDs.Clear()
-        g_animalIDs.Add(CStr(animalID))
-        g_animalNames.Clear()
-        g_animalNames.Add(CStr(Scalar("SELECT animalName FROM animals_Table WHERE ID = @p0", animalID)))
-        animalsDB.setAnimalGlobals()
-        g_requestingForm = "Frm1Animals"
-        g_message = String.Empty
-        g_mode = "addNew"
-        g_recordID = 0
-        g_radioButtonSelected = String.Empty
-        g_fromReminder = False
-        navigation.forwardNav(screen)
+    Function OpenForAnimal(Of T As Form)(item As String, animalID As Long) As T
+        Dim animals = OpenForm(Of Frm1Animals)()
+        If animals Is Nothing Then
+            OpenForm(Of Frm1Home)().BtnAnimals.PerformClick()
+            animals = OpenForm(Of Frm1Animals)()
+        End If
+        SelectRow(animals.DgvAnimals, "ID", animalID)
+        ' The same item picked twice in a row raises no SelectedIndexChanged.
+        animals.CmbboxNav.SelectedIndex = -1
+        animals.CmbboxNav.SelectedItem = item
         Return OpenForm(Of T)()
     End Function
 

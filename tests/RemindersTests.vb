@@ -190,7 +190,7 @@ Public Class RemindersTests
         Dim home = LogInHome()
         Dim rex = AddAnimal("Rex")
         Query("INSERT INTO vaccines_Table (rescueID, active, kind, animal, vaccineManufacturer, vaccineSerialNumber, expirationDate) VALUES (1, 1, 'Rabies', 'Dogs', 'Acme', 'S-1', '2030-01-01')")
-        Dim vaccinations = OpenForAnimal(Of Frm1Vaccinations)("Frm1Vaccinations", rex)
+        Dim vaccinations = OpenForAnimal(Of Frm1Vaccinations)("Vaccinations*", rex)
         Press(vaccinations.BtnAddNew)
         Dim vaccination = OpenForm(Of Frm1Vaccination)()
         vaccination.cmbboxKind.SelectedIndex = 0
@@ -213,7 +213,7 @@ Public Class RemindersTests
         LogInHome()
         Dim rex = AddAnimal("Rex")
         Dim vaccinationID = AddHealthRecord(rex, "Vaccination", "Rabies", "Complete")
-        Dim vaccinations = OpenForAnimal(Of Frm1Vaccinations)("Frm1Vaccinations", rex)
+        Dim vaccinations = OpenForAnimal(Of Frm1Vaccinations)("Vaccinations*", rex)
         Assert.False(MessageShown("Error occurred"))
         vaccinations.dgvVaccinations.Rows(0).Selected = True
         Press(vaccinations.BtnEdit)
@@ -230,7 +230,7 @@ Public Class RemindersTests
         Dim home = LogInHome()
         Dim rex = AddAnimal("Rex")
         Dim vaccinationID = AddHealthRecord(rex, "Vaccination", "Rabies", "Complete")
-        Dim vaccinations = OpenForAnimal(Of Frm1Vaccinations)("Frm1Vaccinations", rex)
+        Dim vaccinations = OpenForAnimal(Of Frm1Vaccinations)("Vaccinations*", rex)
         vaccinations.CmbboxNav.SelectedItem = "Set Reminder(s)"
         Dim reminders = OpenForm(Of Frm1SetVaccReminders)()
         reminders.dgvVaccinations.Rows(0).Selected = True
@@ -268,7 +268,7 @@ Public Class RemindersTests
         LogInHome()
         Dim rex = AddAnimal("Rex")
         Dim reminderID = AddHealthRecord(rex, "Vaccination", "Rabies", "Pending", reminder:=1, dueDate:=Today.AddDays(3), notes:="Booster")
-        Dim vaccinations = OpenForAnimal(Of Frm1Vaccinations)("Frm1Vaccinations", rex)
+        Dim vaccinations = OpenForAnimal(Of Frm1Vaccinations)("Vaccinations*", rex)
         vaccinations.rbReminders.Checked = True
         vaccinations.dgvVaccinations.Rows(0).Selected = True
         Press(vaccinations.BtnEdit)
@@ -287,7 +287,7 @@ Public Class RemindersTests
         LogInHome()
         Dim rex = AddAnimal("Rex")
         Dim reminderID = AddHealthRecord(rex, "Vaccination", "Rabies", "Pending", reminder:=1, dueDate:=Today)
-        Dim vaccinations = OpenForAnimal(Of Frm1Vaccinations)("Frm1Vaccinations", rex)
+        Dim vaccinations = OpenForAnimal(Of Frm1Vaccinations)("Vaccinations*", rex)
         vaccinations.rbReminders.Checked = True
         vaccinations.dgvVaccinations.Rows(0).Selected = True
         vaccinations.CmbboxNav.SelectedItem = "Complete Reminder"
@@ -341,7 +341,7 @@ Public Class RemindersTests
         Assert.Equal("You cannot mix reminder types", list.lblMessage.Text)
         list.Close()
 
-        Dim vaccinations = OpenForAnimal(Of Frm1Vaccinations)("Frm1Vaccinations", rex)
+        Dim vaccinations = OpenForAnimal(Of Frm1Vaccinations)("Vaccinations*", rex)
         Press(vaccinations.BtnAddNew)
         Dim vaccination = OpenForm(Of Frm1Vaccination)()
         Press(vaccination.BtnSave)
