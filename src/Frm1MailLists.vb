@@ -630,7 +630,7 @@ Public Class Frm1MailLists
             If dsPeople IsNot Nothing AndAlso dsPeople.Tables("dtPeople").Rows.Count > 0 Then
 
                 ' Create a table to export from
-                Dim dt As DataTable = dsPeople.Tables(0)
+                Dim dt As DataTable = If(cMailListQuery.additionalFilters, dtResults, dsPeople.Tables(0))
 
                 Dim ColumnHeaderText() As String = {"ID",
                                                     "DateEntered",
@@ -706,6 +706,8 @@ Public Class Frm1MailLists
 
         If checkRowSelect() = True Then
             globals.g_peopleMode = "edit"
+
+            globals.g_requestingForm = Me.Name
 
             globals.g_navChoice = "Frm1Person"
             navigation.forwardNav(globals.g_navChoice)

@@ -90,7 +90,7 @@ Public Class Frm1MedRemindersReport
 
         Next
         ' If the loop runs to the end, z equals the row count and no further page is asked for.
-        If z < dsMedReminders.Tables("dtMedReminders").Rows.Count - 1 Then
+        If z < dsMedReminders.Tables("dtMedReminders").Rows.Count Then
             e.HasMorePages = True
         Else
             ' Page numbering goes back to zero so the next run starts at page 1 and resets z.

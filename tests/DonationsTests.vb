@@ -70,13 +70,29 @@ Public Class DonationsTests
     End Sub
 
     <Fact>
+    Public Sub DonationIsDeletedFromHistory()
+        Dim id = PeopleTests.AddPerson("Baker", "Ann")
+        Donate(id, "40")
+        Dim people = OpenForm(Of Frm1People)()
+        people.CmbboxNav.SelectedIndex = -1
+        PeopleTests.SelectRow(people.DgvPeople, "ID", id)
+        people.CmbboxNav.SelectedItem = "History*"
+        Pump()
+        Dim history = OpenForm(Of Frm1History)()
+        history.dgvTransactions.Rows(0).Selected = True
+        PeopleTests.ClickOn(history.BtnDelete)
+        Assert.True(MessageShown("Confirm Deletion of donation"))
+        Assert.Equal(0L, CLng(Scalar("SELECT COUNT(*) FROM donations_Table")))
+        Assert.Equal("Donation Deleted", OpenForm(Of Frm1People)().lblMessage.Text)
+    End Sub
+
+    <Fact>
     Public Sub DonationSearchFindsTheDonationAndOpensItsDonorsHistory()
         Dim id = PeopleTests.AddPerson("Baker", "Ann")
         PeopleTests.AddPerson("Cole", "Bob")
         Donate(id, "10", electronic:=True)
         CloseAllForms()
-        g_requestingForm = "Frm1Home"
-        forwardNav("Frm1DonationSearch")
+        LogInHome().DonationsToolStripMenuItem.PerformClick()
         Dim search = OpenForm(Of Frm1DonationSearch)()
         ' The electronic box reloads the donations through its own query.
         search.chkboxElectronic.Checked = True
@@ -164,8 +180,7 @@ Public Class DonationsTests
         Donate(bob, "30")
         Donate(ann, "5")
         CloseAllForms()
-        LogInHome()
-        forwardNav("Frm1DonationQuery")
+        LogInHome().DonationsToolStripMenuItem1.PerformClick()
         Dim query = OpenForm(Of Frm1DonationQuery)()
         query.BtnGo.PerformClick()
         Assert.Equal(3, query.DgvDonations.Rows.Count)

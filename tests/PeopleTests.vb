@@ -140,9 +140,7 @@ Public Class PeopleTests
         Dim id = AddPerson("Baker", "Ann")
         AddPerson("Cole", "Bob")
         CloseAllForms()
-        LogInHome()
-        g_requestingForm = "Frm1Home"
-        forwardNav("Frm1PeopleSearch")
+        LogInHome().PCOsToolStripMenuItem.PerformClick()
         Dim search = OpenForm(Of Frm1PeopleSearch)()
         search.TxtboxLastName.Text = "Bak"
         Assert.Equal(1, search.DgvPeople.Rows.Count)
@@ -223,9 +221,7 @@ Public Class PeopleTests
         Dim id = AddPerson("Baker", "Ann")
         Query("INSERT INTO volunteers_Table (rescueID, personID, active, dateActive, dateInactive, notes) VALUES (1, @p0, 1, '2024-01-01', '1900-01-01', '')", id)
         CloseAllForms()
-        LogInHome()
-        g_requestingForm = "Frm1Home"
-        forwardNav("Frm1VolunteerReport")
+        LogInHome().VolunteersToolStripMenuItem.PerformClick()
         Dim report = OpenForm(Of Frm1VolunteerReport)()
         Assert.NotNull(report)
         Assert.Equal(1, RenderPages(report.dlgPrintPreview.Document))
@@ -271,6 +267,37 @@ Public Class PeopleTests
         Assert.Contains("ann@example.org", lines(1))
         Assert.Equal("Baker", lines(1).Split(CChar(vbTab))(2))
         Assert.Equal("Excel import completed to d:\mail-Excel.xls folder.", OpenForm(Of Frm1MailLists)().lblMessage.Text)
+    End Sub
+
+    <Fact>
+    Public Sub MailListEditReturnsToTheListAndTheExportKeepsItsFilters()
+        AddPerson("Baker", "Ann", "ann@example.org")
+        AddPerson("Cole", "Bob", "bob@example.org")
+        Query("UPDATE people_Table SET dateEntered = '2000-01-01' WHERE lastName = 'Cole'")
+        CloseAllForms()
+        LogInHome().BtnMailLists.PerformClick()
+        Dim mailQuery = OpenForm(Of Frm1MailListQuery)()
+        mailQuery.rbAllGoodEmail.Checked = True
+        mailQuery.chkboxAddedToDatabase.Checked = True
+        mailQuery.numupdwnAddedToDatabase.Value = 1
+        ClickOn(mailQuery.lblGo)
+        Dim mailLists = OpenForm(Of Frm1MailLists)()
+        Assert.Equal(1, mailLists.DgvPeople.Rows.Count)
+        mailLists.DgvPeople.Rows(0).Selected = True
+        ClickOn(mailLists.BtnEdit)
+        Dim person = OpenForm(Of Frm1Person)()
+        person.TxtboxPhone.Text = "555-0101"
+        person.BtnSave.PerformClick()
+        Pump()
+        mailLists = OpenForm(Of Frm1MailLists)()
+        Assert.Equal("Baker, Ann modified", mailLists.lblMessage.Text)
+        Assert.Equal("555-0101", mailLists.DgvPeople.Rows(0).Cells("phone").Value)
+
+        mailLists.BtnExportToExcel.PerformClick()
+        Pump()
+        Dim lines = File.ReadAllLines("d:\mail-Excel.xls")
+        Assert.Equal(2, lines.Length)
+        Assert.Equal("Baker", lines(1).Split(CChar(vbTab))(2))
     End Sub
 
     <Fact>

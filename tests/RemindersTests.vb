@@ -82,6 +82,18 @@ Public Class RemindersTests
     End Sub
 
     <Fact>
+    Public Sub MedRemindersReportPrintsALastReminderThatDoesNotFitOnANewPage()
+        Dim rex = AddAnimal("Rex")
+        For i = 1 To 39
+            AddMedReminder(rex, Today, "")
+        Next
+        LogInHome().MedRemindersToolStripMenuItem.PerformClick()
+        Dim report = OpenForm(Of Frm1MedRemindersReport)()
+        ' Thirty-eight reminders without notes fill the first page.
+        Assert.Equal(2, RenderPages(report.dlgPrintPreview.Document))
+    End Sub
+
+    <Fact>
     Public Sub ReminderListFromHomeShowsWhatHomeCountsAndClearsOne()
         Dim rex = AddAnimal("Rex")
         AddHealthRecord(rex, "Vaccination", "Rabies", "Pending", reminder:=1, dueDate:=Today)
