@@ -82,6 +82,18 @@ Public Class RemindersTests
     End Sub
 
     <Fact>
+    Public Sub MedRemindersReportPrintsALastReminderThatDoesNotFitOnANewPage()
+        Dim rex = AddAnimal("Rex")
+        For i = 1 To 39
+            AddMedReminder(rex, Today, "")
+        Next
+        LogInHome().MedRemindersToolStripMenuItem.PerformClick()
+        Dim report = OpenForm(Of Frm1MedRemindersReport)()
+        ' Thirty-eight reminders without notes fill the first page.
+        Assert.Equal(2, RenderPages(report.dlgPrintPreview.Document))
+    End Sub
+
+    <Fact>
     Public Sub ReminderListFromHomeShowsWhatHomeCountsAndClearsOne()
         Dim rex = AddAnimal("Rex")
         AddHealthRecord(rex, "Vaccination", "Rabies", "Pending", reminder:=1, dueDate:=Today)
@@ -190,7 +202,7 @@ Public Class RemindersTests
         Dim home = LogInHome()
         Dim rex = AddAnimal("Rex")
         Query("INSERT INTO vaccines_Table (rescueID, active, kind, animal, vaccineManufacturer, vaccineSerialNumber, expirationDate) VALUES (1, 1, 'Rabies', 'Dogs', 'Acme', 'S-1', '2030-01-01')")
-        Dim vaccinations = OpenForAnimal(Of Frm1Vaccinations)("Frm1Vaccinations", rex)
+        Dim vaccinations = OpenForAnimal(Of Frm1Vaccinations)("Vaccinations*", rex)
         Press(vaccinations.BtnAddNew)
         Dim vaccination = OpenForm(Of Frm1Vaccination)()
         vaccination.cmbboxKind.SelectedIndex = 0
@@ -213,7 +225,7 @@ Public Class RemindersTests
         LogInHome()
         Dim rex = AddAnimal("Rex")
         Dim vaccinationID = AddHealthRecord(rex, "Vaccination", "Rabies", "Complete")
-        Dim vaccinations = OpenForAnimal(Of Frm1Vaccinations)("Frm1Vaccinations", rex)
+        Dim vaccinations = OpenForAnimal(Of Frm1Vaccinations)("Vaccinations*", rex)
         Assert.False(MessageShown("Error occurred"))
         vaccinations.dgvVaccinations.Rows(0).Selected = True
         Press(vaccinations.BtnEdit)
@@ -230,7 +242,7 @@ Public Class RemindersTests
         Dim home = LogInHome()
         Dim rex = AddAnimal("Rex")
         Dim vaccinationID = AddHealthRecord(rex, "Vaccination", "Rabies", "Complete")
-        Dim vaccinations = OpenForAnimal(Of Frm1Vaccinations)("Frm1Vaccinations", rex)
+        Dim vaccinations = OpenForAnimal(Of Frm1Vaccinations)("Vaccinations*", rex)
         vaccinations.CmbboxNav.SelectedItem = "Set Reminder(s)"
         Dim reminders = OpenForm(Of Frm1SetVaccReminders)()
         reminders.dgvVaccinations.Rows(0).Selected = True
@@ -268,7 +280,7 @@ Public Class RemindersTests
         LogInHome()
         Dim rex = AddAnimal("Rex")
         Dim reminderID = AddHealthRecord(rex, "Vaccination", "Rabies", "Pending", reminder:=1, dueDate:=Today.AddDays(3), notes:="Booster")
-        Dim vaccinations = OpenForAnimal(Of Frm1Vaccinations)("Frm1Vaccinations", rex)
+        Dim vaccinations = OpenForAnimal(Of Frm1Vaccinations)("Vaccinations*", rex)
         vaccinations.rbReminders.Checked = True
         vaccinations.dgvVaccinations.Rows(0).Selected = True
         Press(vaccinations.BtnEdit)
@@ -287,7 +299,7 @@ Public Class RemindersTests
         LogInHome()
         Dim rex = AddAnimal("Rex")
         Dim reminderID = AddHealthRecord(rex, "Vaccination", "Rabies", "Pending", reminder:=1, dueDate:=Today)
-        Dim vaccinations = OpenForAnimal(Of Frm1Vaccinations)("Frm1Vaccinations", rex)
+        Dim vaccinations = OpenForAnimal(Of Frm1Vaccinations)("Vaccinations*", rex)
         vaccinations.rbReminders.Checked = True
         vaccinations.dgvVaccinations.Rows(0).Selected = True
         vaccinations.CmbboxNav.SelectedItem = "Complete Reminder"
@@ -341,7 +353,7 @@ Public Class RemindersTests
         Assert.Equal("You cannot mix reminder types", list.lblMessage.Text)
         list.Close()
 
-        Dim vaccinations = OpenForAnimal(Of Frm1Vaccinations)("Frm1Vaccinations", rex)
+        Dim vaccinations = OpenForAnimal(Of Frm1Vaccinations)("Vaccinations*", rex)
         Press(vaccinations.BtnAddNew)
         Dim vaccination = OpenForm(Of Frm1Vaccination)()
         Press(vaccination.BtnSave)
