@@ -17,7 +17,7 @@
 --   * Money (amount, fee, feeReceived, amountPaid) is NUMERIC, read back as System.Decimal like
 --     the class fields; weight/latitude/longitude are REAL; images/documents BLOB.
 --   * No DEFAULTs except where a column is never written by the program and read unguarded
---     into a typed value (artifacts_Table.sequenceNo, rescue_Table.fax).
+--     into a typed value (rescue_Table.fax; artifacts_Table.sequenceNo for rows written before it was).
 --   * No foreign keys: the code deletes parents before/without children.
 -- Table and column names are case-insensitive in SQLite; the spelling used most often is kept.
 
@@ -110,8 +110,7 @@ CREATE TABLE animalMilestones_Table (
     strandDate                   TEXT,
     problem                      TEXT,
     notes                        TEXT,
-    milestoneID                  INTEGER,  -- ORDER BY at animalMilestoneDB.vb:571, WHERE at :675,:700; never written (the code elsewhere aliases animalMilestones_Table.ID AS milestoneID)
-    rectype                      TEXT  -- WHERE at animalMilestoneDB.vb:1055; never written
+    milestoneID                  INTEGER  -- ORDER BY at animalMilestoneDB.vb:571, WHERE at :675,:700; never written (the code elsewhere aliases animalMilestones_Table.ID AS milestoneID)
 );
 
 -- animalNames_Table  (SQL in: animalsDB.vb)
@@ -197,7 +196,7 @@ CREATE TABLE artifacts_Table (
     image500                     BLOB,
     imageThumbnail               BLOB,
     documents                    BLOB,
-    sequenceNo                   INTEGER DEFAULT 0  -- read at artifactsDB.vb:88-89,118; not in the INSERT at artifactsDB.vb:10
+    sequenceNo                   INTEGER DEFAULT 0  -- read at artifactsDB.vb:88-89,118 and written by the INSERT
 );
 
 -- autoComplete_Table  (SQL in: autoCompleteDB.vb)
