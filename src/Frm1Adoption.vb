@@ -1,28 +1,39 @@
 ''' <summary>
 ''' Records the adoption of one available animal by the one PCO selected in Frm1People
-''' (g_peopleIDs(0)), then returns to Frm1People.
+''' (g_peopleIDs(0)), then returns to Frm1People. Frm1Foster records a Foster the same way.
 ''' </summary>
 Public Class Frm1Adoption
     Private m_requestingForm As String = String.Empty
-    Private dsAnimals As New DataSet
+    Protected dsAnimals As New DataSet
+    ''' <summary>The milestone recorded, and the screen's words for it.</summary>
+    Protected m_milestoneType As String = "Adoption"
+    Protected m_title As String = "Adopt an Animal"
+    Protected m_noAnimalsMessage As String = "No animals are available for adoption"
 
     Private Sub Frm1Adoption_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
-            lblTitle.Text = "Adopt an Animal"
+            lblTitle.Text = m_title
             SetFormCommonCode()
             dsAnimals = animalsDB.GetAnimalsForfrmAdoption("dtAnimals")
+            RemoveUnavailableAnimals()
             If dsAnimals IsNot Nothing AndAlso dsAnimals.Tables("dtAnimals").Rows.Count > 0 Then
                 Fillgrid()
             Else
-                lblMessage.Text = "No animals are available for adoption"
+                lblMessage.Text = m_noAnimalsMessage
             End If
             dtpDate.MaxDate = Today
             dtpDate.Value = Today
             AcceptButton = BtnSave
         Catch ex As Exception
-            WriteErrorLog("Error occurred:  Frm1Adoption.Frm1Adoption_Load: " & ex.Message & " : " & ex.StackTrace)
+            WriteErrorLog("Error occurred:  " & Me.Name & "." & Me.Name & "_Load: " & ex.Message & " : " & ex.StackTrace)
             MessageBox.Show("Error occurred during form loading")
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Every animal GetAnimalsForfrmAdoption lists can be adopted.
+    ''' </summary>
+    Protected Overridable Sub RemoveUnavailableAnimals()
     End Sub
 
     Private Sub SetFormCommonCode()
@@ -74,7 +85,7 @@ Public Class Frm1Adoption
         g_animalIDs.Add(CStr(DgvAnimals.SelectedRows(0).Cells("ID").Value))
         g_animalID = CLng(g_animalIDs(0))
         g_recordID = 0
-        If Not animalMilestoneDB.validateSequencing("C", dtpDate.Value.Date, "Adoption") Then
+        If Not animalMilestoneDB.validateSequencing("C", dtpDate.Value.Date, m_milestoneType) Then
             lblMessage.Text = g_message
             dtpDate.Focus()
             Return False
@@ -91,7 +102,7 @@ Public Class Frm1Adoption
         If Not ValidData() Then Exit Sub
         animalsDB.setAnimalGlobals()
         Dim animal_milestone As New cAnimalMilestones
-        animal_milestone.milestoneType = "Adoption"
+        animal_milestone.milestoneType = m_milestoneType
         animal_milestone.milestoneDate = dtpDate.Value.Date
         animal_milestone.personID = CInt(g_peopleIDs(0))
         animal_milestone.animalID = CInt(g_animalID)
@@ -108,7 +119,7 @@ Public Class Frm1Adoption
             MessageBox.Show("Error occurred modifying record", "Error", MessageBoxButtons.OK)
             Exit Sub
         End If
-        g_message = "Adoption of " & g_animalName & " recorded"
+        g_message = m_milestoneType & " of " & g_animalName & " recorded"
         g_requestingForm = m_requestingForm
         backwardNav()
         Me.Close()

@@ -1,134 +1,33 @@
 ''' <summary>
 ''' Records the foster care of one animal at the rescue with the one PCO selected in Frm1People
-''' (g_peopleIDs(0)), then returns to Frm1People.
+''' (g_peopleIDs(0)), then returns to Frm1People: the adoption screen, recording a Foster.
 ''' </summary>
 Public Class Frm1Foster
-    Private m_requestingForm As String = String.Empty
-    Private dsAnimals As New DataSet
+    Inherits Frm1Adoption
 
-    Private Sub Frm1Foster_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Try
-            lblTitle.Text = "Foster an Animal"
-            SetFormCommonCode()
-            dsAnimals = animalsDB.GetAnimalsForfrmAdoption("dtAnimals")
-            ' An animal already in foster care is available too; Frm1NewMilestone offers Foster
-            ' only after Intake, Adoption Return, Found, ReIntake or Foster Return.
-            If dsAnimals IsNot Nothing Then
-                For Each row As DataRow In dsAnimals.Tables("dtAnimals").Select()
-                    Dim dsLast As DataSet = animalsDB.GetAnimalLastMilestone("dtAnimal", CInt(row("ID")))
-                    If dsLast IsNot Nothing AndAlso dsLast.Tables("dtAnimal").Rows.Count > 0 AndAlso
-                       dsLast.Tables("dtAnimal").Rows(0)("lastMilestone").ToString = "Foster" Then
-                        row.Delete()
-                    End If
-                Next
-                dsAnimals.AcceptChanges()
-            End If
-            TxtboxAmount.Enabled = False
-            If dsAnimals IsNot Nothing AndAlso dsAnimals.Tables("dtAnimals").Rows.Count > 0 Then
-                Fillgrid()
-            Else
-                lblMessage.Text = "No animals are available for foster care"
-            End If
-            dtpDate.MaxDate = Today
-            dtpDate.Value = Today
-            AcceptButton = BtnSave
-        Catch ex As Exception
-            WriteErrorLog("Error occurred:  Frm1Foster.Frm1Foster_Load: " & ex.Message & " : " & ex.StackTrace)
-            MessageBox.Show("Error occurred during form loading")
-        End Try
-    End Sub
-
-    Private Sub SetFormCommonCode()
-        g_formWidth = Me.Width
-        lblObjectIdentification.Text = g_pcoIdentification
-        picboxPhoto.Image = g_pcoPhoto
-        m_requestingForm = g_requestingForm
-        lblMessage.Text = g_message
-        Me.Icon = New Icon(myIcon)
-        Me.Text = myAppName & " - " & myAppVersion & " - " & Me.Name.Remove(0, 4)
-        CommonControlLocationOne(lblTitle, lblMessage, Me)
-        setControlsOne(Me)
-    End Sub
-
-    Private Sub Fillgrid()
-        DgvAnimals.DataSource = dsAnimals.Tables("dtAnimals")
-        DgvAnimals.Columns("ID").Visible = False
-        DgvAnimals.Columns("animalName").HeaderText = "Name"
-        DgvAnimals.Columns("animal").HeaderText = "Animal"
-        DgvAnimals.Columns("breed").HeaderText = "Breed"
-        DgvAnimals.Columns("gender").HeaderText = "Gender"
-        DgvAnimals.Columns("description").HeaderText = "Description"
-        DgvAnimals.Columns("description").Width = 300
-        DgvAnimals.ClearSelection()
-    End Sub
-
-    Private Sub TxtboxAnimalName_TextChanged(sender As Object, e As EventArgs) Handles TxtboxAnimalName.TextChanged
-        gridFilter(TxtboxAnimalName, "animalName", dsAnimals, "dtAnimals", DgvAnimals)
-    End Sub
-
-    Private Sub Me_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
-        frmKeyDown(e, Me, BtnClose, BtnSave)
+    Public Sub New()
+        Name = "Frm1Foster"
+        Text = "Frm1Foster"
+        lblDate.Text = "Foster Date*"
+        TxtboxAmount.Enabled = False
+        m_milestoneType = "Foster"
+        m_title = "Foster an Animal"
+        m_noAnimalsMessage = "No animals are available for foster care"
     End Sub
 
     ''' <summary>
-    ''' One animal, then the same date and amount checks as Frm1NewMilestone.
+    ''' An animal already in foster care is not offered; Frm1NewMilestone offers Foster only after
+    ''' Intake, Adoption Return, Found, ReIntake or Foster Return.
     ''' </summary>
-    Private Function ValidData() As Boolean
-        lblMessage.Text = String.Empty
-        Select Case DgvAnimals.SelectedRows.Count
-            Case 0
-                lblMessage.Text = "Please select an animal"
-                Return False
-            Case Is > 1
-                lblMessage.Text = "Please select only one animal"
-                Return False
-        End Select
-        g_animalIDs.Clear()
-        g_animalIDs.Add(CStr(DgvAnimals.SelectedRows(0).Cells("ID").Value))
-        g_animalID = CLng(g_animalIDs(0))
-        g_recordID = 0
-        If Not animalMilestoneDB.validateSequencing("C", dtpDate.Value.Date, "Foster") Then
-            lblMessage.Text = g_message
-            dtpDate.Focus()
-            Return False
-        End If
-        If TxtboxAmount.Text.Trim.Length > 0 AndAlso Not IsNumeric(TxtboxAmount.Text) Then
-            lblMessage.Text = "Invalid Amount"
-            TxtboxAmount.Focus()
-            Return False
-        End If
-        Return True
-    End Function
-
-    Private Sub BtnSave_Click(sender As Object, e As EventArgs) Handles BtnSave.Click
-        If Not ValidData() Then Exit Sub
-        animalsDB.setAnimalGlobals()
-        Dim animal_milestone As New cAnimalMilestones
-        animal_milestone.milestoneType = "Foster"
-        animal_milestone.milestoneDate = dtpDate.Value.Date
-        animal_milestone.personID = CInt(g_peopleIDs(0))
-        animal_milestone.animalID = CInt(g_animalID)
-        animal_milestone.animal = g_animal
-        animal_milestone.animalName = g_animalName
-        If TxtboxAmount.Text.Trim.Length > 0 Then animal_milestone.amount = CDec(TxtboxAmount.Text.Trim)
-        animal_milestone.notes = TxtboxNotes.Text.Trim
-        If Not animalMilestoneDB.InsertAnimalMilestoneForSingleAnimal(animal_milestone) Then
-            MessageBox.Show("Error occurred saving record", "Error", MessageBoxButtons.OK)
-            Exit Sub
-        End If
-        g_personID = animal_milestone.personID
-        If Not animalMilestoneDB.updateAnimalRecordAfterCUDMilestone() Then
-            MessageBox.Show("Error occurred modifying record", "Error", MessageBoxButtons.OK)
-            Exit Sub
-        End If
-        g_message = "Foster of " & g_animalName & " recorded"
-        g_requestingForm = m_requestingForm
-        backwardNav()
-        Me.Close()
-    End Sub
-
-    Private Sub BtnClose_Click(sender As Object, e As EventArgs) Handles BtnClose.Click
-        g_message = String.Empty
-        Me.Close()
+    Protected Overrides Sub RemoveUnavailableAnimals()
+        If dsAnimals Is Nothing Then Exit Sub
+        For Each row As DataRow In dsAnimals.Tables("dtAnimals").Select()
+            Dim dsLast As DataSet = animalsDB.GetAnimalLastMilestone("dtAnimal", CInt(row("ID")))
+            If dsLast IsNot Nothing AndAlso dsLast.Tables("dtAnimal").Rows.Count > 0 AndAlso
+               dsLast.Tables("dtAnimal").Rows(0)("lastMilestone").ToString = "Foster" Then
+                row.Delete()
+            End If
+        Next
+        dsAnimals.AcceptChanges()
     End Sub
 End Class
