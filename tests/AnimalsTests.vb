@@ -43,12 +43,6 @@ Public Class AnimalsTests
         Return CLng(Scalar("SELECT ID FROM animals_Table WHERE animalName = @p0", name))
     End Function
 
-    ''' <summary>Clicks a PictureBox used as a button.</summary>
-    Private Sub ClickPicture(picture As PictureBox)
-        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(picture, {EventArgs.Empty})
-        Pump()
-    End Sub
-
     ''' <summary>
     ''' Renders the report's pages as print preview does, onto bitmaps (Mono's PrintDocument.Print
     ''' needs an installed printer). Returns the number of pages.
@@ -140,7 +134,7 @@ Public Class AnimalsTests
         ' Two rows: edit refuses.
         search.DgvAnimals.Rows(0).Selected = True
         search.DgvAnimals.Rows(1).Selected = True
-        ClickPicture(search.BtnEdit)
+        ClickOn(search.BtnEdit)
         Assert.Equal("Please select only one animal", search.lblMessage.Text)
 
         ' Find: the filter runs when typing pauses, and selects a lone match.
@@ -156,7 +150,7 @@ Public Class AnimalsTests
         search.BtnCopySelection.PerformClick()
         Assert.Contains(search.lblMessage.Text, {"Selection Copied", "The Clipboard could not be accessed. Please try again."})
 
-        ClickPicture(search.BtnEdit)
+        ClickOn(search.BtnEdit)
         Dim edit = OpenForm(Of Frm1EditAnimal)()
         Assert.Equal("Rex", edit.TxtboxAnimalName.Text)
         Assert.Equal("Dog", edit.CmbboxAnimal.Text)
@@ -323,10 +317,10 @@ Public Class AnimalsTests
 
         home.AnimalToolStripMenuItem.PerformClick()
         Dim selection = OpenForm(Of Frm1AnimalSelection)()
-        ClickPicture(selection.BtnAnimalReport)
+        ClickOn(selection.BtnAnimalReport)
         Assert.Equal("Please select an animal", selection.lblMessage.Text)
         selection.DgvAnimals.Rows(0).Selected = True
-        ClickPicture(selection.BtnAnimalReport)
+        ClickOn(selection.BtnAnimalReport)
         Dim report = OpenForm(Of Frm1AnimalReport)()
         Assert.Contains("Rex", report.lblObjectIdentification.Text)
         Dim storyPages = RenderPages(report.dlgPrintPreview.Document)
@@ -340,7 +334,7 @@ Public Class AnimalsTests
         home.AnimalToolStripMenuItem.PerformClick()
         selection = OpenForm(Of Frm1AnimalSelection)()
         selection.DgvAnimals.Rows(0).Selected = True
-        ClickPicture(selection.BtnAnimalReport)
+        ClickOn(selection.BtnAnimalReport)
         report = OpenForm(Of Frm1AnimalReport)()
         Assert.Equal(storyPages + 1, RenderPages(report.dlgPrintPreview.Document))
     End Sub
@@ -360,7 +354,7 @@ Public Class AnimalsTests
         selection.DgvAnimals.Rows(0).Selected = True
         selection.DgvAnimals.Rows(1).Selected = True
         MessageBoxAnswer = DialogResult.Yes
-        ClickPicture(selection.BtnAnimalReport)
+        ClickOn(selection.BtnAnimalReport)
         Dim report = OpenForm(Of Frm1AnimalHealthReport)()
         Assert.NotNull(report)
         Assert.Equal("Multiple Animals Selected", report.lblObjectIdentification.Text)

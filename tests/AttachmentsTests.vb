@@ -17,12 +17,6 @@ Public Class AttachmentsTests
         Assert.DoesNotContain(MessagesShown, Function(m) m.Contains("Error"))
     End Sub
 
-    ''' <summary>Clicks a control that has no PerformClick (the screens' picture-box buttons).</summary>
-    Private Shared Sub ClickOn(ctrl As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(ctrl, New Object() {EventArgs.Empty})
-        Pump()
-    End Sub
-
     Private Shared Function NewPhotoFile(name As String, width As Integer, height As Integer) As String
         Dim file = Path.Combine(Directory.GetCurrentDirectory(), name)
         Using picture As New Bitmap(width, height)

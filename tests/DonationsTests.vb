@@ -17,11 +17,11 @@ Public Class DonationsTests
         ' A screen already open is only raised, and picking the same action again does nothing.
         OpenForm(Of Frm1PCODonations)()?.Close()
         people.CmbboxNav.SelectedIndex = -1
-        PeopleTests.SelectRow(people.DgvPeople, "ID", personID)
+        SelectRow(people.DgvPeople, "ID", personID)
         people.CmbboxNav.SelectedItem = "Donate*"
         Pump()
         Dim pcoDonations = OpenForm(Of Frm1PCODonations)()
-        PeopleTests.ClickOn(pcoDonations.BtnAddNew)
+        Press(pcoDonations.BtnAddNew)
         Dim donation = OpenForm(Of Frm1Donation)()
         donation.dtpDonationDate.Value = Today.Date
         donation.TxtboxAmount.Text = amount
@@ -52,14 +52,14 @@ Public Class DonationsTests
         Dim id = PeopleTests.AddPerson("Baker", "Ann")
         Donate(id, "40")
         Dim people = OpenForm(Of Frm1People)()
-        PeopleTests.SelectRow(people.DgvPeople, "ID", id)
+        SelectRow(people.DgvPeople, "ID", id)
         people.CmbboxNav.SelectedItem = "History*"
         Pump()
         Dim history = OpenForm(Of Frm1History)()
         Assert.Equal(1, history.dgvTransactions.Rows.Count)
         Assert.Equal("Donation", history.dgvTransactions.Rows(0).Cells("Type").Value)
         Assert.Equal("1", history.lblDonationCount.Text)
-        PeopleTests.ClickOn(history.BtnEdit)
+        Press(history.BtnEdit)
         Dim donation = OpenForm(Of Frm1Donation)()
         Assert.Equal("40", donation.TxtboxAmount.Text)
         donation.TxtboxAmount.Text = "45"
@@ -75,12 +75,12 @@ Public Class DonationsTests
         Donate(id, "40")
         Dim people = OpenForm(Of Frm1People)()
         people.CmbboxNav.SelectedIndex = -1
-        PeopleTests.SelectRow(people.DgvPeople, "ID", id)
+        SelectRow(people.DgvPeople, "ID", id)
         people.CmbboxNav.SelectedItem = "History*"
         Pump()
         Dim history = OpenForm(Of Frm1History)()
         history.dgvTransactions.Rows(0).Selected = True
-        PeopleTests.ClickOn(history.BtnDelete)
+        Press(history.BtnDelete)
         Assert.True(MessageShown("Confirm Deletion of donation"))
         Assert.Equal(0L, CLng(Scalar("SELECT COUNT(*) FROM donations_Table")))
         Assert.Equal("Donation Deleted", OpenForm(Of Frm1People)().lblMessage.Text)

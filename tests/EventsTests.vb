@@ -1,4 +1,3 @@
-Imports System.Reflection
 
 ''' <summary>
 ''' Events: events and their sponsorship levels, the people connected to an event as donor,
@@ -15,12 +14,6 @@ Public Class EventsTests
     ''' <summary>No screen on the way may have failed (its "Error occurred ..." message box).</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         Assert.DoesNotContain(MessagesShown, Function(m) m.Contains("Error"))
-    End Sub
-
-    ''' <summary>Clicks a control that has no PerformClick (the screens' picture-box buttons).</summary>
-    Private Shared Sub ClickOn(ctrl As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(ctrl, New Object() {EventArgs.Empty})
-        Pump()
     End Sub
 
     Private Shared Function NewPerson(lastName As String, firstName As String) As Integer
@@ -41,13 +34,6 @@ Public Class EventsTests
             .sponsor = sponsor, .donationRecordID = donationRecordID, .notes = "seed"}))
         Return CInt(Scalar("SELECT MAX(ID) FROM eventsPersonnel_Table"))
     End Function
-
-    Private Shared Sub SelectRow(grid As DataGridView, column As Object, value As String)
-        grid.ClearSelection()
-        For Each row As DataGridViewRow In grid.Rows
-            If CStr(row.Cells(column).Value) = value Then row.Selected = True
-        Next
-    End Sub
 
     Private Shared Function OpenEvents(home As Frm1Home, eventName As String) As Frm1Events
         home.BtnEvents.PerformClick()

@@ -1,4 +1,3 @@
-Imports System.Reflection
 
 ''' <summary>
 ''' Groups: groups are listed, added, edited, deleted and deactivated from Frm1Groups (Home's Groups
@@ -16,57 +15,36 @@ Public Class GroupsTests
         Assert.DoesNotContain(MessagesShown, Function(m) m.Contains("Error"))
     End Sub
 
-    ''' <summary>Clicks a Button or a PictureBox used as a button.</summary>
-    Private Shared Sub Click(c As Control)
-        If TypeOf c Is Button Then
-            DirectCast(c, Button).PerformClick()
-        Else
-            GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
-        End If
-        Pump()
-    End Sub
-
     Private Shared Function NewPerson(lastName As String, firstName As String) As String
         peopleDB.InsertPerson(New cPeople With {.lastName = lastName, .firstName = firstName, .entityType = "Person"})
         Return CStr(Scalar("SELECT MAX(ID) FROM people_Table"))
     End Function
 
-    Private Shared Sub SelectRow(grid As DataGridView, column As String, value As Object)
-        grid.ClearSelection()
-        For Each row As DataGridViewRow In grid.Rows
-            If CStr(row.Cells(column).Value) = CStr(value) Then
-                row.Selected = True
-                Exit Sub
-            End If
-        Next
-        Throw New InvalidOperationException("No row with " & column & " = " & CStr(value))
-    End Sub
-
     ''' <summary>Home's Groups button, then Add: returns the groups list showing the new group.</summary>
     Private Shared Function CreateGroup(home As Frm1Home, name As String) As Frm1Groups
         home.BtnGroups.PerformClick()
         Dim groups = OpenForm(Of Frm1Groups)()
-        Click(groups.BtnAddNew)
+        Press(groups.BtnAddNew)
         Dim group = OpenForm(Of Frm1Group)()
         group.TxtboxGroupName.Text = name
         group.TxtboxNotes.Text = "Meets monthly"
-        Click(group.BtnSave)
+        Press(group.BtnSave)
         Return OpenForm(Of Frm1Groups)()
     End Function
 
     ''' <summary>Opens the group's members list from the groups list.</summary>
     Private Shared Function OpenMembers(groups As Frm1Groups, name As String) As Frm1GroupMembers
         SelectRow(groups.dgvGroups, "groupName", name)
-        Click(groups.BtnMembers)
+        Press(groups.BtnMembers)
         Return OpenForm(Of Frm1GroupMembers)()
     End Function
 
     Private Shared Function AddMember(members As Frm1GroupMembers, personID As String, position As String) As Frm1GroupMembers
-        Click(members.BtnAddNew)
+        Press(members.BtnAddNew)
         Dim add = OpenForm(Of Frm1AddGroupMember)()
         SelectRow(add.DgvPeople, "ID", personID)
         add.TxtboxPositionInGroup.Text = position
-        Click(add.BtnSave)
+        Press(add.BtnSave)
         Return OpenForm(Of Frm1GroupMembers)()
     End Function
 
@@ -79,19 +57,19 @@ Public Class GroupsTests
         Assert.Equal(1, groups.dgvGroups.Rows.Count)
 
         SelectRow(groups.dgvGroups, "groupName", "Walkers")
-        Click(groups.BtnEdit)
+        Press(groups.BtnEdit)
         Dim group = OpenForm(Of Frm1Group)()
         Assert.Equal("Walkers", group.TxtboxGroupName.Text)
         group.TxtboxGroupName.Text = "Dog Walkers"
-        Click(group.BtnSave)
+        Press(group.BtnSave)
         groups = OpenForm(Of Frm1Groups)()
         Assert.Equal("Dog Walkers modified", groups.lblMessage.Text)
         Assert.Equal("Dog Walkers", Scalar("SELECT groupName FROM groups_Table WHERE ID = @p0", id))
 
         SelectRow(groups.dgvGroups, "groupName", "Dog Walkers")
-        Click(groups.BtnEdit)
+        Press(groups.BtnEdit)
         group = OpenForm(Of Frm1Group)()
-        Click(group.BtnDelete)
+        Press(group.BtnDelete)
         Assert.True(MessageShown("Confirm Deletion of"))
         Assert.Equal("Dog Walkers Deleted", OpenForm(Of Frm1Groups)().lblMessage.Text)
         Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM groups_Table"))
@@ -114,11 +92,11 @@ Public Class GroupsTests
 
         ' Edit Ann's entry: the form shows her position and saves the new one.
         SelectRow(members.DgvPeople, "personID", ann)
-        Click(members.BtnEdit)
+        Press(members.BtnEdit)
         Dim entry = OpenForm(Of Frm1GroupMember)()
         Assert.Equal("Chair", entry.TxtboxPositionInGroup.Text)
         entry.TxtboxPositionInGroup.Text = "Treasurer"
-        Click(entry.BtnSave)
+        Press(entry.BtnSave)
         members = OpenForm(Of Frm1GroupMembers)()
         Assert.Equal("Group Member Modified", members.lblMessage.Text)
         Assert.Equal(1L, Scalar("SELECT COUNT(*) FROM groupMembers_Table WHERE personID = @p0 AND rectype = 'Detail'", ann))
@@ -126,10 +104,10 @@ Public Class GroupsTests
 
         ' Make Bob a former member.
         SelectRow(members.DgvPeople, "personID", bob)
-        Click(members.BtnDeactiveGroupMember)
+        Press(members.BtnDeactiveGroupMember)
         Dim deactivate = OpenForm(Of Frm1DeactivateGroupMember)()
         deactivate.TxtboxNotes.Text = "Moved away"
-        Click(deactivate.BtnSave)
+        Press(deactivate.BtnSave)
         Assert.True(MessageShown("Deactivate this member?"))
         members = OpenForm(Of Frm1GroupMembers)()
         Assert.Equal("Person is now a former member of this group", members.lblMessage.Text)
@@ -137,16 +115,16 @@ Public Class GroupsTests
         Assert.Equal(1, members.DgvPeople.Rows.Count)
 
         ' His history, from the former members list, holds the join and the leaving.
-        Click(members.BtnStatusChange)
+        Press(members.BtnStatusChange)
         Assert.Equal("Former Group Members", members.lblStatus.Text)
         SelectRow(members.DgvPeople, "personID", bob)
-        Click(members.BtnGroupMembershipHistory)
+        Press(members.BtnGroupMembershipHistory)
         Dim history = OpenForm(Of Frm1GroupMembershipHistory)()
         Assert.Equal(2, history.dgvGroupMemberHistory.Rows.Count)
 
         ' An entry of the history opens filled in.
         history.dgvGroupMemberHistory.Rows(1).Selected = True
-        Click(history.BtnEdit)
+        Press(history.BtnEdit)
         entry = OpenForm(Of Frm1GroupMember)()
         Assert.Equal("Moved away", entry.TxtboxNotes.Text)
         AssertNoErrorShown()
@@ -155,16 +133,16 @@ Public Class GroupsTests
     <Fact>
     Public Sub NewPcoMadeFromTheAddMemberScreenIsAddedAndTheMembersListShowsHim()
         Dim members = OpenMembers(CreateGroup(LogInHome(), "Walkers"), "Walkers")
-        Click(members.BtnAddNew)
-        Click(OpenForm(Of Frm1AddGroupMember)().BtnAddNew)
+        Press(members.BtnAddNew)
+        Press(OpenForm(Of Frm1AddGroupMember)().BtnAddNew)
         Dim person = OpenForm(Of Frm1Person)()
         person.TxtboxFirstName.Text = "Ned"
         person.TxtboxLastName.Text = "Newby"
-        Click(person.BtnSave)
+        Press(person.BtnSave)
         Dim add = OpenForm(Of Frm1AddGroupMember)()
         Assert.Equal("Newby, Ned added", add.lblMessage.Text)
         SelectRow(add.DgvPeople, "lastName", "Newby")
-        Click(add.BtnSave)
+        Press(add.BtnSave)
         Assert.Null(OpenForm(Of Frm1AddGroupMember)())
         members = OpenForm(Of Frm1GroupMembers)()
         Assert.Equal("Group Member Added", members.lblMessage.Text)
@@ -178,43 +156,43 @@ Public Class GroupsTests
         Dim ann = NewPerson("Archer", "Ann")
         Dim bob = NewPerson("Baker", "Bob")
         home.BtnGroups.PerformClick()
-        Click(OpenForm(Of Frm1Groups)().BtnAddNew)
+        Press(OpenForm(Of Frm1Groups)().BtnAddNew)
         Dim group = OpenForm(Of Frm1Group)()
         group.TxtboxGroupName.Text = "Walkers"
         group.dtpDateActive.Value = Today.AddDays(-30)
-        Click(group.BtnSave)
+        Press(group.BtnSave)
         Dim members = OpenMembers(OpenForm(Of Frm1Groups)(), "Walkers")
         For Each joiner In {New With {.id = ann, .days = -20}, New With {.id = bob, .days = -5}}
-            Click(members.BtnAddNew)
+            Press(members.BtnAddNew)
             Dim add = OpenForm(Of Frm1AddGroupMember)()
             SelectRow(add.DgvPeople, "ID", joiner.id)
             add.dtpActionDate.Value = Today.AddDays(joiner.days)
-            Click(add.BtnSave)
+            Press(add.BtnSave)
             members = OpenForm(Of Frm1GroupMembers)()
             If joiner.id = ann Then
                 ' Ann leaves before Bob joins.
                 SelectRow(members.DgvPeople, "personID", ann)
-                Click(members.BtnDeactiveGroupMember)
+                Press(members.BtnDeactiveGroupMember)
                 Dim deactivate = OpenForm(Of Frm1DeactivateGroupMember)()
                 deactivate.dtpDateInactive.Value = Today.AddDays(-10)
                 deactivate.TxtboxNotes.Text = "Moved away"
-                Click(deactivate.BtnSave)
+                Press(deactivate.BtnSave)
                 members = OpenForm(Of Frm1GroupMembers)()
             End If
         Next
 
         ' Ann's entry is looked at from the former members, then Bob's is edited.
-        Click(members.BtnStatusChange)
+        Press(members.BtnStatusChange)
         SelectRow(members.DgvPeople, "personID", ann)
-        Click(members.BtnEdit)
+        Press(members.BtnEdit)
         OpenForm(Of Frm1GroupMember)().Close()
-        Click(members.BtnStatusChange)
+        Press(members.BtnStatusChange)
         SelectRow(members.DgvPeople, "personID", bob)
-        Click(members.BtnEdit)
+        Press(members.BtnEdit)
         Dim entry = OpenForm(Of Frm1GroupMember)()
         Assert.Equal(Today.AddDays(-5), entry.dtpActionDate.Value.Date)
         entry.TxtboxPositionInGroup.Text = "Walker"
-        Click(entry.BtnSave)
+        Press(entry.BtnSave)
         Assert.Equal(Today.AddDays(-5).ToString("yyyy-MM-dd"), Scalar("SELECT actionDate FROM groupMembers_Table WHERE personID = @p0 AND rectype = 'Detail'", bob))
         AssertNoErrorShown()
     End Sub
@@ -236,7 +214,7 @@ Public Class GroupsTests
         Pump()
         Assert.Equal(1, search.DgvPeople.Rows.Count)
         search.DgvPeople.Rows(0).Selected = True
-        Click(search.BtnEdit)
+        Press(search.BtnEdit)
         Dim entry = OpenForm(Of Frm1GroupMember)()
         Assert.Equal("Walkers", entry.lblGroupName.Text)
         Assert.Equal("Member", entry.TxtboxPositionInGroup.Text)
@@ -247,10 +225,10 @@ Public Class GroupsTests
     Public Sub GroupIsDeactivatedFromTheGroupsList()
         Dim groups = CreateGroup(LogInHome(), "Walkers")
         SelectRow(groups.dgvGroups, "groupName", "Walkers")
-        Click(groups.BtnDeactivate)
+        Press(groups.BtnDeactivate)
         Dim deactivate = OpenForm(Of Frm1DeactivateGroup)()
         deactivate.TxtboxNotes.Text = "Disbanded"
-        Click(deactivate.BtnSave)
+        Press(deactivate.BtnSave)
         Assert.True(MessageShown("Deactivate this group?"))
         groups = OpenForm(Of Frm1Groups)()
         Assert.Equal("Walkers deactivated", groups.lblMessage.Text)
@@ -260,11 +238,11 @@ Public Class GroupsTests
         Assert.Equal("Disbanded", row("notes"))
         Assert.Equal(0, groups.dgvGroups.Rows.Count)
 
-        Click(groups.BtnStatusChange)
+        Press(groups.BtnStatusChange)
         Assert.Equal(1, groups.dgvGroups.Rows.Count)
         SelectRow(groups.dgvGroups, "groupName", "Walkers")
-        Click(groups.BtnMembers)
-        Click(OpenForm(Of Frm1GroupMembers)().BtnAddNew)
+        Press(groups.BtnMembers)
+        Press(OpenForm(Of Frm1GroupMembers)().BtnAddNew)
         Assert.Equal("You cannot add members to an inactive group", OpenForm(Of Frm1GroupMembers)().lblMessage.Text)
         AssertNoErrorShown()
     End Sub
@@ -275,34 +253,34 @@ Public Class GroupsTests
         Dim ann = NewPerson("Archer", "Ann")
         Dim groups = CreateGroup(home, "Walkers")
 
-        Click(groups.BtnAddNew)
+        Press(groups.BtnAddNew)
         Dim group = OpenForm(Of Frm1Group)()
-        Click(group.BtnSave)
+        Press(group.BtnSave)
         Assert.Equal("Group Name is required", group.lblMessage.Text)
         group.Close()
 
         Dim members = AddMember(OpenMembers(OpenForm(Of Frm1Groups)(), "Walkers"), ann, "Chair")
-        Click(members.BtnAddNew)
+        Press(members.BtnAddNew)
         Dim add = OpenForm(Of Frm1AddGroupMember)()
         SelectRow(add.DgvPeople, "ID", ann)
-        Click(add.BtnSave)
+        Press(add.BtnSave)
         Assert.True(MessageShown("This PCO is already a member of this group"))
         add.dtpActionDate.Value = Today.AddDays(-3)
         Dim other = NewPerson("Baker", "Bob")
         add.Close()
-        Click(members.BtnAddNew)
+        Press(members.BtnAddNew)
         add = OpenForm(Of Frm1AddGroupMember)()
         SelectRow(add.DgvPeople, "ID", other)
         add.dtpActionDate.Value = Today.AddDays(-3)
-        Click(add.BtnSave)
+        Press(add.BtnSave)
         Assert.Equal("Date active date cannot be prior to group active date", add.lblMessage.Text)
         add.Close()
 
         groups = OpenForm(Of Frm1Groups)()
         SelectRow(groups.dgvGroups, "groupName", "Walkers")
-        Click(groups.BtnEdit)
+        Press(groups.BtnEdit)
         group = OpenForm(Of Frm1Group)()
-        Click(group.BtnDelete)
+        Press(group.BtnDelete)
         Assert.Equal("Cannot delete this group; members exist", group.lblMessage.Text)
         AssertNoErrorShown()
     End Sub

@@ -403,21 +403,4 @@ Friend Module HealthTestData
         Return OpenForm(Of T)()
     End Function
 
-    ''' <summary>Clicks a button, or a picture box that stands as one, as a user does.</summary>
-    Sub Press(control As Control)
-        If TypeOf control Is Button Then
-            DirectCast(control, Button).PerformClick()
-        Else
-            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(control, {EventArgs.Empty})
-        End If
-        Pump()
-    End Sub
-
-    Sub SelectRow(grid As DataGridView, column As String, value As Object)
-        grid.ClearSelection()
-        For Each row As DataGridViewRow In grid.Rows
-            If CStr(row.Cells(column).Value) = CStr(value) Then row.Selected = True
-        Next
-    End Sub
-
 End Module

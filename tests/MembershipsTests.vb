@@ -37,17 +37,6 @@ Public Class MembershipsTests
         Query("INSERT INTO membershipTypes_Table (rescueID, rescueAcronym, dateEntered, enteredBy, membershipType) VALUES (1, 'DEMO', '2024-01-01', 'seed', @p0)", type)
     End Sub
 
-    Private Shared Sub SelectRow(grid As DataGridView, column As String, value As Object)
-        grid.ClearSelection()
-        For Each row As DataGridViewRow In grid.Rows
-            If CStr(row.Cells(column).Value) = CStr(value) Then
-                row.Selected = True
-                Exit Sub
-            End If
-        Next
-        Throw New InvalidOperationException("No row with " & column & " = " & CStr(value))
-    End Sub
-
     ''' <summary>Home's PCOs button, the person's row, then an action of the people list.</summary>
     Private Shared Sub PeopleAction(home As Frm1Home, personID As String, action As String)
         home.BtnPCOs.PerformClick()

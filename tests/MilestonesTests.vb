@@ -1,4 +1,3 @@
-Imports System.Reflection
 
 ''' <summary>
 ''' Milestones: the adoption, foster, surrender and return screens opened from Frm1People's action
@@ -42,18 +41,6 @@ Public Class MilestonesTests
             row.Selected = (CLng(row.Cells(0).Value) = personID)
         Next
         people.CmbboxNav.SelectedItem = action
-        Pump()
-    End Sub
-
-    Private Sub SelectRow(grid As DataGridView, column As String, value As Object)
-        grid.ClearSelection()
-        For Each row As DataGridViewRow In grid.Rows
-            If row.Cells(column).Value.ToString = value.ToString Then row.Selected = True
-        Next
-    End Sub
-
-    Private Sub ClickControl(c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
         Pump()
     End Sub
 
@@ -219,11 +206,11 @@ Public Class MilestonesTests
         Assert.Equal(3, history.dgvMilestones.Rows.Count)
         history.dgvMilestones.ClearSelection()
         history.dgvMilestones.Rows(1).Selected = True
-        ClickControl(history.BtnDelete)
+        ClickOn(history.BtnDelete)
         Assert.Equal("You can only delete the last milestone", history.lblMessage.Text)
         history.dgvMilestones.ClearSelection()
         history.dgvMilestones.Rows(2).Selected = True
-        ClickControl(history.BtnDelete)
+        ClickOn(history.BtnDelete)
         Pump()
         Assert.Equal(2L, CLng(Scalar("SELECT count(*) FROM animalMilestones_Table WHERE animalID = @p0", rex)))
         Assert.Equal("Intake", AnimalRow(rex)("lastMilestone"))
@@ -242,7 +229,7 @@ Public Class MilestonesTests
         Dim search = OpenForm(Of Frm1AnimalSearch)()
         SelectRow(search.DgvAnimals, "ID", rex)
         search.BtnHistory.PerformClick()
-        ClickControl(OpenForm(Of Frm1Milestones)().BtnAddNew)
+        ClickOn(OpenForm(Of Frm1Milestones)().BtnAddNew)
         Dim newMilestone = OpenForm(Of Frm1NewMilestone)()
         newMilestone.rbTransfer.Checked = True
         SelectRow(newMilestone.DgvPeople, "ID", other)
@@ -253,7 +240,7 @@ Public Class MilestonesTests
         Dim history = OpenForm(Of Frm1Milestones)()
         history.dgvMilestones.ClearSelection()
         history.dgvMilestones.Rows(2).Selected = True
-        ClickControl(history.BtnEdit)
+        ClickOn(history.BtnEdit)
         Dim detail = OpenForm(Of Frm1MilestoneDetail)()
         Assert.Equal("", String.Join(";", MessagesShown))
         detail.TxtboxNotes.Text = "To a partner"
@@ -277,10 +264,10 @@ Public Class MilestonesTests
         animals = OpenForm(Of Frm1Animals)()
         SelectRow(animals.DgvAnimals, "animalName", "Rex")
         animals.CmbboxNav.SelectedItem = "Milestones*"
-        ClickControl(OpenForm(Of Frm1Milestones)().BtnAddNew)
+        ClickOn(OpenForm(Of Frm1Milestones)().BtnAddNew)
         Dim newMilestone = OpenForm(Of Frm1NewMilestone)()
         newMilestone.rbAdoption.Checked = True
-        ClickControl(newMilestone.BtnAddNew)
+        ClickOn(newMilestone.BtnAddNew)
         Dim person = OpenForm(Of Frm1Person)()
         person.TxtboxLastName.Text = "Smith"
         person.BtnSave.PerformClick()
@@ -316,17 +303,17 @@ Public Class MilestonesTests
         query.rbAdoption.Checked = True
         query.dtpBeginDate.Value = Today
         query.dtpEndDate.Value = Today.AddDays(-1)
-        ClickControl(query.lblGo)
+        ClickOn(query.lblGo)
         Assert.Equal("End Date cannot be before Begin Date", query.lblMessage.Text)
         query.dtpBeginDate.Value = #1/1/2024#
         query.dtpEndDate.Value = Today
-        ClickControl(query.lblGo)
+        ClickOn(query.lblGo)
         Assert.Equal(1, query.dgvMilestones.Rows.Count)
         Assert.StartsWith("There were 1 animals adopted between", query.lblResults.Text)
         Assert.StartsWith("There were $150 in adoption fees", query.lblTotalDollars.Text)
 
         query.dgvMilestones.Rows(0).Selected = True
-        ClickControl(query.BtnEdit)
+        ClickOn(query.BtnEdit)
         Dim detail = OpenForm(Of Frm1MilestoneDetail)()
         detail.TxtboxAmount.Text = "175"
         detail.BtnSave.PerformClick()
@@ -350,7 +337,7 @@ Public Class MilestonesTests
         search.TxtboxName.Text = "Re"
         Assert.Equal(1, search.dgvMilestones.Rows.Count)
         search.dgvMilestones.Rows(0).Selected = True
-        ClickControl(search.BtnEdit)
+        ClickOn(search.BtnEdit)
         Dim intake = OpenForm(Of Frm1EditIntake)()
         Assert.Equal("Stray", intake.TxtboxHowAcquired.Text)
         intake.TxtboxAmount.Text = "x"
@@ -385,7 +372,7 @@ Public Class MilestonesTests
         Dim fosters = OpenForm(Of Frm1CurrentFostersQuery)()
         Assert.Equal(1, fosters.dgvFosters.Rows.Count)
         Assert.Equal("Animals in Foster Care - 1", fosters.lblResults.Text)
-        ClickControl(fosters.BtnEdit)
+        ClickOn(fosters.BtnEdit)
         Dim detail = OpenForm(Of Frm1MilestoneDetail)()
         Assert.Equal("Foster", detail.lblTitle.Text)
         detail.TxtboxNotes.Text = "Until June"
@@ -407,7 +394,7 @@ Public Class MilestonesTests
         Dim history = OpenForm(Of Frm1History)()
         SelectRow(history.dgvTransactions, "Type", "Adoption")
         g_animalID = max
-        ClickControl(history.BtnEdit)
+        ClickOn(history.BtnEdit)
         Dim detail = OpenForm(Of Frm1PeopleMilestoneDetail)()
         detail.BtnDelete.PerformClick()
         Pump()

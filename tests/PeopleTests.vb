@@ -11,23 +11,13 @@ Public Class PeopleTests
         FreshDatabase()
     End Sub
 
-    ''' <summary>Clicks a control the way a user does; the screens use PictureBoxes as buttons too.</summary>
-    Friend Shared Sub ClickOn(ctl As Control)
-        If TypeOf ctl Is Button Then
-            DirectCast(ctl, Button).PerformClick()
-        Else
-            GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(ctl, {EventArgs.Empty})
-        End If
-        Pump()
-    End Sub
-
     ''' <summary>Adds a PCO from Home's People screen through Frm1Person and returns its ID.</summary>
     Friend Shared Function AddPerson(lastName As String, firstName As String, Optional email As String = "") As Long
         Dim home = OpenForm(Of Frm1Home)()
         If home Is Nothing Then home = LogInHome()
         home.BtnPCOs.PerformClick()
         Dim people = OpenForm(Of Frm1People)()
-        ClickOn(people.BtnAddNew)
+        Press(people.BtnAddNew)
         Dim person = OpenForm(Of Frm1Person)()
         person.TxtboxLastName.Text = lastName
         person.TxtboxFirstName.Text = firstName
@@ -59,13 +49,6 @@ Public Class PeopleTests
         Return pages
     End Function
 
-    Friend Shared Sub SelectRow(grid As DataGridView, column As String, value As Object)
-        grid.ClearSelection()
-        For Each row As DataGridViewRow In grid.Rows
-            If CStr(row.Cells(column).Value) = CStr(value) Then row.Selected = True
-        Next
-    End Sub
-
     <Fact>
     Public Sub AddPersonFromPeopleShowsThemInTheList()
         Dim id = AddPerson("Baker", "Ann")
@@ -87,7 +70,7 @@ Public Class PeopleTests
         Query("INSERT INTO animals_Table (rescueID, personID, location) VALUES (1, @p0, 'Baker, Ann')", id)
         Dim people = OpenForm(Of Frm1People)()
         SelectRow(people.DgvPeople, "ID", id)
-        ClickOn(people.BtnEdit)
+        Press(people.BtnEdit)
         Dim person = OpenForm(Of Frm1Person)()
         Assert.Equal("Baker", person.TxtboxLastName.Text)
         Assert.Equal("Springfield", person.TxtboxCity.Text)
@@ -107,7 +90,7 @@ Public Class PeopleTests
     <Fact>
     Public Sub PersonSaveWantsALastName()
         LogInHome().BtnPCOs.PerformClick()
-        ClickOn(OpenForm(Of Frm1People)().BtnAddNew)
+        Press(OpenForm(Of Frm1People)().BtnAddNew)
         Dim person = OpenForm(Of Frm1Person)()
         person.TxtboxFirstName.Text = "Ann"
         person.BtnSave.PerformClick()
@@ -151,7 +134,7 @@ Public Class PeopleTests
         Dim history = OpenForm(Of Frm1History)()
         Assert.StartsWith("Baker, Ann", history.lblObjectIdentification.Text)
         search.DgvPeople.Rows(0).Selected = True
-        ClickOn(search.BtnEdit)
+        Press(search.BtnEdit)
         Dim person = OpenForm(Of Frm1Person)()
         person.TxtboxPhone.Text = "555-0101"
         person.BtnSave.PerformClick()
@@ -201,7 +184,7 @@ Public Class PeopleTests
         Dim volunteers = OpenForm(Of Frm1Volunteers)()
         Assert.Equal("1 Active Volunteers", volunteers.lblCount.Text)
         volunteers.dgvVolunteers.Rows(0).Selected = True
-        ClickOn(volunteers.BtnEdit)
+        Press(volunteers.BtnEdit)
         volunteer = OpenForm(Of Frm1Volunteer)()
         Assert.Equal("Weekends", volunteer.TxtboxNotes.Text)
         Assert.True(volunteer.chklstboxSpecialInterests.GetItemChecked(1))
@@ -239,11 +222,11 @@ Public Class PeopleTests
         Dim mailQuery = OpenForm(Of Frm1MailListQuery)()
         mailQuery.chkboxAddedToDatabase.Checked = True
         mailQuery.numupdwnAddedToDatabase.Value = 0
-        ClickOn(mailQuery.lblGo)
+        Press(mailQuery.lblGo)
         Assert.Equal("You must indicate the number of years", mailQuery.lblMessage.Text)
         mailQuery.chkboxAddedToDatabase.Checked = False
         mailQuery.rbNotOnMailList.Checked = True
-        ClickOn(mailQuery.lblGo)
+        Press(mailQuery.lblGo)
         Dim mailLists = OpenForm(Of Frm1MailLists)()
         Assert.Equal(2, mailLists.DgvPeople.Rows.Count)
         SelectRow(mailLists.DgvPeople, "lastName", "Baker")
@@ -256,7 +239,7 @@ Public Class PeopleTests
         LogInHome().BtnMailLists.PerformClick()
         mailQuery = OpenForm(Of Frm1MailListQuery)()
         mailQuery.rbAllGoodEmail.Checked = True
-        ClickOn(mailQuery.lblGo)
+        Press(mailQuery.lblGo)
         mailLists = OpenForm(Of Frm1MailLists)()
         Assert.Equal(1, mailLists.DgvPeople.Rows.Count)
         mailLists.BtnExportToExcel.PerformClick()
@@ -280,11 +263,11 @@ Public Class PeopleTests
         mailQuery.rbAllGoodEmail.Checked = True
         mailQuery.chkboxAddedToDatabase.Checked = True
         mailQuery.numupdwnAddedToDatabase.Value = 1
-        ClickOn(mailQuery.lblGo)
+        Press(mailQuery.lblGo)
         Dim mailLists = OpenForm(Of Frm1MailLists)()
         Assert.Equal(1, mailLists.DgvPeople.Rows.Count)
         mailLists.DgvPeople.Rows(0).Selected = True
-        ClickOn(mailLists.BtnEdit)
+        Press(mailLists.BtnEdit)
         Dim person = OpenForm(Of Frm1Person)()
         person.TxtboxPhone.Text = "555-0101"
         person.BtnSave.PerformClick()
@@ -310,7 +293,7 @@ Public Class PeopleTests
         LogInHome().BtnPCOs.PerformClick()
         Dim people = OpenForm(Of Frm1People)()
         SelectRow(people.DgvPeople, "ID", ann)
-        ClickOn(people.BtnDelete)
+        Press(people.BtnDelete)
         Dim deletePerson = OpenForm(Of Frm1DeletePerson)()
         Assert.Contains("Donations: 1", deletePerson.lblRecords.Text)
         deletePerson.BtnDelete.PerformClick()
@@ -330,7 +313,7 @@ Public Class PeopleTests
         Dim ann = AddPerson("Baker", "Ann")
         Dim people = OpenForm(Of Frm1People)()
         SelectRow(people.DgvPeople, "ID", ann)
-        ClickOn(people.BtnDelete)
+        Press(people.BtnDelete)
         Assert.True(MessageShown("Confirm Deletion of"))
         Assert.Equal(0L, CLng(Scalar("SELECT COUNT(*) FROM people_Table WHERE ID = @p0", ann)))
         Assert.Equal("Ann Baker Deleted", OpenForm(Of Frm1People)().lblMessage.Text)

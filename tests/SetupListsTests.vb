@@ -1,4 +1,3 @@
-Imports System.Reflection
 
 ''' <summary>
 ''' The reference lists: each opened from Home, each entry added, renamed and deleted through the
@@ -12,12 +11,7 @@ Public Class SetupListsTests
 
     ''' <summary>Clicks a Button or a PictureBox used as a button, as the user does.</summary>
     Friend Shared Sub ClickOn(form As Form, controlName As String)
-        Dim c = form.Controls.Find(controlName, True).First()
-        If TypeOf c Is Button Then
-            CType(c, Button).PerformClick()
-        Else
-            c.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
-        End If
+        Press(form.Controls.Find(controlName, True).First())
         Pump()
     End Sub
 

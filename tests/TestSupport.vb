@@ -106,6 +106,35 @@ Public Module TestSupport
         Next
     End Sub
 
+    ''' <summary>Selects the rows whose cell in the column holds the value, as a user does by their row headers.</summary>
+    Public Sub SelectRow(grid As DataGridView, column As Object, value As Object)
+        grid.ClearSelection()
+        Dim found As Boolean = False
+        For Each row As DataGridViewRow In grid.Rows
+            If CStr(row.Cells(column).Value) = CStr(value) Then
+                row.Selected = True
+                found = True
+            End If
+        Next
+        If Not found Then Throw New InvalidOperationException("No row with " & CStr(column) & " = " & CStr(value))
+    End Sub
+
+    ''' <summary>Raises the control's Click, as a click on it does (picture boxes and labels too).</summary>
+    Public Sub ClickOn(ctrl As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(ctrl, New Object() {EventArgs.Empty})
+        Pump()
+    End Sub
+
+    ''' <summary>Clicks a button as a user can (not when disabled or hidden); other controls get their Click raised.</summary>
+    Public Sub Press(ctrl As Control)
+        If TypeOf ctrl Is Button Then
+            DirectCast(ctrl, Button).PerformClick()
+            Pump()
+        Else
+            ClickOn(ctrl)
+        End If
+    End Sub
+
     Public Sub CloseAllForms()
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             f.Dispose()
