@@ -70,7 +70,7 @@ CREATE TABLE animalHealth_Table (
     subjective                   TEXT,
     objective                    TEXT,
     assessment                   TEXT,
-    SOAPPlan                     TEXT,
+    soapPlan                     TEXT,
     vaccineManufacturer          TEXT,
     vaccineSerialNumber          TEXT,
     vaccineExpirationDate        TEXT,

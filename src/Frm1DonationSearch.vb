@@ -256,7 +256,7 @@ Public Class Frm1DonationSearch
     Private Sub chkboxInKind_CheckedChanged(sender As Object, e As EventArgs) Handles chkboxInKind.CheckedChanged
 
         ' In Kind and Electronic are exclusive, so checking one clears the other.
-        chkboxElectronic.CheckState = CheckState.Unchecked
+        If chkboxInKind.Checked Then chkboxElectronic.CheckState = CheckState.Unchecked
 
         dsDonations.Clear()
         If chkboxInKind.Checked Then
@@ -272,7 +272,7 @@ Public Class Frm1DonationSearch
 
         dsDonations.Clear()
 
-        chkboxInKind.CheckState = CheckState.Unchecked
+        If chkboxElectronic.Checked Then chkboxInKind.CheckState = CheckState.Unchecked
 
         If chkboxElectronic.Checked Then
             ' Display a list of donations where there is money involved.

@@ -155,8 +155,8 @@ Public Class Frm1EventPersonnel
         ' The checkbox is appended after the bound columns and shows mailList, and the raw
         ' mailList column is hidden below so the value appears only once.
         Dim chk As New DataGridViewCheckBoxColumn()
-        DgvPeople.Columns.Add(chk)
         chk.DataPropertyName = "mailList"
+        DgvPeople.Columns.Add(chk)
         chk.HeaderText = "Mail List"
         chk.Name = "chk"
         chk.Width = 75

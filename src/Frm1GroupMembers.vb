@@ -145,10 +145,10 @@ Public Class Frm1GroupMembers
         End If
 
         Dim chk As New DataGridViewCheckBoxColumn()
-        DgvPeople.Columns.Add(chk)
         ' Bound through DataPropertyName, so the box shows the mailList value and the raw mailList
         ' column is hidden below.
         chk.DataPropertyName = "mailList"
+        DgvPeople.Columns.Add(chk)
         chk.HeaderText = "Mail List"
         chk.Name = "chk"
         chk.Width = 80
@@ -169,8 +169,8 @@ Public Class Frm1GroupMembers
         End If
 
         Dim addGridColumnForNotes As New DataGridViewTextBoxColumn()
-        DgvPeople.Columns.Add(addGridColumnForNotes)
         addGridColumnForNotes.DataPropertyName = "notes"
+        DgvPeople.Columns.Add(addGridColumnForNotes)
         addGridColumnForNotes.HeaderText = "Notes"
         addGridColumnForNotes.Name = "notesColumn"
         addGridColumnForNotes.Width = 170
@@ -356,8 +356,7 @@ Public Class Frm1GroupMembers
     End Sub
 
     ''' <summary>
-    ''' The parameter has the same name as the global and hides it here. The list is not refreshed
-    ''' here, so it holds whatever the last PopulatePeopleIds call left.
+    ''' The parameter has the same name as the global and hides it here.
     ''' </summary>
     Private Sub AllowSingleSelection(g_navChoice)
         Select Case g_peopleIDs.Count
@@ -405,6 +404,8 @@ Public Class Frm1GroupMembers
     End Sub
 
     Private Sub BtnHistory_Click_1(sender As Object, e As EventArgs) Handles BtnHistory.Click
+        PopulatePeopleIds()
+        If g_peopleIDs.Count = 1 Then peopleDB.SetPCOGlobals()
         g_navChoice = "Frm1History"
         AllowSingleSelection(g_navChoice)
 

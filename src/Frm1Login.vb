@@ -103,7 +103,7 @@ Public Class Frm1Login
             Else
                 If System.IO.File.Exists("C:\TYRDB\zalrinix.db") Then
                     g_DatabaseName = "zalrinix.db"
-                    g_connShelterConnectionString = g_connShelterConnectionString
+                    g_connShelterConnectionString = System.Configuration.ConfigurationManager.ConnectionStrings("SQLDBConnection").ConnectionString
                 Else
                     MessageBox.Show("ZALRINIX Database (zalrinix.db) Not in C:\TYRDB")
                     Return False

@@ -326,7 +326,6 @@ Public Class Frm1MailLists
 
         ' Add a CheckBox column to the DataGridView Control
         Dim dgvChkCol As New DataGridViewCheckBoxColumn
-        DgvPeople.Columns.Add(dgvChkCol)
 
         ' Set the properties of the CheckBox column
         With dgvChkCol
@@ -335,6 +334,7 @@ Public Class Frm1MailLists
             .Name = "chk"
             .Width = 60
         End With
+        DgvPeople.Columns.Add(dgvChkCol)
 
         With DgvPeople.Columns("mailList")
             .Visible = False
@@ -352,7 +352,6 @@ Public Class Frm1MailLists
 
         ' Add a notes column to the DataGridView Control
         Dim dgvNotesCol As New DataGridViewTextBoxColumn
-        DgvPeople.Columns.Add(dgvNotesCol)
 
         ' Set the properties of the notes column
         With dgvNotesCol
@@ -361,6 +360,7 @@ Public Class Frm1MailLists
             .Name = "notesColumn"
             .Width = 200
         End With
+        DgvPeople.Columns.Add(dgvNotesCol)
 
         ' The bound notes column is hidden so notes appear only through notesColumn.
         With DgvPeople.Columns("notes")

@@ -168,8 +168,8 @@ Public Class Frm1Memberships
             ' This checkbox column shows the mailList values, and the raw mailList column is
             ' hidden.
             newCol = New DataGridViewCheckBoxColumn()
-            DgvPeople.Columns.Add(newCol)
             newCol.DataPropertyName = "mailList"
+            DgvPeople.Columns.Add(newCol)
             newCol.HeaderText = "Mail List"
             newCol.Name = "chk"
             newCol.Width = 68
@@ -186,8 +186,8 @@ Public Class Frm1Memberships
             End If
             ' This text column shows notes at a fixed width, and the raw notes column is hidden.
             newNotesCol = New DataGridViewTextBoxColumn()
-            DgvPeople.Columns.Add(newNotesCol)
             newNotesCol.DataPropertyName = "notes"
+            DgvPeople.Columns.Add(newNotesCol)
             newNotesCol.HeaderText = "Notes"
             newNotesCol.Name = "notesColumn"
             newNotesCol.Width = 200

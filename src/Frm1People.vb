@@ -258,8 +258,8 @@ Partial Public Class Frm1People
             ' This check box column is bound to "mailList" and shows that value as a box. The grid
             ' is ReadOnly, so mail-list membership changes only through the Add/Remove actions.
             Dim ChkBoxColumn As New DataGridViewCheckBoxColumn()
-            Me.DgvPeople.Columns.Add(ChkBoxColumn)
             ChkBoxColumn.DataPropertyName = "mailList"
+            Me.DgvPeople.Columns.Add(ChkBoxColumn)
             ChkBoxColumn.HeaderText = "Mail List"
             ChkBoxColumn.Name = "chk"
             ChkBoxColumn.Width = 68
@@ -278,8 +278,8 @@ Partial Public Class Frm1People
                 End If
             End If
             Dim notesBoxColumn As New DataGridViewTextBoxColumn()
-            Me.DgvPeople.Columns.Add(notesBoxColumn)
             notesBoxColumn.DataPropertyName = "notes"
+            Me.DgvPeople.Columns.Add(notesBoxColumn)
             notesBoxColumn.HeaderText = "Notes"
             notesBoxColumn.Name = "notesColumn"
             notesBoxColumn.Width = 200

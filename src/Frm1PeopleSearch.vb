@@ -125,8 +125,8 @@ Public Class Frm1PeopleSearch
         End With
 
         Dim chk = DirectCast(New DataGridViewCheckBoxColumn, DataGridViewCheckBoxColumn)
-        DgvPeople.Columns.Add(chk)
         chk.DataPropertyName = "mailList"
+        DgvPeople.Columns.Add(chk)
         chk.HeaderText = "Mail List"
         chk.Name = "chk"
         chk.Width = 60
@@ -138,8 +138,8 @@ Public Class Frm1PeopleSearch
         End With
 
         Dim txt As DataGridViewTextBoxColumn = DirectCast(New DataGridViewTextBoxColumn, DataGridViewTextBoxColumn)
-        DgvPeople.Columns.Add(txt)
         txt.DataPropertyName = "notes"
+        DgvPeople.Columns.Add(txt)
         txt.HeaderText = "Notes"
         txt.Name = "notesColumn"
         txt.Width = 200

@@ -12,7 +12,7 @@ Public Class DonationsTests
     ''' Adds a donation to the PCO through People's "Donate*" action and Frm1PCODonations, as a
     ''' user does, and leaves Frm1PCODonations open.
     ''' </summary>
-    Private Function Donate(personID As Long, amount As String, Optional electronic As Boolean = False) As Frm1Donation
+    Private Function Donate(personID As Long, amount As String, Optional electronic As Boolean = False, Optional inKind As Boolean = False) As Frm1Donation
         Dim people = OpenForm(Of Frm1People)()
         ' A screen already open is only raised, and picking the same action again does nothing.
         OpenForm(Of Frm1PCODonations)()?.Close()
@@ -26,6 +26,7 @@ Public Class DonationsTests
         donation.dtpDonationDate.Value = Today.Date
         donation.TxtboxAmount.Text = amount
         donation.chkboxElectronic.Checked = electronic
+        donation.chkboxInKind.Checked = inKind
         donation.TxtboxNotes.Text = "Spring appeal"
         donation.BtnSave.PerformClick()
         Pump()
@@ -89,8 +90,9 @@ Public Class DonationsTests
     <Fact>
     Public Sub DonationSearchFindsTheDonationAndOpensItsDonorsHistory()
         Dim id = PeopleTests.AddPerson("Baker", "Ann")
-        PeopleTests.AddPerson("Cole", "Bob")
+        Dim bob = PeopleTests.AddPerson("Cole", "Bob")
         Donate(id, "10", electronic:=True)
+        Donate(bob, "5", inKind:=True)
         CloseAllForms()
         LogInHome().DonationsToolStripMenuItem.PerformClick()
         Dim search = OpenForm(Of Frm1DonationSearch)()
@@ -107,6 +109,12 @@ Public Class DonationsTests
         Dim history = OpenForm(Of Frm1History)()
         Assert.StartsWith("Baker, Ann", history.lblObjectIdentification.Text)
         Assert.Equal(1, history.dgvTransactions.Rows.Count)
+        history.Close()
+        search.chkboxInKind.Checked = True
+        Assert.False(search.chkboxElectronic.Checked)
+        Assert.True(search.chkboxInKind.Checked)
+        search.TxtboxLastName.Text = ""
+        Assert.Equal("Cole", search.dgvDonations.Rows.Cast(Of DataGridViewRow)().Single().Cells(3).Value)
     End Sub
 
     <Fact>

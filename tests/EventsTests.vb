@@ -86,6 +86,7 @@ Public Class EventsTests
 
         Dim personnel = OpenForm(Of Frm1EventPersonnel)()
         SelectRow(personnel.DgvPeople, "lastName", "Donor")
+        Assert.True(CBool(personnel.DgvPeople.SelectedRows(0).Cells("chk").Value))
         personnel.CmbboxNav.SelectedItem = "Record Donation*"
         Dim donation = OpenForm(Of Frm1EventDonation)()
         Assert.Equal("Spring Gala", donation.lblEventName.Text)

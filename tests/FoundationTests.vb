@@ -27,6 +27,12 @@ Public Class FoundationTests
         Assert.Null(OpenForm(Of Frm1Home)())
         loginForm = LogIn("nobody", "wrong")
         Assert.Equal("Invalid User", loginForm.lblMessage.Text)
+        loginForm = LogIn("practice", "wrong")
+        Assert.Equal("Invalid Password", loginForm.lblMessage.Text)
+        LogIn()
+        Assert.NotNull(OpenForm(Of Frm1Home)())
+        Assert.Equal("zalrinix.db", g_DatabaseName)
+        Assert.DoesNotContain("Practice", g_connShelterConnectionString)
     End Sub
 
     <Fact>

@@ -39,11 +39,12 @@ Public Class GroupsTests
         Return OpenForm(Of Frm1GroupMembers)()
     End Function
 
-    Private Shared Function AddMember(members As Frm1GroupMembers, personID As String, position As String) As Frm1GroupMembers
+    Private Shared Function AddMember(members As Frm1GroupMembers, personID As String, position As String, Optional notes As String = "") As Frm1GroupMembers
         Press(members.BtnAddNew)
         Dim add = OpenForm(Of Frm1AddGroupMember)()
         SelectRow(add.DgvPeople, "ID", personID)
         add.TxtboxPositionInGroup.Text = position
+        add.TxtboxNotes.Text = notes
         Press(add.BtnSave)
         Return OpenForm(Of Frm1GroupMembers)()
     End Function
@@ -86,8 +87,18 @@ Public Class GroupsTests
 
         members = AddMember(members, ann, "Chair")
         Assert.Equal("Group Member Added", members.lblMessage.Text)
-        members = AddMember(members, bob, "Member")
+        members = AddMember(members, bob, "Member", "Likes cats")
         Assert.Equal(2, members.DgvPeople.Rows.Count)
+        SelectRow(members.DgvPeople, "personID", bob)
+        Assert.True(CBool(members.DgvPeople.SelectedRows(0).Cells("chk").Value))
+        Assert.Equal("Likes cats", members.DgvPeople.SelectedRows(0).Cells("notesColumn").Value)
+        For Each pair In {({ann, "Archer, Ann"}), ({bob, "Baker, Bob"})}
+            SelectRow(members.DgvPeople, "personID", pair(0))
+            Press(members.BtnHistory)
+            Dim pcoHistory = OpenForm(Of Frm1History)()
+            Assert.StartsWith(pair(1), pcoHistory.lblObjectIdentification.Text)
+            pcoHistory.Close()
+        Next
         Assert.Equal(2L, Scalar("SELECT COUNT(*) FROM groupMembers_Table WHERE groupID = @p0 AND rectype = 'Detail' AND active = 1", groupID))
 
         ' Edit Ann's entry: the form shows her position and saves the new one.

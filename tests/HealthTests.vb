@@ -65,6 +65,8 @@ Public Class HealthTests
         soaps = OpenForm(Of Frm1SOAPs)()
         Assert.Equal("SOAP Saved", soaps.lblMessage.Text)
         Assert.Equal(1, soaps.dgvSOAPs.Rows.Count)
+        Assert.Equal("Plan", soaps.dgvSOAPs.Columns("soapPlan").HeaderText)
+        Assert.False(MessageShown("Error occurred"))
     End Sub
 
     <Fact>

@@ -68,9 +68,12 @@ Public Class MembershipsTests
         NewMembershipType("Individual")
         Dim home = LogInHome()
         Dim ann = NewPerson("Archer", "Ann")
+        Query("UPDATE people_Table SET notes = 'Likes cats' WHERE ID = @p0", ann)
         home.BtnMemberships.PerformClick()
         Dim memberships = OpenForm(Of Frm1Memberships)()
         SelectRow(memberships.DgvPeople, "ID", ann)
+        Assert.True(CBool(memberships.DgvPeople.SelectedRows(0).Cells("chk").Value))
+        Assert.Equal("Likes cats", memberships.DgvPeople.SelectedRows(0).Cells("notesColumn").Value)
         Assert.True(memberships.RadioButton5.Checked)
         memberships.TxtboxAmount.Text = "25"
         Click(memberships.BtnSave)

@@ -144,6 +144,24 @@ Public Class PeopleTests
     End Sub
 
     <Fact>
+    Public Sub MailListAndNotesColumnsShowTheStoredValues()
+        Dim id = AddPerson("Baker", "Ann")
+        Query("UPDATE people_Table SET notes = 'Likes cats' WHERE ID = @p0", id)
+        CloseAllForms()
+        Dim home = LogInHome()
+        home.BtnPCOs.PerformClick()
+        home.PCOsToolStripMenuItem.PerformClick()
+        home.BtnMailLists.PerformClick()
+        Dim mailQuery = OpenForm(Of Frm1MailListQuery)()
+        mailQuery.rbAllGoodMail.Checked = True
+        Press(mailQuery.lblGo)
+        For Each grid In {OpenForm(Of Frm1People)().DgvPeople, OpenForm(Of Frm1PeopleSearch)().DgvPeople, OpenForm(Of Frm1MailLists)().DgvPeople}
+            Assert.True(CBool(grid.Rows(0).Cells("chk").Value))
+            Assert.Equal("Likes cats", grid.Rows(0).Cells("notesColumn").Value)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub ClickingAPersonShowsTheirPhotoThumbnail()
         Dim id = AddPerson("Baker", "Ann")
         Dim png As Byte()
