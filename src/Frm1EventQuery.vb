@@ -32,6 +32,7 @@ Public Class Frm1EventQuery
             GetTheEventList()
             ' This must follow GetTheEventList, since it selects list items by name and finds
             ' nothing until the list is filled.
+            Dim restored As Boolean = cEventQueryScreenVariables.active
             queryScreenVariablesTest()
             If g_eventName = String.Empty Then
             Else
@@ -44,6 +45,11 @@ Public Class Frm1EventQuery
                 Next
             End If
 
+            ' The restored query runs again, so the rows are there to reselect; Go clears the message.
+            If restored Then
+                lblGo_Click(lblGo, EventArgs.Empty)
+                lblMessage.Text = g_message
+            End If
             ' positions cursor on event just updated when entering the update screen again
             If g_peopleIDs.Count > 0 Then
                 ' Column 0 holds the event-table record ID in every layout, so it is compared with
@@ -164,11 +170,11 @@ Public Class Frm1EventQuery
             Select Case cEventQueryScreenVariables.typeOfPersonnel
                 Case "Donor"
                     rbDonors.Checked = True
-                Case "Auction Winners"
+                Case "Auction Winner"
                     rbAuctionWinners.Checked = True
-                Case "Prize Winners"
+                Case "Prize Winner"
                     rbPrizeWinners.Checked = True
-                Case "Volunteer"
+                Case "Event Volunteer"
                     rbVolunteers.Checked = True
                 Case "Supplier"
                     rbSuppliers.Checked = True

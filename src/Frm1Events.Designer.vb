@@ -29,7 +29,11 @@ Partial Class Frm1Events
         Me.BtnAuctionItems = New System.Windows.Forms.Button()
         Me.BtnRaffleItems = New System.Windows.Forms.Button()
         Me.BtnClose = New System.Windows.Forms.Button()
+        Me.components = New System.ComponentModel.Container()
+        Me.PicboxAttachments = New System.Windows.Forms.PictureBox()
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         CType(Me.dgvEvents, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PicboxAttachments, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'lblTitle
@@ -127,6 +131,15 @@ Partial Class Frm1Events
         Me.BtnClose.Text = "Close"
         Me.BtnClose.UseVisualStyleBackColor = True
         '
+        'PicboxAttachments
+        '
+        Me.PicboxAttachments.Location = New System.Drawing.Point(990, 110)
+        Me.PicboxAttachments.Name = "PicboxAttachments"
+        Me.PicboxAttachments.Size = New System.Drawing.Size(40, 37)
+        Me.PicboxAttachments.TabIndex = 9
+        Me.PicboxAttachments.TabStop = False
+        Me.ToolTip1.SetToolTip(Me.PicboxAttachments, "Photos, Documents, etc.")
+        '
         'Frm1Events
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 16.0!)
@@ -142,9 +155,11 @@ Partial Class Frm1Events
         Me.Controls.Add(Me.BtnAuctionItems)
         Me.Controls.Add(Me.BtnRaffleItems)
         Me.Controls.Add(Me.BtnClose)
+        Me.Controls.Add(Me.PicboxAttachments)
         Me.Name = "Frm1Events"
         Me.Text = "Frm1Events"
         CType(Me.dgvEvents, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PicboxAttachments, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -160,4 +175,6 @@ Partial Class Frm1Events
     Friend WithEvents BtnAuctionItems As Button
     Friend WithEvents BtnRaffleItems As Button
     Friend WithEvents BtnClose As Button
+    Friend WithEvents PicboxAttachments As PictureBox
+    Friend WithEvents ToolTip1 As ToolTip
 End Class

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The rescue's events, newest first. Add and Edit open Frm1Event; the other buttons open the
-''' selected event's personnel, sponsorship levels, auction items and raffle items.
+''' selected event's personnel, sponsorship levels, auction items, raffle items and attachments.
 ''' </summary>
 Public Class Frm1Events
     Dim m_requestingForm As String = String.Empty
@@ -108,6 +108,10 @@ Public Class Frm1Events
 
     Private Sub BtnRaffleItems_Click(sender As Object, e As EventArgs) Handles BtnRaffleItems.Click
         OpenForSelectedEvent("Frm1RaffleItems")
+    End Sub
+
+    Private Sub PicboxAttachments_Click(sender As Object, e As EventArgs) Handles PicboxAttachments.Click
+        OpenForSelectedEvent("Frm1Attachments")
     End Sub
 
     ''' <summary>

@@ -154,6 +154,33 @@ Public Class AttachmentsTests
     End Sub
 
     <Fact>
+    Public Sub PhotoAndDocumentAttachedToAnEventAreListedForItAlone()
+        Dim home = LogInHome()
+        Assert.True(eventsDB.InsertEvent(New cEvent With {.eventName = "Spring Gala", .eventDate = New Date(2025, 6, 1), .location = "City Park"}))
+        Dim galaID = CLng(Scalar("SELECT MAX(ID) FROM events_Table"))
+        Assert.True(eventsDB.InsertEvent(New cEvent With {.eventName = "Fun Run", .eventDate = New Date(2025, 7, 1), .location = "Lake"}))
+        home.BtnEvents.PerformClick()
+        Dim events = OpenForm(Of Frm1Events)()
+        SelectRow(events.dgvEvents, "eventName", "Spring Gala")
+        ClickOn(events.PicboxAttachments)
+
+        Dim attachments = OpenForm(Of Frm1Attachments)()
+        Assert.Contains("Spring Gala", attachments.lblObjectIdentification.Text)
+        attachments = AddAttachment(attachments, "Photo", "Stage", "Main stage", NewPhotoFile("stage.png", 200, 100))
+        Dim document = Path.Combine(Directory.GetCurrentDirectory(), "program.pdf")
+        File.WriteAllBytes(document, Text.Encoding.ASCII.GetBytes("%PDF-1.4 program"))
+        attachments = AddAttachment(attachments, "Document", "Program", "Running order", document)
+        Assert.Equal(2, attachments.dgvAttachments.RowCount)
+        Assert.Equal(2L, Scalar("SELECT COUNT(*) FROM artifacts_Table WHERE artifactEntity = 'Event' AND eventID = @p0", galaID))
+        attachments.Close()
+
+        events = OpenForm(Of Frm1Events)()
+        SelectRow(events.dgvEvents, "eventName", "Fun Run")
+        ClickOn(events.PicboxAttachments)
+        Assert.Equal(0, OpenForm(Of Frm1Attachments)().dgvAttachments.RowCount)
+    End Sub
+
+    <Fact>
     Public Sub RescuePhotoTitledLogoShowsAtLogin()
         Dim home = LogInHome()
         Assert.Null(home.picboxLogo.Image)

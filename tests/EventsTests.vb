@@ -186,7 +186,11 @@ Public Class EventsTests
         Assert.Equal(2D, attendee.numupdSpaces.Value)
         attendee.numupdSpaces.Value = 3
         attendee.BtnSave.PerformClick()
-        Assert.Equal("Guest as Attendee modified", OpenForm(Of Frm1EventQuery)().lblMessage.Text)
+        query = OpenForm(Of Frm1EventQuery)()
+        Assert.Equal("Guest as Attendee modified", query.lblMessage.Text)
+        Assert.True(query.rbAttendees.Checked)
+        Assert.Equal(3, query.DgvPeople(5, 0).Value)
+        Assert.True(query.DgvPeople.Rows(0).Selected)
         Dim row = TestSupport.Query("SELECT role, spacesEncumbered, sponsor, donationRecordID FROM eventsPersonnel_Table WHERE personID = @p0", guest).Rows(0)
         Assert.Equal({"Attendee", "3", CStr(donor), CStr(donation)}, row.ItemArray.Select(Function(v) CStr(v)).ToArray())
     End Sub
@@ -246,6 +250,28 @@ Public Class EventsTests
         raffle = OpenForm(Of Frm1RaffleItems)()
         Assert.False(raffle.IsDisposed)
         Assert.Equal("Donation of raffle item deleted", raffle.lblMessage.Text)
+    End Sub
+
+    <Fact>
+    Public Sub QueryShowsTheWinnersAndVolunteersAgainAfterAnEdit()
+        Dim home = LogInHome()
+        Dim gala = NewEvent("Spring Gala")
+        Dim pat = NewPerson("Winner", "Pat")
+        home.EventPersonnelToolStripMenuItem1.PerformClick()
+        Dim roles = {"Auction Winner", "Prize Winner", "Event Volunteer"}
+        Dim roleButtons = Function(q As Frm1EventQuery) {q.rbAuctionWinners, q.rbPrizeWinners, q.rbVolunteers}
+        For i = 0 To 2
+            Connect(gala, pat, roles(i), amount:=40)
+            Dim query = OpenForm(Of Frm1EventQuery)()
+            roleButtons(query)(i).Checked = True
+            ClickOn(query.lblGo)
+            query.DgvPeople.Rows(0).Selected = True
+            ClickOn(query.BtnEdit)
+            OpenForm(Of Frm1EventOther)().BtnSave.PerformClick()
+            query = OpenForm(Of Frm1EventQuery)()
+            Assert.True(roleButtons(query)(i).Checked, roles(i))
+            Assert.Equal(1, query.DgvPeople.RowCount)
+        Next
     End Sub
 
     <Fact>
