@@ -222,7 +222,7 @@ Public Class Frm1MilestoneDetail
 
                 Else
                     'this scenario occurs when the user has saved the record during runtime
-                    currency = Convert.ToDecimal(dsSingleAnimalMilestone.Tables("dtAnimalMilestoneRec").Rows(0)("amount")).ToString(" 0.00")
+                    currency = Convert.ToDecimal(dsSingleAnimalMilestone.Tables("dtAnimalMilestoneRec").Rows(0)("amount")).ToString(" 0.00;-0.00")
                 End If
             Else
                 ' A null amount is treated as zero so the check below leaves the box empty.

@@ -503,8 +503,7 @@ Public Class Frm1NewMilestone
             TxtboxAmount.Text = String.Empty
             dtpDate.Enabled = True
             dtpDate.Focus()
-            ' The people grid is not reloaded here. It shows whatever list the previously checked
-            ' button loaded, or nothing if none did.
+            GetThePeopleGrid()
             DgvPeople.ClearSelection()
         End If
     End Sub

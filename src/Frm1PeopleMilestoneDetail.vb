@@ -62,15 +62,15 @@ Public Class Frm1PeopleMilestoneDetail
             If dtAnimalMilestoneRec.Tables("dtAnimalMilestoneRec").Rows(0)("amount").ToString.StartsWith("$") Then
                 amtStr = dtAnimalMilestoneRec.Tables("dtAnimalMilestoneRec").Rows(0)("amount").ToString.Remove(0, 1)
             Else
-                amtStr = Convert.ToDecimal(dtAnimalMilestoneRec.Tables("dtAnimalMilestoneRec").Rows(0)("amount")).ToString(" 0.00")
+                amtStr = Convert.ToDecimal(dtAnimalMilestoneRec.Tables("dtAnimalMilestoneRec").Rows(0)("amount")).ToString(" 0.00;-0.00")
             End If
         Else
             amtStr = "0"
         End If
 
         ' A null amount, or one equal to zero, shows as an empty box. A "$" prefix is stripped.
-        ' Other amounts are formatted as " 0.00", so 12.5 shows " 12.50" and 12 shows " 12" once
-        ' ".00" is dropped.
+        ' Other amounts are formatted as " 0.00;-0.00", so 12.5 shows " 12.50", 12 shows " 12" and
+        ' a refund of -50 shows "-50" once ".00" is dropped.
         If CDbl(amtStr) = 0.0 Then
             Me.TxtboxAmount.Text = String.Empty
         Else

@@ -217,9 +217,12 @@ Public Class Frm1Person
             g_message = personName & " added"
         Else
             Dim personID As Integer = CInt(g_peopleIDs(0))
-            ' OnEmailList reads g_recordID; it tells whether the mail list choice changed.
+            ' OnEmailList reads g_recordID; it tells whether the mail list choice changed. The
+            ' requester's g_recordID is put back afterwards.
+            Dim requesterRecordID = g_recordID
             g_recordID = personID
             Dim wasOnMailList As Boolean = peopleDB.OnEmailList()
+            g_recordID = requesterRecordID
             If Not peopleDB.UpdatePerson(person, personID) Then
                 MessageBox.Show("Error occurred modifying record", "Error", MessageBoxButtons.OK)
                 Exit Sub

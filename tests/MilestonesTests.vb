@@ -44,6 +44,25 @@ Public Class MilestonesTests
         Pump()
     End Sub
 
+    ''' <summary>The animal's milestones, opened from the animal search's History.</summary>
+    Private Function AnimalMilestones(animalID As Long) As Frm1Milestones
+        forwardNav("Frm1AnimalSearch")
+        Dim search = OpenForm(Of Frm1AnimalSearch)()
+        SelectRow(search.DgvAnimals, "ID", animalID)
+        search.BtnHistory.PerformClick()
+        Return OpenForm(Of Frm1Milestones)()
+    End Function
+
+    ''' <summary>The + button of Frm1NewMilestone: a new person saved in Frm1Person, back on the milestone.</summary>
+    Private Function AddPersonOnTheWay(newMilestone As Frm1NewMilestone, lastName As String) As Frm1NewMilestone
+        ClickOn(newMilestone.BtnAddNew)
+        Dim person = OpenForm(Of Frm1Person)()
+        person.TxtboxLastName.Text = lastName
+        person.BtnSave.PerformClick()
+        Pump()
+        Return OpenForm(Of Frm1NewMilestone)()
+    End Function
+
     Private Function AnimalRow(id As Long) As DataRow
         Return Query("SELECT available, lastMilestone, location, personID FROM animals_Table WHERE ID = @p0", id).Rows(0)
     End Function
@@ -118,11 +137,33 @@ Public Class MilestonesTests
         ret.BtnSave.PerformClick()
         Assert.Equal("You must enter notes", ret.lblMessage.Text)
         ret.TxtboxNotes.Text = "Allergic"
+        ret.TxtboxAmount.Text = "-50"
         ret.BtnSave.PerformClick()
         Pump()
         Assert.Equal("Adoption Return", LastMilestone(rex)("milestoneType"))
         Assert.True(CBool(AnimalRow(rex)("available")))
         Assert.Equal("Adoption Return", AnimalRow(rex)("lastMilestone"))
+
+        ' The refund shows and is kept in both milestone details.
+        PeopleAction(smith, "History*")
+        Dim history = OpenForm(Of Frm1History)()
+        SelectRow(history.dgvTransactions, "Type", "Adoption Return")
+        ClickOn(history.BtnEdit)
+        Dim peopleDetail = OpenForm(Of Frm1PeopleMilestoneDetail)()
+        Assert.Equal("-50", peopleDetail.TxtboxAmount.Text)
+        Assert.Equal("Allergic", peopleDetail.TxtboxNotes.Text)
+        peopleDetail.TxtboxNotes.Text = "Allergic to cats"
+        peopleDetail.BtnSave.PerformClick()
+        Assert.Equal(-50.0, CDbl(LastMilestone(rex)("amount")))
+        Dim milestones = AnimalMilestones(rex)
+        SelectRow(milestones.dgvMilestones, "milestoneType", "Adoption Return")
+        ClickOn(milestones.BtnEdit)
+        Dim detail = OpenForm(Of Frm1MilestoneDetail)()
+        Assert.Equal("-50", detail.TxtboxAmount.Text)
+        detail.TxtboxNotes.Text = "Allergic"
+        detail.BtnSave.PerformClick()
+        Assert.Equal(-50.0, CDbl(LastMilestone(rex)("amount")))
+        Assert.DoesNotContain(MessagesShown, Function(m) m.Contains("Error"))
     End Sub
 
     <Fact>
@@ -225,11 +266,7 @@ Public Class MilestonesTests
         LogInHome()
         Dim rex = AddAnimal("Rex")
         Dim other = AddPerson("Other Rescue", rescue:=True)
-        forwardNav("Frm1AnimalSearch")
-        Dim search = OpenForm(Of Frm1AnimalSearch)()
-        SelectRow(search.DgvAnimals, "ID", rex)
-        search.BtnHistory.PerformClick()
-        ClickOn(OpenForm(Of Frm1Milestones)().BtnAddNew)
+        ClickOn(AnimalMilestones(rex).BtnAddNew)
         Dim newMilestone = OpenForm(Of Frm1NewMilestone)()
         newMilestone.rbTransfer.Checked = True
         SelectRow(newMilestone.DgvPeople, "ID", other)
@@ -267,13 +304,7 @@ Public Class MilestonesTests
         ClickOn(OpenForm(Of Frm1Milestones)().BtnAddNew)
         Dim newMilestone = OpenForm(Of Frm1NewMilestone)()
         newMilestone.rbAdoption.Checked = True
-        ClickOn(newMilestone.BtnAddNew)
-        Dim person = OpenForm(Of Frm1Person)()
-        person.TxtboxLastName.Text = "Smith"
-        person.BtnSave.PerformClick()
-        Pump()
-
-        newMilestone = OpenForm(Of Frm1NewMilestone)()
+        newMilestone = AddPersonOnTheWay(newMilestone, "Smith")
         Assert.True(newMilestone.rbAdoption.Checked)
         Assert.Equal("Smith added", newMilestone.lblMessage.Text)
         SelectRow(newMilestone.DgvPeople, "lastName", "Smith")
@@ -289,6 +320,22 @@ Public Class MilestonesTests
         Pump()
         Assert.Equal(0, OpenForm(Of Frm1Animals)().DgvAnimals.Rows.Count)
         Assert.Empty(MessagesShown)
+    End Sub
+
+    <Fact>
+    Public Sub ReturnedToOwnerWithTheOwnerAddedOnTheWay()
+        LogInHome()
+        Dim rex = AddAnimal("Rex")
+        ClickOn(AnimalMilestones(rex).BtnAddNew)
+        Dim newMilestone = OpenForm(Of Frm1NewMilestone)()
+        newMilestone.rbReturnedToOwner.Checked = True
+        newMilestone = AddPersonOnTheWay(newMilestone, "Owens")
+        Assert.True(newMilestone.rbReturnedToOwner.Checked)
+        SelectRow(newMilestone.DgvPeople, "lastName", "Owens")
+        newMilestone.BtnSave.PerformClick()
+        Pump()
+        Assert.Equal("Returned to Owner", LastMilestone(rex)("milestoneType"))
+        Assert.Equal(Scalar("SELECT ID FROM people_Table WHERE lastName = 'Owens'"), LastMilestone(rex)("personID"))
     End Sub
 
     <Fact>
@@ -375,6 +422,16 @@ Public Class MilestonesTests
         ClickOn(fosters.BtnEdit)
         Dim detail = OpenForm(Of Frm1MilestoneDetail)()
         Assert.Equal("Foster", detail.lblTitle.Text)
+        ' A person edit on the way brings the same milestone back.
+        SelectRow(detail.DgvPeople, "ID", smith)
+        ClickOn(detail.BtnEdit)
+        Dim person = OpenForm(Of Frm1Person)()
+        person.TxtboxPhone.Text = "555-0101"
+        person.BtnSave.PerformClick()
+        Pump()
+        detail = OpenForm(Of Frm1MilestoneDetail)()
+        Assert.Equal("Foster", detail.lblTitle.Text)
+        Assert.Equal("555-0101", Scalar("SELECT phone FROM people_Table WHERE ID = @p0", smith))
         detail.TxtboxNotes.Text = "Until June"
         detail.BtnSave.PerformClick()
         Pump()
