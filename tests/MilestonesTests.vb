@@ -163,7 +163,7 @@ Public Class MilestonesTests
         detail.TxtboxNotes.Text = "Allergic"
         detail.BtnSave.PerformClick()
         Assert.Equal(-50.0, CDbl(LastMilestone(rex)("amount")))
-        Assert.DoesNotContain(MessagesShown, Function(m) m.Contains("Error"))
+        Assert.False(MessageShown("Error"))
     End Sub
 
     <Fact>
