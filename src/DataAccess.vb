@@ -50,6 +50,7 @@ Public Class DataAccess
             Return ds
         Catch ex As Exception
             Dim strError As String = ex.Message
+            CommonHelper.WriteErrorLog("Error occurred: DataAccess.ExecuteDataSet: " & ex.Message & " : " & ex.StackTrace & Environment.NewLine & cmd.CommandText)
             Return Nothing
         Finally
             If cn.State = ConnectionState.Open Then cn.Close()
@@ -106,6 +107,7 @@ Public Class DataAccess
             Return dt
         Catch ex As Exception
             Dim strError As String = ex.Message
+            CommonHelper.WriteErrorLog("Error occurred: DataAccess.ExecuteDataTable: " & ex.Message & " : " & ex.StackTrace & Environment.NewLine & cmd.CommandText)
             Return Nothing
         Finally
             If cn.State = ConnectionState.Open Then cn.Close()
@@ -136,6 +138,7 @@ Public Class DataAccess
             Return dt
         Catch ex As Exception
             Dim strError As String = ex.Message
+            CommonHelper.WriteErrorLog("Error occurred: DataAccess.ExecuteDataTable: " & ex.Message & " : " & ex.StackTrace & Environment.NewLine & sql)
             Return Nothing
         Finally
             If cn.State = ConnectionState.Open Then cn.Close()
@@ -289,6 +292,7 @@ Public Class DataAccess
             cn.Close()
         Catch ex As Exception
             Dim strError As String = ex.Message
+            CommonHelper.WriteErrorLog("Error occurred: DataAccess.ExecuteScalar: " & ex.Message & " : " & ex.StackTrace & Environment.NewLine & sql)
             result = Nothing
         Finally
             If cn.State = ConnectionState.Open Then cn.Close()
@@ -315,6 +319,7 @@ Public Class DataAccess
             cn.Close()
         Catch ex As Exception
             Dim strError As String = ex.Message
+            CommonHelper.WriteErrorLog("Error occurred: DataAccess.ExecuteScalar: " & ex.Message & " : " & ex.StackTrace & Environment.NewLine & cmd.CommandText)
             result = Nothing
         Finally
             If cn.State = ConnectionState.Open Then cn.Close()
@@ -340,6 +345,7 @@ Public Class DataAccess
             Return True
         Catch ex1 As Exception
             Dim strError As String = ex1.Message
+            CommonHelper.WriteErrorLog("Error occurred: DataAccess.ExecuteNonQuery: " & ex1.Message & " : " & ex1.StackTrace & Environment.NewLine & cmd.CommandText)
             Return False
         Finally
             If cn.State = ConnectionState.Open Then cn.Close()
@@ -384,7 +390,7 @@ Public Class DataAccess
             For Each de As DictionaryEntry In data
                 valueList += (delim & de.Key)
                 parmList += (delim & "@" & de.Key)
-                crumbs += (delim & " v=" & de.Value & "|")
+                crumbs += (delim & " v=" & Convert.ToString(de.Value) & "|")
                 delim = ","
 
                 If de.Value Is Nothing Then
@@ -418,6 +424,7 @@ Public Class DataAccess
                 dbConnection.Close()
             Catch ex2 As Exception
                 Dim strError As String = ex2.Message
+                CommonHelper.WriteErrorLog("Error occurred: DataAccess.InsertRecord: " & ex2.Message & " : " & ex2.StackTrace & Environment.NewLine & strSQL)
                 result = False
             End Try
 
@@ -450,7 +457,7 @@ Public Class DataAccess
 
                 For Each de As DictionaryEntry In data
                     strSQL += (delim & de.Key & "=@" & de.Key)
-                    crumbs += (delim & " v=" & de.Value & "|")
+                    crumbs += (delim & " v=" & Convert.ToString(de.Value) & "|")
                     delim = ","
 
                     If de.Value Is Nothing Then
@@ -467,14 +474,15 @@ Public Class DataAccess
                 dbConnection.Open()
 
                 Dim n As Integer = cmd.ExecuteNonQuery()
+                _intRowsAffected = n
                 If n > 0 Then
-                    _intRowsAffected = n
                     result = True
                 End If
 
                 dbConnection.Close()
             Catch ex As Exception
                 Dim strError As String = ex.Message
+                CommonHelper.WriteErrorLog("Error occurred: DataAccess.UpdateRecord: " & ex.Message & " : " & ex.StackTrace & Environment.NewLine & strSQL)
                 result = False
             End Try
 
@@ -506,13 +514,14 @@ Public Class DataAccess
 
                 dbConnection.Open()
                 Dim n As Integer = cmd.ExecuteNonQuery()
+                _intRowsAffected = n
                 If n > 0 Then
-                    _intRowsAffected = n
                     result = True
                 End If
                 dbConnection.Close()
             Catch ex As Exception
                 Dim strError As String = ex.Message
+                CommonHelper.WriteErrorLog("Error occurred: DataAccess.DeleteRecord: " & ex.Message & " : " & ex.StackTrace & Environment.NewLine & strSQL)
                 result = False
             Finally
                 If dbConnection.State = ConnectionState.Open Then dbConnection.Close()
