@@ -93,7 +93,7 @@ Module DiaryDB
 
         Catch ex As Exception
                 Call CommonHelper.WriteErrorLog("Error occurred: diaryDB.AddDiaryRecord: " & ex.Message & " : " & ex.StackTrace &
-                                      Environment.NewLine & blnResult & " : " & g_connShelterConnectionString)
+                                      Environment.NewLine & sql & " : " & g_connShelterConnectionString)
         End Try
 
         Return blnResult
@@ -146,7 +146,7 @@ Module DiaryDB
 
         Catch ex As Exception
             Call CommonHelper.WriteErrorLog("Error occurred: diaryDB.DeleteDiaryRecord: " & ex.Message & " : " & ex.StackTrace &
-                                  Environment.NewLine & DeleteDiaryRecord & " : " & g_connShelterConnectionString)
+                                  Environment.NewLine & sql & " : " & g_connShelterConnectionString)
         End Try
 
         ' Assigning to the function name sets the return value. It is False when the delete threw.
