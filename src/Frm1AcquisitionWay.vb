@@ -35,6 +35,8 @@ Public Class Frm1AcquisitionWay
             SetInitialValues()
         Catch ex As Exception
             CommonHelper.WriteErrorLog("Error occurred:  Frm1AcquisitionWay.Frm1AcquisitionWay_Load: " & ex.Message & " : " & ex.StackTrace)
+            Me.TxtboxAcquisitionWay.Enabled = False
+            BtnSave.Enabled = False
             MessageBox.Show("Error occurred during form loading")
         End Try
     End Sub
@@ -69,7 +71,7 @@ Public Class Frm1AcquisitionWay
             End If
         Catch ex As Exception
             tempMessage = ex.Message
-            MessageBox.Show("Error")
+            Throw
         End Try
 
     End Sub
@@ -171,7 +173,9 @@ Public Class Frm1AcquisitionWay
 
         Catch ex As Exception
             tempMessage = ex.Message
+            CommonHelper.WriteErrorLog("Error occurred:  Frm1AcquisitionWay.BtnSave_Click: " & ex.Message & " : " & ex.StackTrace)
             MessageBox.Show("Error")
+            Exit Sub
         End Try
 
         navigation.backwardNav()
