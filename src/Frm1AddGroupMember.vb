@@ -254,6 +254,7 @@ Public Class Frm1AddGroupMember
 
         Catch ex As Exception
             Dim test = ex.Message
+            WriteErrorLog("Error occurred:  Frm1AddGroupMember.BtnSave_Click " & ex.Message & " : " & ex.StackTrace)
             MessageBox.Show("Error")
         End Try
     End Sub
