@@ -144,6 +144,7 @@ Public Class Frm1AnimalReport
                     e.HasMorePages = True
                 Else
                     m_animalPointer = 0
+                    Array.Clear(behaviorArray, 0, behaviorArray.Length)
                     e.HasMorePages = False
                 End If
 
