@@ -120,11 +120,12 @@ Public Class Frm1AnimalSearch
         ' Stopping here makes the tick run once per pause; otherwise the filter would be reapplied
         ' every 500 ms.
         Timer1.Stop()
+        If dsAnimals Is Nothing Then Exit Sub
         Dim sExpression As String
         ' Single quotes are doubled so text such as O'Brien cannot end the string literal in the
         ' filter expression. ID, name, type and gender match as prefixes ("Bel" finds "Bella");
         ' breed and notes match anywhere in the value. All six conditions must hold.
-        sExpression = String.Format("otherIDNo LIKE '{0}*' AND animalName LIKE '{1}*' AND animal LIKE '{2}*' AND breed LIKE '%{3}%' AND gender LIKE '{4}*' AND description LIKE '%{5}%'", TxtboxOtherIDNo.Text.Replace("'", "''"), TxtboxAnimalName.Text.Replace("'", "''"), TxtboxAnimal.Text.Replace("'", "''"), TxtboxBreed.Text.Replace("'", "''"), TxtboxGender.Text.Replace("'", "''"), TxtboxDescription.Text.Replace("'", "''"))
+        sExpression = String.Format("ISNULL(otherIDNo, '') LIKE '{0}*' AND animalName LIKE '{1}*' AND animal LIKE '{2}*' AND ISNULL(breed, '') LIKE '%{3}%' AND ISNULL(gender, '') LIKE '{4}*' AND ISNULL(description, '') LIKE '%{5}%'", EscapeLikeValue(TxtboxOtherIDNo.Text), EscapeLikeValue(TxtboxAnimalName.Text), EscapeLikeValue(TxtboxAnimal.Text), EscapeLikeValue(TxtboxBreed.Text), EscapeLikeValue(TxtboxGender.Text), EscapeLikeValue(TxtboxDescription.Text))
         ' The grid is bound to the table, which shows the table's DefaultView, so setting its
         ' RowFilter narrows the grid without reloading data.
         dsAnimals.Tables("dtAnimals").DefaultView.RowFilter = sExpression

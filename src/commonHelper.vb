@@ -14,6 +14,12 @@ Public Class CommonHelper
         Return "'" & Replace(pString, "'", "''") & "'"
     End Function
 
+    Public Shared Function EscapeLikeValue(value As String) As String
+        ' For a DataView LIKE pattern: wildcards and brackets are wrapped in brackets so they match
+        ' literally, and single quotes are doubled, so 50% becomes 50[%] and O'Brien O''Brien.
+        Return Regex.Replace(value, "[\[\]*%]", "[$0]").Replace("'", "''")
+    End Function
+
     Public Shared Function StrDoubleQuote(str As String) As String
         Return """" & str & """"
     End Function
