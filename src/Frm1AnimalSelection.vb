@@ -50,7 +50,7 @@ Public Class Frm1AnimalSelection
         ' Clearing the old set also empties the table the grid is still bound to. A new list with
         ' no rows therefore leaves no stale rows on screen, because Fillgrid is skipped in that
         ' case.
-        dsAnimals.Clear()
+        If Not (dsAnimals Is Nothing) Then dsAnimals.Clear()
         Dim animalTitle As String = "All"
         Dim animalValue As String = "All"
 
@@ -72,7 +72,7 @@ Public Class Frm1AnimalSelection
             Fillgrid()
 
         End If
-        lblAnimalCount.Text = dsAnimals.Tables("dtAnimals").Rows.Count & " " & strPopulationControl
+        lblAnimalCount.Text = If(dsAnimals Is Nothing, 0, dsAnimals.Tables("dtAnimals").Rows.Count) & " " & strPopulationControl
 
         TxtboxAnimalName.Focus()
     End Sub
