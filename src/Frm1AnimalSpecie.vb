@@ -75,8 +75,10 @@ Public Class Frm1AnimalSpecie
             End If
 
         Catch ex As Exception
-            Dim msg As String = ex.Message
+            CommonHelper.WriteErrorLog("Error occurred:  Frm1AnimalSpecie.getAnimalSpecies: " & ex.Message & " : " & ex.StackTrace)
             MessageBox.Show("Error")
+            ' The record did not load, so saving would write an empty species with a stale type.
+            BtnSave.Enabled = False
         End Try
     End Sub
     Private Sub Me_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
@@ -186,10 +188,12 @@ Public Class Frm1AnimalSpecie
                 End Select
 
             Catch ex As Exception
-                Dim msg As String = ex.Message
+                CommonHelper.WriteErrorLog("Error occurred:  Frm1AnimalSpecie.BtnSave_Click: " & ex.Message & " : " & ex.StackTrace)
                 MessageBox.Show("Error")
+                ' The form stays open with its edits.
+                Return
             End Try
-            ' This runs whether the save succeeded, failed or threw. The outcome is left only in
+            ' This runs whether the save succeeded or failed. The outcome is left only in
             ' g_message.
             navigation.backwardNav()
             Me.Close()
