@@ -73,8 +73,10 @@ Public Class Frm1AnimalType
                 End If
             End If
         Catch ex As Exception
-            Dim x As String = ex.Message
+            CommonHelper.WriteErrorLog("Error occurred:  Frm1AnimalType.getAnimalType: " & ex.Message & " : " & ex.StackTrace)
             MessageBox.Show("Error")
+            TxtboxAnimalType.Enabled = False
+            BtnSave.Enabled = False
         End Try
     End Sub
 
@@ -137,10 +139,11 @@ Public Class Frm1AnimalType
                 '
                 animalsDB.GetAnimalTypes(g_rescueID)
             Catch ex As Exception
-                Dim x As String = ex.Message
+                CommonHelper.WriteErrorLog("Error occurred:  Frm1AnimalType.BtnSave_Click: " & ex.Message & " : " & ex.StackTrace)
                 MessageBox.Show("Error")
+                Return
             End Try
-            ' This is outside the Try, so navigation and closing still happen after a failed save.
+            ' This is outside the Try, so navigation and closing still happen when the save call returns False.
             navigation.backwardNav()
             Me.Close()
         End If
