@@ -188,7 +188,7 @@ Public Class Frm1AuctionItems
                     g_itemIDs.Add(dgvItems.Rows(i).Cells(0).Value)
                     g_peopleIDs.Add(dgvItems.Rows(i).Cells(1).Value)
                     g_peopleNames.Add(dgvItems.Rows(i).Cells(2).Value)
-                    g_itemNames.Add(dgvItems.Rows(i).Cells(1).Value)
+                    g_itemNames.Add(dgvItems.Rows(i).Cells("auctionRaffleItem").Value)
                     g_rowNumbers.Add(i)
                 End If
             Next
