@@ -134,11 +134,6 @@ Public Class Frm1Backups
         If getRecordByBackupID() Then
             Dim s_projectBackupPath As String = "C:\ZALRINIX-Backup"
             Dim d_backupFolderPath As New DirectoryInfo(s_projectBackupPath)
-            If d_backupFolderPath.Exists Then
-                ' The target folder is cleared first because CopyDirectory without overwrite fails
-                ' on files already in the destination.
-                System.IO.Directory.Delete(s_projectBackupPath, True)
-            End If
             dsBackups = backupsDB.getSingleBackupInfo("dtBackups")
             Dim rs_backupPath As String
             Dim rs_backupFileName As String
@@ -165,6 +160,11 @@ Public Class Frm1Backups
                     Select Case result
                         Case DialogResult.Yes
                             Try
+                                If d_backupFolderPath.Exists Then
+                                    ' The target folder is cleared first because CopyDirectory without overwrite fails
+                                    ' on files already in the destination.
+                                    System.IO.Directory.Delete(s_projectBackupPath, True)
+                                End If
                                 My.Computer.FileSystem.CopyDirectory(rs_fullbackupPath, s_projectBackupPath)
                                 ' g_message is shown by the form opened next, the same way
                                 ' SetFormCommonCode shows it here.
@@ -289,6 +289,7 @@ Public Class Frm1Backups
                             Me.Close()
                         Else
                             g_message = "Error - Reference to Backup Not Deleted"
+                            lblMessage.Text = g_message
                         End If
                     ElseIf result = DialogResult.Cancel Then
                         Return
