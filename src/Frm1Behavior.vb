@@ -82,7 +82,11 @@ Public Class Frm1Behavior
 
         Catch ex As Exception
             msg = ex.Message
+            WriteErrorLog("Error occurred:  Frm1Behavior.getBehavior: " & msg & " : " & ex.StackTrace)
             MessageBox.Show("Error")
+            TxtboxAnimalBehavior.ReadOnly = True
+            BtnSave.Enabled = False
+            BtnDelete.Enabled = False
         End Try
 
     End Sub
