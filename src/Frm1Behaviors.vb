@@ -234,10 +234,10 @@ Public Class Frm1Behaviors
                 If dgvBehaviors.Rows(i).Selected Then
                     ' Holds the text of the last selected row in grid order, which names the
                     ' behavior in the single-deletion prompt and message.
-                    selectedBehavior = dgvBehaviors(1, i).Value.ToString
+                    selectedBehavior = Convert.ToString(dgvBehaviors(1, i).Value)
                     ' Only IDs that pass this check are collected, so the multiple-or-single
                     ' choice below counts collected IDs, not selected rows.
-                    If Not IsDBNull(dgvBehaviors(0, i)) Then 'drop row if ID is null
+                    If Not String.IsNullOrEmpty(Convert.ToString(dgvBehaviors(0, i).Value)) Then 'drop row if ID is null
                         globals.g_recordIDs.Add(CStr(dgvBehaviors(0, i).Value))
                     End If
                 End If
