@@ -56,6 +56,8 @@ Public Class Frm1ClinicsVet
             End If
         Catch ex As Exception
             Dim test = ex.Message
+            CommonHelper.WriteErrorLog("Error occurred:  Frm1ClinicsVet.getVetType: " & ex.Message & " : " & ex.StackTrace)
+            BtnSave.Enabled = False
             MessageBox.Show("Error")
         End Try
     End Sub
