@@ -4,6 +4,7 @@ Public Class Frm1DeactivateGroupMember
     Private m_initialDateActive As Date = Today.Date
     Private m_initialDateInActive As Date = Today.Date
     Private m_initialNotes As String = String.Empty
+    Private m_detailInserted As Boolean = False
     Private Sub Frm1DeactivateGroupMember_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             lblTitle.Text = "Deactivate Group Member"
@@ -153,10 +154,13 @@ Public Class Frm1DeactivateGroupMember
                     record.rectype = "Detail"
                     record.positionInGroup = TxtboxPositionInGroup.Text.Trim
 
-                    result = groupsDB.InsertDetailRecord(record)
-                    If result = False Then
-                        MessageBox.Show("Error occurred adding detail record", "Error", MessageBoxButtons.OK)
-                        Exit Sub
+                    If Not m_detailInserted Then
+                        result = groupsDB.InsertDetailRecord(record)
+                        If result = False Then
+                            MessageBox.Show("Error occurred adding detail record", "Error", MessageBoxButtons.OK)
+                            Exit Sub
+                        End If
+                        m_detailInserted = True
                     End If
 
                     result = cGroupMember.updateTheMasterRecord()
