@@ -22,6 +22,8 @@ Public Class Frm1DiaryEntry
 
             BtnSave.Focus()
         Catch ex As Exception
+            SetInitialValues()
+            lblMessage.Text = "Error - unable to load diary entry: " & ex.Message
         End Try
     End Sub
     Private Sub SetFormCommonCode()
