@@ -519,7 +519,7 @@ Public Class Frm1EventDonation
 
             'amount
             eventPersonnelInfo.amount = CDec(IIf(Not String.IsNullOrEmpty(TxtboxAmount.Text) AndAlso IsNumeric(TxtboxAmount.Text),
-                                        Convert.ToDecimal(TxtboxAmount.Text),
+                                        CDec(TxtboxAmount.Text),
                                              0))
 
             'electronic
@@ -831,6 +831,7 @@ Public Class Frm1EventDonation
     ''' buttons on its own. This handler clears them, zeroes the count and disables it.
     ''' </summary>
     Private Sub rbClear_CheckedChanged(sender As Object, e As EventArgs) Handles rbClear.CheckedChanged
+        If Not rbClear.Checked Then Exit Sub
         rb1.Checked = False
         rb2.Checked = False
         rb3.Checked = False
