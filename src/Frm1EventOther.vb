@@ -255,7 +255,7 @@ Public Class Frm1EventOther
             If TxtboxAmount.Text.Trim = String.Empty Then
                 eventPersonnel.amount = 0
             Else
-                eventPersonnel.amount = Convert.ToDecimal(TxtboxAmount.Text)
+                eventPersonnel.amount = CDec(TxtboxAmount.Text)
             End If
 
             eventPersonnel.notes = CStr(IIf(Not String.IsNullOrEmpty(TxtboxNotes.Text), TxtboxNotes.Text.Trim, String.Empty))
