@@ -259,7 +259,7 @@ Public Class Frm1EventPersonnelSearch
         ' and notes match anywhere in it. An empty box turns into a bare wildcard for that column.
         Dim expression As String =
           String.Format(
-            "lastName Like '{0}*' AND firstName LIKE '{1}*' AND eventName LIKE '{2}*' AND role LIKE '{3}*' AND sponsorshipLevel LIKE '{4}*' AND auctionRaffleItem LIKE '%{5}%' AND  notes LIKE '%{6}%'", TxtboxLastName.Text.Replace("'", "''"), TxtboxFirstName.Text.Replace("'", "''"), TxtboxEvent.Text.Replace("'", "''"), TxtboxRole.Text.Replace("'", "''"), TxtboxSponsorship.Text.Replace("'", "''"), TxtboxAuctionItems.Text.Replace("'", "''"), TxtboxNotes.Text.Replace("'", "''"))
+            "lastName Like '{0}*' AND firstName LIKE '{1}*' AND eventName LIKE '{2}*' AND role LIKE '{3}*' AND sponsorshipLevel LIKE '{4}*' AND auctionRaffleItem LIKE '%{5}%' AND  notes LIKE '%{6}%'", EscapeLikeValue(TxtboxLastName.Text), EscapeLikeValue(TxtboxFirstName.Text), EscapeLikeValue(TxtboxEvent.Text), EscapeLikeValue(TxtboxRole.Text), EscapeLikeValue(TxtboxSponsorship.Text), EscapeLikeValue(TxtboxAuctionItems.Text), EscapeLikeValue(TxtboxNotes.Text))
 
 
         ' The grid is bound to this table, so it shows the table's DefaultView and the new filter
