@@ -192,15 +192,13 @@ Public Class Frm1Group
                     Else
                         g_message = "Error"
                     End If
-                    navigation.backwardNav()
-                    Me.Close()
                 End If
+                navigation.backwardNav()
+                Me.Close()
             Catch ex As Exception
-                Dim s = ex.Message
-                MessageBox.Show("Error")
+                CommonHelper.WriteErrorLog("Error occurred:  Frm1Group.BtnSave_Click: " + ex.Message + " : " + ex.StackTrace)
+                MessageBox.Show("Error occurred while saving")
             End Try
-            navigation.backwardNav()
-            Me.Close()
         End If
     End Sub
 
