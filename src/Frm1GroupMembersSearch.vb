@@ -171,7 +171,7 @@ Public Class Frm1GroupMembersSearch
         ' Single quotes are doubled so a name like O'Brien does not end the string literal in the
         ' filter expression. The first four fields match from the start of the value ('*' suffix);
         ' notes matches anywhere in the text ('%' on both sides).
-        Dim strSuchen As String = String.Format("lastName LIKE '{0}*' AND firstName LIKE '{1}*' AND groupName LIKE '{2}*' AND positionInGroup LIKE '{3}*' AND notes LIKE '%{4}%'", TxtboxLastName.Text.Replace("'", "''"), TxtboxFirstName.Text.Replace("'", "''"), TxtboxGroupName.Text.Replace("'", "''"), TxtboxPositionInGroup.Text.Replace("'", "''"), TxtboxNotes.Text.Replace("'", "''"))
+        Dim strSuchen As String = String.Format("lastName LIKE '{0}*' AND firstName LIKE '{1}*' AND groupName LIKE '{2}*' AND positionInGroup LIKE '{3}*' AND notes LIKE '%{4}%'", EscapeLikeValue(TxtboxLastName.Text), EscapeLikeValue(TxtboxFirstName.Text), EscapeLikeValue(TxtboxGroupName.Text), EscapeLikeValue(TxtboxPositionInGroup.Text), EscapeLikeValue(TxtboxNotes.Text))
         dsGroupMembers.Tables("dtGroupMemberSearchRecords").DefaultView.RowFilter = strSuchen
     End Sub
 
@@ -195,7 +195,7 @@ Public Class Frm1GroupMembersSearch
 
     End Sub
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
-        Dim strSuchen As String = String.Format("lastName LIKE '{0}*' AND firstName LIKE '{1}*' AND groupName LIKE '{2}*' AND positionInGroup LIKE '{3}*' AND notes LIKE '%{4}%'", TxtboxLastName.Text.Replace("'", "''"), TxtboxFirstName.Text.Replace("'", "''"), TxtboxGroupName.Text.Replace("'", "''"), TxtboxPositionInGroup.Text.Replace("'", "''"), TxtboxNotes.Text.Replace("'", "''"))
+        Dim strSuchen As String = String.Format("lastName LIKE '{0}*' AND firstName LIKE '{1}*' AND groupName LIKE '{2}*' AND positionInGroup LIKE '{3}*' AND notes LIKE '%{4}%'", EscapeLikeValue(TxtboxLastName.Text), EscapeLikeValue(TxtboxFirstName.Text), EscapeLikeValue(TxtboxGroupName.Text), EscapeLikeValue(TxtboxPositionInGroup.Text), EscapeLikeValue(TxtboxNotes.Text))
         ' This builds the same expression as TextBoxes_TextChanged; keep the two in step.
         dsGroupMembers.Tables("dtGroupMemberSearchRecords").DefaultView.RowFilter = strSuchen
 
