@@ -222,11 +222,11 @@ Public Class Frm1HealthHistory
         ' reads it into lblMessage on load.
         Select Case healthEntryType
             Case "Prescription"
-                medsDB.DeleteMedPrescriptionRecords()
+                If deleted Then medsDB.DeleteMedPrescriptionRecords()
                 g_message = IIf(deleted.Equals(True), g_animalNames(0) & " " & healthEntryType & " and related reminder records deleted", g_animalNames(0) & " Note Not Deleted")
             Case "Vaccination"
-                healthDB.DeleteReminderRecords()
-                g_message = IIf(deleted.Equals(True), g_animalNames(0) & " " & healthEntryType & " and related reminder records deleted", g_animalNames(0))
+                If deleted Then healthDB.DeleteReminderRecords()
+                g_message = IIf(deleted.Equals(True), g_animalNames(0) & " " & healthEntryType & " and related reminder records deleted", g_animalNames(0) & " " & healthEntryType & " Not Deleted")
             Case Else
                 g_message = IIf(deleted.Equals(True), g_animalNames(0) & " " & healthEntryType & " Deleted", g_animalNames(0) & " Note Not Deleted")
         End Select
