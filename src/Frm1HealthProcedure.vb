@@ -68,6 +68,9 @@ Public Class Frm1HealthProcedure
 
         Catch ex As Exception
             Dim err1 As String = ex.Message
+            CommonHelper.WriteErrorLog("Error occurred:  Frm1HealthProcedure.getHealthProcedure: " & err1 & " : " & ex.StackTrace)
+            TxtboxAnimalHealthProcedure.Enabled = False
+            BtnSave.Enabled = False
             MessageBox.Show("Error")
         End Try
 
