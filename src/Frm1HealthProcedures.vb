@@ -80,6 +80,10 @@ Public Class Frm1HealthProcedures
             dtMembers.Columns.Add("ID")
             dgvProcedures.DataSource = dtMembers
         End If
+        If dsProcedures Is Nothing Then
+            dsProcedures = New DataSet
+            Exit Sub
+        End If
         ' FillGrid expects dtProcedures to have an "ID" and a "proced" column.
         Call FillGrid()
     End Sub
