@@ -330,8 +330,8 @@ Public Class Frm1History
 
         Next
         lblDonationTotal.Text = FormatCurrency(m_totalOfDonations, 0)
-        ' The "##,#" format groups thousands, so 1234 shows as 1,234.
-        lblDonationCount.Text = Format(m_noOfDonations, "##,#")
+        ' The "#,0" format groups thousands, so 1234 shows as 1,234, and no donations show as 0.
+        lblDonationCount.Text = Format(m_noOfDonations, "#,0")
     End Sub
 
     ''' <summary>
@@ -465,8 +465,9 @@ Public Class Frm1History
                 result = MessageBox.Show("Confirm Deletion of donation", "Are you sure?", MessageBoxButtons.OKCancel, MessageBoxIcon.Question)
                 If result = DialogResult.OK Then     '-----  ----- yes
                     success = donationsDB.DeleteDonation(g_recordID)
-                    g_message = "Donation Deleted"
+                    If success Then g_message = "Donation Deleted" Else g_message = "Donation not deleted"
                 Else        '-----  ---- no
+                    Exit Sub
                 End If
             ' The animal ID is looked up from the milestone before CanDeleteMilestone is asked.
             ' That way a refused deletion exits before any confirmation prompt.
@@ -485,7 +486,7 @@ Public Class Frm1History
 
                 If result = DialogResult.OK Then     '-----  ----- yes
                     success = animalMilestoneDB.DeleteAnimalMilestone(g_recordID)
-                    g_message = typeSelected & " deleted"
+                    g_message = typeSelected & IIf(success, " deleted", " not deleted")
                     ' The animal record is updated only after the milestone is gone, as the
                     ' comment on the animal ID lookup notes.
                     success = animalMilestoneDB.updateAnimalRecordAfterCUDMilestone()
@@ -496,7 +497,7 @@ Public Class Frm1History
                 result = MessageBox.Show("Delete this connection to event?", "Are you sure?", MessageBoxButtons.OKCancel, MessageBoxIcon.Question)
                 If result = DialogResult.OK Then     '-----  ----- yes
                     success = eventsDB.DeleteEventPersonnel(g_recordID)
-                    g_message = typeSelected & " deleted"
+                    g_message = typeSelected & IIf(success, " deleted", " not deleted")
                 Else        '-----  ---- no
                     Exit Sub
                 End If
@@ -504,25 +505,26 @@ Public Class Frm1History
                 result = MessageBox.Show("Delete this voucher?", "Are you sure?", MessageBoxButtons.OKCancel, MessageBoxIcon.Question)
                 If result = DialogResult.OK Then     '-----  ----- yes
                     success = voucherDB.deleteVoucher(g_recordID)
-                    g_message = typeSelected & " deleted"
+                    g_message = typeSelected & IIf(success, " deleted", " not deleted")
                 Else        '-----  ---- no
                     Exit Sub
                 End If
-                success = voucherDB.deleteVoucher(g_recordID)
-                g_message = typeSelected & " deleted"
             Case "Membership"
                 result = MessageBox.Show("Delete this membership?", "Are you sure?", MessageBoxButtons.OKCancel, MessageBoxIcon.Question)
                 If result = DialogResult.OK Then     '-----  ----- yes
                     success = membershipDB.DeleteMembership(g_recordID)
                     ' The master record is updated after the membership row is deleted.
                     cMemberShip.updateTheMasterRecord()
-                    g_message = typeSelected & " deleted"
+                    g_message = typeSelected & IIf(success, " deleted", " not deleted")
                 Else        '-----  ---- no
                     Exit Sub
                 End If
             Case "Joined Group", "Left Group"
                 ' Group rows leave the form open and skip the cleanup below.
                 lblMessage.Text = "Please handle in the Groups module"
+                Exit Sub
+            Case Else
+                lblMessage.Text = typeSelected & " cannot be deleted here"
                 Exit Sub
 
         End Select
