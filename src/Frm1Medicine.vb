@@ -156,7 +156,7 @@ Public Class Frm1Medicine
         For retval = 0 To 1
 
             '   Medicine Name
-            If String.IsNullOrEmpty(TxtboxName.Text) Then
+            If String.IsNullOrWhiteSpace(TxtboxName.Text) Then
 
                 lblName.ForeColor = Color.Red
 
@@ -176,7 +176,7 @@ Public Class Frm1Medicine
 
             End If
 
-            If String.IsNullOrEmpty(TxtboxUsedFor.Text) Then
+            If String.IsNullOrWhiteSpace(TxtboxUsedFor.Text) Then
 
                 lblUsedFor.ForeColor = Color.Red
 
