@@ -159,6 +159,8 @@ Public Class Frm1MembershipSearch
 
         Dim m_str As String
 
+        If dsMembershipSearchRecords Is Nothing Then Exit Sub
+
         ' Five fields match as prefixes, but notes matches anywhere in the text. Single quotes are
         ' doubled because the values sit inside quoted literals of the DataView filter expression.
         ' For example, O'Brien becomes lastName Like 'O''Brien*'.
@@ -169,12 +171,12 @@ Public Class Frm1MembershipSearch
                               & "membershipType LIKE '{3}*' AND " _
                               & "email LIKE '{4}*' AND " _
                               & "notes LIKE '%{5}%'",
-                              Me.TxtboxLastName.Text.Replace("'", "''"),
-                              Me.TxtboxFirstName.Text.Replace("'", "''"),
-                              Me.TxtboxZip.Text.Replace("'", "''"),
-                              Me.TxtboxType.Text.Replace("'", "''"),
-                              Me.TxtboxEmail.Text.Replace("'", "''"),
-                              Me.TxtboxNotes.Text.Replace("'", "''")
+                              EscapeLikeValue(Me.TxtboxLastName.Text),
+                              EscapeLikeValue(Me.TxtboxFirstName.Text),
+                              EscapeLikeValue(Me.TxtboxZip.Text),
+                              EscapeLikeValue(Me.TxtboxType.Text),
+                              EscapeLikeValue(Me.TxtboxEmail.Text),
+                              EscapeLikeValue(Me.TxtboxNotes.Text)
                               )
         ' The grid is bound to this table, so it shows the table's DefaultView. Setting the filter
         ' here re-filters the grid on every keystroke without reloading the data.
