@@ -47,7 +47,9 @@ Public Class Frm1MembershipTypes
                 dgvMembershipTypes.DataSource = dt
             End If
         End If
-        Call FillGrid()
+        If IsNothing(dsMembershipTypes) = False Then
+            Call FillGrid()
+        End If
     End Sub
     Private Sub FillGrid()
 
