@@ -450,10 +450,13 @@ Public Class Frm1Memberships
             Dim newMembershipRecord As New cMemberShip
             newMembershipRecord.receivedDate = dtpReceivedDate.Value.Date
             newMembershipRecord.recType = "Detail"
-            ' A blank amount is stored as 0. Any other text goes to CDec, which throws on
-            ' non-numeric input, and nothing in this handler catches it.
+            ' A blank amount is stored as 0. Any other text must be a number, otherwise the save
+            ' stops with a message.
             If TxtboxAmount.Text.Trim.Length = 0 Then
                 newMembershipRecord.amount = 0
+            ElseIf Not IsNumeric(TxtboxAmount.Text) Then
+                lblMessage.Text = "Error - Amount must be a number"
+                Exit Sub
             Else
                 newMembershipRecord.amount = CDec(TxtboxAmount.Text)
             End If
