@@ -185,13 +185,13 @@ Public Class Frm1MilestoneSearch
         ' are doubled so that a name such as O'Neil keeps the filter expression valid. An empty
         ' box gives LIKE '*'.
         Dim filterTxt As String = String.Format("milestoneType LIKE '{0}*' AND animalName LIKE '{1}*' AND animal LIKE '{2}*' AND howAcquired LIKE '{3}*' AND otherRescue LIKE '{4}*' AND otherRescueIDNo LIKE '{5}*' AND notes LIKE '%{6}%'",
-                    TxtboxMilestoneType.Text.Replace("'", "''"),
-                      TxtboxName.Text.Replace("'", "''"),
-                      TxtboxAnimal.Text.Replace("'", "''"),
-                      TxtboxHowAcquired.Text.Replace("'", "''"),
-                      TxtboxOtherRescue.Text.Replace("'", "''"),
-                      TxtboxOtherRescueIDNo.Text.Replace("'", "''"),
-                      TxtboxNotes.Text.Replace("'", "''"))
+                    EscapeLikeValue(TxtboxMilestoneType.Text),
+                      EscapeLikeValue(TxtboxName.Text),
+                      EscapeLikeValue(TxtboxAnimal.Text),
+                      EscapeLikeValue(TxtboxHowAcquired.Text),
+                      EscapeLikeValue(TxtboxOtherRescue.Text),
+                      EscapeLikeValue(TxtboxOtherRescueIDNo.Text),
+                      EscapeLikeValue(TxtboxNotes.Text))
 
 
         ' The grid is bound to this table, so changing its default view's filter changes the rows
