@@ -176,6 +176,7 @@ Public Class Frm1Milestones
     Private Sub BtnAddNew_Click(sender As Object, e As EventArgs) Handles BtnAddNew.Click
         g_animalIDs.Clear()
         g_animalIDs.Add(CStr(g_animalID))
+        g_peopleIDs.Clear()
         lblMessage.Text = String.Empty
         g_message = String.Empty
         g_milestoneMode = "addNew"
@@ -189,8 +190,7 @@ Public Class Frm1Milestones
                     If dgvMilestones.Rows(dgvMilestones.Rows.Count - 1).Cells(1).Value = g_IDofSystemRecord Then
 
                     Else
-                        ' g_peopleIDs is not cleared here, so this ID is appended to whatever the
-                        ' list already holds.
+                        ' g_peopleIDs was cleared above, so this is the only ID the list holds.
                         g_peopleIDs.Add(CStr(dgvMilestones.Rows(dgvMilestones.Rows.Count - 1).Cells(1).Value))
                     End If
                 Case Else
