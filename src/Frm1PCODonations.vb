@@ -76,9 +76,8 @@ Public Class Frm1PCODonations
         ' currency sign.
         lblDonationTotal.Text = FormatCurrency(m_totalOfDonations, 0)
 
-        ' With no rows the count is 0, and "##,#" writes no digit for zero, so the label shows
-        ' empty text. 1234 shows as "1,234".
-        lblDonationCount.Text = Format(m_noOfDonations, "##,#")
+        ' With no rows the count shows 0, and 1234 shows as "1,234".
+        lblDonationCount.Text = Format(m_noOfDonations, "#,0")
     End Sub
 
     Private Sub getPCODonations()
@@ -173,6 +172,10 @@ Public Class Frm1PCODonations
                     Dim result As DialogResult = MessageBox.Show("Confirm Deletion of donation", "Are you sure?", MessageBoxButtons.OKCancel, MessageBoxIcon.Question)
                     If result = DialogResult.OK Then
                         Dim successfulOp As Boolean = DeleteDonation(CInt(g_recordID))
+                        If Not successfulOp Then
+                            lblMessage.Text = "Donation could not be deleted"
+                            Exit Sub
+                        End If
                         g_message = "Donation Deleted"
                         ' After a delete this form closes rather than refreshing, so the count and
                         ' total are never recomputed here.
