@@ -173,7 +173,7 @@ Partial Public Class Frm1People
         dsPeople = peopleDB.GetPeopleByEntityType("dtPeople")
 
         If dsPeople IsNot Nothing Then
-            ' With zero rows the grid is not rebound and lblCount keeps its previous text.
+            ' With zero rows the grid is not rebound and lblCount shows a zero count.
             If dsPeople.Tables("dtPeople").Rows.Count > 0 Then
                 Fillgrid()
                 Dim numberOfRows As Integer = 0
@@ -181,6 +181,8 @@ Partial Public Class Frm1People
                 ' FormatNumber with grouping gives, for 1234 rows on the People filter, "1,234
                 ' People"; the separator follows the current culture.
                 Me.lblCount.Text = FormatNumber(numberOfRows, 0, , TriState.True) & " " & s_labelText
+            Else
+                Me.lblCount.Text = "0 " & s_labelText
             End If
         End If
     End Sub
@@ -336,6 +338,7 @@ Partial Public Class Frm1People
             Dim artifactType As String = String.Empty
             ' Cleared first so a row without a photo does not keep showing the previous row's
             ' thumbnail.
+            If picboxPhoto.Image IsNot Nothing Then picboxPhoto.Image.Dispose()
             picboxPhoto.Image = Nothing
             g_recordID = CType(DgvPeople(0, index).Value, Long)
             'Choose which photo to show in thumbnail Window Pane
