@@ -182,15 +182,15 @@ Public Class Frm1PeopleSearch
     Private Sub TextBoxes_TextChanged(sender As Object, e As EventArgs) Handles TxtboxLastName.TextChanged, TxtboxFirstName.TextChanged, TxtboxStreet.TextChanged, TxtboxStreet2.TextChanged, TxtboxCity.TextChanged, TxtboxState.TextChanged, TxtboxZip.TextChanged, TxtboxEmail.TextChanged, TxtboxNotes.TextChanged
         ' Single quotes are doubled so that text such as O'Brien stays inside the quoted literal
         ' of the row filter.
-        Dim lname As String = Me.TxtboxLastName.Text.Replace("'", "''")
-        Dim fname As String = Me.TxtboxFirstName.Text.Replace("'", "''")
-        Dim street As String = Me.TxtboxStreet.Text.Replace("'", "''")
-        Dim street2 As String = Me.TxtboxStreet2.Text.Replace("'", "''")
-        Dim city As String = Me.TxtboxCity.Text.Replace("'", "''")
-        Dim state As String = Me.TxtboxState.Text.Replace("'", "''")
-        Dim zip As String = Me.TxtboxZip.Text.Replace("'", "''")
-        Dim email As String = Me.TxtboxEmail.Text.Replace("'", "''")
-        Dim notes As String = Me.TxtboxNotes.Text.Replace("'", "''")
+        Dim lname As String = EscapeLikeValue(Me.TxtboxLastName.Text)
+        Dim fname As String = EscapeLikeValue(Me.TxtboxFirstName.Text)
+        Dim street As String = EscapeLikeValue(Me.TxtboxStreet.Text)
+        Dim street2 As String = EscapeLikeValue(Me.TxtboxStreet2.Text)
+        Dim city As String = EscapeLikeValue(Me.TxtboxCity.Text)
+        Dim state As String = EscapeLikeValue(Me.TxtboxState.Text)
+        Dim zip As String = EscapeLikeValue(Me.TxtboxZip.Text)
+        Dim email As String = EscapeLikeValue(Me.TxtboxEmail.Text)
+        Dim notes As String = EscapeLikeValue(Me.TxtboxNotes.Text)
         ' Most fields match from the start of the value ('*' suffix), but street, street2 and
         ' notes match anywhere in the value ('%' on both sides). An empty box gives a bare
         ' wildcard for that column, so the column adds no narrowing.
