@@ -195,7 +195,7 @@ Public Class Frm1RaffleItems
                     g_itemIDs.Add(dgvItems.Rows(i).Cells(0).Value)
                     g_peopleIDs.Add(dgvItems.Rows(i).Cells(1).Value)
                     g_peopleNames.Add(dgvItems.Rows(i).Cells(2).Value)
-                    g_itemNames.Add(dgvItems.Rows(i).Cells(1).Value)
+                    g_itemNames.Add(dgvItems.Rows(i).Cells("auctionRaffleItem").Value)
                     g_rowNumbers.Add(i)   'these are the row numbers in the datagrid
                 End If
             Next
