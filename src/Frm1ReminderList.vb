@@ -205,6 +205,8 @@ Public Class Frm1ReminderList
 
         If dsReminders.Tables("dtReminders").Rows.Count > 0 Then
             Fillgrid()
+        Else
+            lblCount.Text = "0 Reminders"
         End If
     End Sub
 
