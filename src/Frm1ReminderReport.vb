@@ -112,11 +112,12 @@ Public Class Frm1ReminderReport
 
         dsReminders.Clear()
         dsReminders = healthDB.FillReminderArray("dtReminders", endingDate)
-        ' reminderArray has slots 0 to 700. Above 699 rows nothing is copied, and the count and
-        ' array keep whatever the previous run left.
+        ' reminderArray has slots 0 to 700. Above 699 rows nothing is copied, and the count is
+        ' set to 0.
         If dsReminders.Tables!dtReminders.Rows.Count > 699 Then
             MessageBox.Show("Reminder Count Exceeds Array Size, please contact ZALRINIX at 555-0100" & vbNewLine & _
                             "You may have to leave a message.")
+            m_reminderArrayCount = 0
             Exit Sub
         End If
 
