@@ -264,7 +264,7 @@ Public Class Frm1RescueGroups
 
     Private Sub getPassesFail(ByVal s_passFail As String)
         Dim ds_passFails As DataSet = rescueGroupsDB.GetThePassFails(s_passFail, "dtPassFails")
-        ' With zero rows the grid is not rebound and keeps whatever it showed before.
+        ' With zero rows the grid is cleared so it does not keep the earlier list.
         If ds_passFails.Tables("dtPassFails").Rows.Count > 0 Then
             If s_passFail = "P" Then
                 Call FillgridPasses(ds_passFails)
@@ -272,6 +272,8 @@ Public Class Frm1RescueGroups
                 Call FillgridFails(ds_passFails)
             End If
             dgvRescueGroups.ClearSelection()
+        Else
+            dgvRescueGroups.DataSource = Nothing
         End If
     End Sub
 
@@ -453,9 +455,6 @@ Public Class Frm1RescueGroups
                 End If
                 'first delete any existing files.
 
-                If System.IO.Directory.Exists("C:\imports\") Then
-                    System.IO.Directory.Delete("C:\imports\", True)
-                End If
                 If dgvRescueGroups.SelectedRows.Count = 0 Then
                     lblMessage.Text = "You must select at least one animal"
                     Exit Sub
@@ -559,8 +558,8 @@ Public Class Frm1RescueGroups
                                     imageNameBase = g_animalID & "_" & x
                                     Dim al_fileParts As String() = imageName.Split("."c)
                                     Dim imagePart As String = al_fileParts(0)
-                                    Dim imageExtension As String = al_fileParts(1)
-                                    imageName = imageNameBase & "." & imageExtension
+                                    Dim imageExtension As String = Path.GetExtension(imageName)
+                                    imageName = imageNameBase & imageExtension
                                     Call downloadArtifat(imageName, image500, imageDirPath)
                                     Select Case x
                                         Case 0
