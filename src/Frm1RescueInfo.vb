@@ -258,6 +258,7 @@ Public Class Frm1RescueInfo
                 Me.Close()
             Else
                 g_message = "Error occurred during modification"
+                lblMessage.Text = g_message
             End If
         End If
     End Sub
