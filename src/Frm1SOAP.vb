@@ -141,7 +141,7 @@ Public Class Frm1SOAP
                 dtpSOAPDate.Focus()
                 Return False
             End If
-            If TxtboxSubjective.Text = String.Empty Then
+            If TxtboxSubjective.Text.Trim = String.Empty Then
                 lblSubjective.ForeColor = Color.Red
                 If pass = 1 Then
                     lblMessage.Text = "Subjective is required"
@@ -151,7 +151,7 @@ Public Class Frm1SOAP
             Else
                 lblSubjective.ForeColor = SystemColors.ControlText
             End If
-            If TxtboxObjective.Text = String.Empty Then
+            If TxtboxObjective.Text.Trim = String.Empty Then
                 lblObjective.ForeColor = Color.Red
                 If pass = 1 Then
                     lblMessage.Text = "Objective is required"
@@ -161,7 +161,7 @@ Public Class Frm1SOAP
             Else
                 lblObjective.ForeColor = SystemColors.ControlText
             End If
-            If TxtboxAssessment.Text = String.Empty Then
+            If TxtboxAssessment.Text.Trim = String.Empty Then
                 lblAssessment.ForeColor = Color.Red
                 If pass = 1 Then
                     lblMessage.Text = "Assessment is required"
@@ -171,7 +171,7 @@ Public Class Frm1SOAP
             Else
                 lblAssessment.ForeColor = SystemColors.ControlText
             End If
-            If TxtboxPlan.Text = String.Empty Then
+            If TxtboxPlan.Text.Trim = String.Empty Then
                 lblPlan.ForeColor = Color.Red
                 If pass = 1 Then
                     lblMessage.Text = "Plan is required"
@@ -280,7 +280,7 @@ Public Class Frm1SOAP
                 rec.weight = TxtboxWeight.Text.Trim
             End If
             rec.veterinarian = g_userName.Trim
-            rec.clinic = g_rescueAcronym.Trim
+            rec.clinic = g_clinicName.Trim
             rec.subjective = TxtboxSubjective.Text.Trim
             rec.objective = TxtboxObjective.Text.Trim
             rec.assessment = TxtboxAssessment.Text.Trim
@@ -310,8 +310,6 @@ Public Class Frm1SOAP
                     Me.Close()
                 End If
             End If
-            backwardNav()
-            Me.Close()
         End If
     End Sub
 
