@@ -86,6 +86,8 @@ Public Class Frm1VaccinationTypes
             If dsVaccinationTypes.Tables("dtVaccinationTypes").Rows.Count > 0 Then
                 FillGrid()
             End If
+        Else
+            dsVaccinationTypes = New DataSet
         End If
 
     End Sub
