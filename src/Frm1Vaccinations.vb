@@ -216,7 +216,7 @@ Public Class Frm1Vaccinations
     Private Sub BtnAddNew_Click(sender As Object, e As EventArgs) Handles BtnAddNew.Click
         If rbCompleted.Checked = True Then
             g_radioButtonSelected = "Completed"
-        ElseIf g_radioButtonSelected = "Pending" Then
+        ElseIf rbReminders.Checked = True Then
             g_radioButtonSelected = "Pending"
 
         End If
@@ -308,7 +308,7 @@ Public Class Frm1Vaccinations
 
                         If rbCompleted.Checked = True Then
                             g_radioButtonSelected = "Completed"
-                        ElseIf g_radioButtonSelected = "Pending" Then
+                        ElseIf rbReminders.Checked = True Then
                             g_radioButtonSelected = "Pending"
 
                         End If
