@@ -70,7 +70,7 @@ Public Class Frm1ViewPrescription
                 End If
                 ' The unit comes from a global setting, not from the record.
                 lblWeightMeasure.Text = g_weightMeasure
-                lblPrescriptionDetails.Text = retDS.Tables("dtPrescriptionRecord").Rows(0).Item("kind")
+                lblPrescriptionDetails.Text = retDS.Tables("dtPrescriptionRecord").Rows(0).Item("kind").ToString()
                 Dim aryNotes As String()
                 Dim sandiwchNotes As String
                 ' ct counts only the filled slots, so the join below skips any unused last slot.
@@ -81,6 +81,7 @@ Public Class Frm1ViewPrescription
                 Dim nDefaultLen As Integer = 0
                 Dim nSurpacks As Integer = 0
                 Dim myObj = retDS.Tables("dtPrescriptionRecord").Rows(0).Item("notes")
+                If IsDBNull(myObj) Then myObj = String.Empty
                 nTotalLen = Len(myObj)
                 nRemainingLen = nTotalLen
                 nDefaultLen = 80
@@ -94,14 +95,14 @@ Public Class Frm1ViewPrescription
                     ' For 160 characters this gives two full lines and stops the loop, leaving the
                     ' third slot unused.
                     If nRemainingLen > nDefaultLen Then
-                        aryNotes(i) = retDS.Tables("dtPrescriptionRecord").Rows(0).Item("notes").substring(nStartPosition, nDefaultLen)
+                        aryNotes(i) = myObj.substring(nStartPosition, nDefaultLen)
                         ct = ct + 1
                         nStartPosition = nStartPosition + nDefaultLen
                         nRemainingLen = nRemainingLen - 80
                     Else
                         ' Empty notes give one empty piece here, so the label shows a single blank
                         ' line.
-                        aryNotes(i) = retDS.Tables("dtPrescriptionRecord").Rows(0).Item("notes").substring(nStartPosition, nRemainingLen)
+                        aryNotes(i) = myObj.substring(nStartPosition, nRemainingLen)
                         ct = ct + 1
                         Exit For
                     End If
