@@ -155,7 +155,7 @@ Public Class Frm1Volunteer
     ''' </summary>
     Private Function ValidData() As Boolean
 
-        If dtpDateInactive.Value < dtpDateActive.Value Then
+        If rbInactive.Checked AndAlso dtpDateInactive.Value < dtpDateActive.Value Then
             lblMessage.Text = "Date inactive cannot be prior to date active"
             dtpDateInactive.Focus()
             ValidData = False
@@ -285,6 +285,7 @@ Public Class Frm1Volunteer
                     Exit Sub
                 Else
                     g_message = "Volunteer Saved"
+                    g_mode = "edit"
                 End If
             End If
             ' Interests are replaced wholesale: every row for the person is deleted, then one row
