@@ -44,7 +44,9 @@ Public Class Frm1VolunteerActivities
                 dgvActivities.DataSource = dt
             End If
         End If
-        FillGrid()
+        If dsVolunteerActivities IsNot Nothing Then
+            FillGrid()
+        End If
     End Sub
     Private Sub FillGrid()
         dgvActivities.ColumnHeadersDefaultCellStyle.Font = New Font(DefaultFont, FontStyle.Bold)
