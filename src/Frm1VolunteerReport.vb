@@ -83,12 +83,12 @@ Partial Public Class Frm1VolunteerReport
         End If
 
         For i = 0 To ds.Tables("dtVolunteer").Rows.Count - 1
-            ' A NULL in any of these columns fails the conversion to String.
-            volunteerArray(i).lastName = ds.Tables("dtVolunteer").Rows(i).Item("lastName")
-            volunteerArray(i).firstName = ds.Tables("dtVolunteer").Rows(i).Item("firstName")
-            volunteerArray(i).phone = ds.Tables("dtVolunteer").Rows(i).Item("phone")
-            volunteerArray(i).otherPhone = ds.Tables("dtVolunteer").Rows(i).Item("otherPhone")
-            volunteerArray(i).email = ds.Tables("dtVolunteer").Rows(i).Item("email")
+            ' ToString turns a NULL column into an empty string.
+            volunteerArray(i).lastName = ds.Tables("dtVolunteer").Rows(i).Item("lastName").ToString()
+            volunteerArray(i).firstName = ds.Tables("dtVolunteer").Rows(i).Item("firstName").ToString()
+            volunteerArray(i).phone = ds.Tables("dtVolunteer").Rows(i).Item("phone").ToString()
+            volunteerArray(i).otherPhone = ds.Tables("dtVolunteer").Rows(i).Item("otherPhone").ToString()
+            volunteerArray(i).email = ds.Tables("dtVolunteer").Rows(i).Item("email").ToString()
         Next
     End Sub
 
@@ -116,8 +116,8 @@ Partial Public Class Frm1VolunteerReport
         Dim m_dialogServices As New PrintDialog
 
         m_dialogServices.Document = m_PrintDocument
-        m_dialogServices.AllowSelection = True
-        m_dialogServices.AllowSomePages = True
+        m_dialogServices.AllowSelection = False
+        m_dialogServices.AllowSomePages = False
         Dim result As DialogResult = m_dialogServices.ShowDialog()
         If result.Equals(DialogResult.OK) Then
             m_PrintDocument.Print()
