@@ -77,7 +77,7 @@ Module adHocsDB
                 If animal.gender.Equals(String.Empty) Then
                     sFields += " gender = " + sqlStr(animal.gender) + " , "
                 End If
-                If animal.spayedOrNeutered.Equals(0) Then
+                If animal.spayedOrNeutered.Equals(False) Then
                     sFields += " spayedOrNeutered = " + CStr(spayedOrNeutered) + " , "
                 End If
                 If animal.lastMilestone.Equals(String.Empty) Then
@@ -99,6 +99,10 @@ Module adHocsDB
                     sFields += " flagReason = " + sqlStr(animal.flagReason) + " , "
                 End If
 
+            End If
+
+            If sFields.Equals(" SET") Then
+                Return True
             End If
 
             ' Every clause ends in " , ", so removing the last two characters drops the final
@@ -152,7 +156,7 @@ Module adHocsDB
             If animalHealth IsNot Nothing Then
                 ' Numeric fields are written only when they are zero, so each of these clauses
                 ' sets its column to 0.
-                If animalHealth.sortOrder.Equals(0) Then
+                If animalHealth.sortOrder.Equals(0S) Then
                     sFields += " sortOrder = " + CStr(animalHealth.sortOrder) + " , "
                 End If
                 If animalHealth.SOAPRecordID.Equals(0) Then
@@ -167,7 +171,7 @@ Module adHocsDB
                 If animalHealth.type.Equals(String.Empty) Then
                     sFields += " type = " + sqlStr(animalHealth.type) + " , "
                 End If
-                If animalHealth.weight.Equals(0) Then
+                If animalHealth.weight.Equals(0.0) Then
                     sFields += " weight = " + CStr(animalHealth.weight) + " , "
                 End If
                 If animalHealth.vaccine.Equals(String.Empty) Then
@@ -360,6 +364,10 @@ Module adHocsDB
                 End If
             End If
 
+            If sFields.Equals(" SET") Then
+                Return True
+            End If
+
             ' Each clause ends in " , ", so removing two characters drops the final comma. This
             ' relies on at least one clause having been appended.
             sFields = sFields.Substring(0, sFields.Length - 2)
@@ -441,6 +449,10 @@ Module adHocsDB
                 End If
             End If
 
+            If sFields.Equals(" SET") Then
+                Return True
+            End If
+
             ' Each clause ends in " , ", so removing two characters drops the final comma. This
             ' relies on at least one clause having been appended.
             sFields = sFields.Substring(0, sFields.Length - 2)
@@ -515,6 +527,10 @@ Module adHocsDB
                 End If
             End If
 
+            If sFields.Equals(" SET") Then
+                Return True
+            End If
+
             ' Each clause ends in " , ", so removing two characters drops the final comma. This
             ' relies on at least one clause having been appended.
             sFields = sFields.Substring(0, sFields.Length - 2)
@@ -562,6 +578,10 @@ Module adHocsDB
                 If behavior.behavior.Equals(String.Empty) Then
                     sFields += " behavior = " + sqlStr(behavior.behavior) + " , "
                 End If
+            End If
+
+            If sFields.Equals(" SET") Then
+                Return True
             End If
 
             ' Each clause ends in " , ", so removing two characters drops the final comma. This
@@ -616,12 +636,16 @@ Module adHocsDB
                 If group.groupName.Equals(String.Empty) Then
                     sFields += " groupName = " + sqlStr(group.groupName) + " , "
                 End If
-                If (group.active.Equals(String.Empty)) Then
+                If (group.active.Equals(False)) Then
                     sFields += " active = " + CStr(active) + " , "
                 End If
                 If group.notes.Equals(String.Empty) Then
                     sFields += " notes = " + sqlStr(group.notes) + " , "
                 End If
+            End If
+
+            If sFields.Equals(" SET") Then
+                Return True
             End If
 
             ' Each clause ends in " , ", so removing two characters drops the final comma. This
@@ -696,7 +720,7 @@ Module adHocsDB
                 If animalMilestone.otherRescueIDNo.Equals(String.Empty) Then
                     sFields += " otherRescueIDNo = " + sqlStr(animalMilestone.otherRescueIDNo) + " , "
                 End If
-                If animalMilestone.fee.Equals(String.Empty) Then
+                If animalMilestone.fee.Equals(0D) Then
                     sFields += " fee = " + sqlStr(CStr(animalMilestone.fee)) + " , "
                 End If
                 ' This runs only when amount is zero, so the clause writes 0 whatever the culture.
@@ -711,10 +735,10 @@ Module adHocsDB
                 End If
                 ' Latitude and longitude are written only when they equal 0, so 0 is what the
                 ' column receives.
-                If animalMilestone.latitude.Equals(0) Then
+                If animalMilestone.latitude.Equals(0.0) Then
                     sFields += " latitude = " + CStr(animalMilestone.latitude) + " , "
                 End If
-                If animalMilestone.longitude.Equals(0) Then
+                If animalMilestone.longitude.Equals(0.0) Then
                     sFields += " longitude = " + CStr(animalMilestone.longitude) + " , "
                 End If
                 If animalMilestone.strandDate.Equals(#1/1/1900#) Then
@@ -730,6 +754,10 @@ Module adHocsDB
                 If animalMilestone.actualBirthDate.Equals(False) Then
                     sFields += " actualBirthDate = " + CStr(actualBirthDate) + " , "
                 End If
+            End If
+
+            If sFields.Equals(" SET") Then
+                Return True
             End If
 
             ' Each clause ends in " , ", so removing two characters drops the final comma. This
