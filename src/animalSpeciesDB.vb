@@ -44,6 +44,8 @@ Module animalSpeciesDB
 
             If returnValue = False Then
                 MessageBox.Show("Error occurred deleting record", "Error", MessageBoxButtons.OK)
+            Else
+                g_message = "Animal Specie Deleted"
             End If
 
             Return returnValue
@@ -51,8 +53,6 @@ Module animalSpeciesDB
         Catch ex As Exception
             WriteErrorLog("Error occurred: animalMilestoneDB.DeleteAnimalSpecie: " & ex.Message & " : " & ex.StackTrace & Environment.NewLine & strSQL & " : " & g_connShelterConnectionString)
         End Try
-
-        g_message = "Animal Specie Deleted"
 
         Return returnValue
 
