@@ -65,6 +65,7 @@ Module animalsDB
             Return DS.Tables("dtAnimals").Rows(0).Item("animalID") + 1
         Catch ex As Exception
             WriteErrorLog("Error occurred: animalMilestoneDB.GetAnimalIDToAssign: " & ex.Message & " : " & ex.StackTrace & Environment.NewLine & sSQL & " : " & g_connShelterConnectionString)
+            Throw
         End Try
         DS.Clear()
     End Function
@@ -164,9 +165,9 @@ Module animalsDB
 
         'set global for birthdate/dateOfBirth and also for use on the Basic Info tile.
         Dim sSQL1 As String = String.Empty
-        ' The Birth milestone is looked up by the first selected ID, while the photo below uses
+        ' The Birth milestone is looked up by g_animalID, while the photo below uses
         ' g_animalPointer. Milestone animalID holds animals_Table.ID.
-        sSQL1 = "SELECT * FROM animalMilestones_Table WHERE animalID = " & g_animalIDs(0) & " AND milestoneType = 'Birth'"
+        sSQL1 = "SELECT * FROM animalMilestones_Table WHERE animalID = " & g_animalID & " AND milestoneType = 'Birth'"
         Dim DS1 As DataSet = ExecuteDataSet(sSQL1, "dtAnimalIntake", "")
         If DS1.Tables("dtAnimalIntake").Rows.Count > 0 Then
             ' A Birth milestone with no date leaves both the label and the date empty, so the
@@ -197,13 +198,13 @@ Module animalsDB
             Case String.Empty
                 ' Layout, e.g. "Rex -  ID No - 42", then "Dog - Beagle", then "Male - Birth Date -
                 ' <date>" on three lines.
-                g_animalIdentification = g_animalNames(0) & " -  ID No - " & g_IDNoToShow & vbNewLine & g_animal & " - " & g_breed & vbNewLine & g_gender & " - " & s_BirthDate & " - " & BirthDate
+                g_animalIdentification = g_animalName & " -  ID No - " & g_IDNoToShow & vbNewLine & g_animal & " - " & g_breed & vbNewLine & g_gender & " - " & s_BirthDate & " - " & BirthDate
             Case Else
                 ' Windows Forms labels treat a single "&" as a mnemonic marker and hide it, so it
                 ' is doubled to show literally; "Black & White" becomes "Black && White". g_color
                 ' itself keeps the doubled form after this call.
                 g_color = g_color.Replace("&", "&&")
-                g_animalIdentification = g_animalNames(0) & " -  ID No - " & g_IDNoToShow & vbNewLine & g_animal & " - " & g_breed & ", " & g_color & vbNewLine & g_gender & " - " & s_BirthDate & " - " & BirthDate
+                g_animalIdentification = g_animalName & " -  ID No - " & g_IDNoToShow & vbNewLine & g_animal & " - " & g_breed & ", " & g_color & vbNewLine & g_gender & " - " & s_BirthDate & " - " & BirthDate
         End Select
     End Sub
     Public Function GetReturnPossibilities(dtAnimalsForReturn As String, s_peopleId As Integer, typeOfReturn As String) As DataSet
