@@ -102,6 +102,8 @@ Module behaviorDB
             g_message = "Behavior deleted"
         End If
 
+        Return result
+
     End Function
 
     ''' <summary>
