@@ -74,6 +74,7 @@ Public Class cAnimals
         End If
 
         Dim bitMap As New Bitmap(objImageFile, intNewWidth, intNewHeight)
+        objImageFile.Dispose()
         Return bitMap
 
     End Function
