@@ -23,7 +23,7 @@ Public Class cPrescription
     Public notes As String = String.Empty
     Public actionDate As Date = "1900-01-01"
     Public veterinarian As String = String.Empty
-    Public clinic As String = "1900-01-01"
+    Public clinic As String = String.Empty
 
     ''' <summary>
     ''' Shared, so it can be read without an instance.
