@@ -63,11 +63,11 @@ Public Class cReports
                 'put picture at top of page
                 Const RotImage As String = "C:\rescue\bin\headerSmall.png"
 
-                ' Image.FromFile throws if the file is missing, and each call loads the file
-                ' again.
-                Dim nWidth As Integer = System.Drawing.Image.FromFile(RotImage).Width
+                ' Image.FromFile throws if the file is missing.
+                Using headerImage As Image = System.Drawing.Image.FromFile(RotImage)
+                Dim nWidth As Integer = headerImage.Width
 
-                Dim nHeight As Integer = System.Drawing.Image.FromFile(RotImage).Height
+                Dim nHeight As Integer = headerImage.Height
 
                 ' Centred on the paper width: with paper 850 and an image 300 wide, x is 275, with
                 ' the top at 30.
@@ -77,11 +77,11 @@ Public Class cReports
 
                 Dim startY As Integer = 30
 
-                e.Graphics.DrawImage(Image.FromFile(RotImage), pic1)
+                e.Graphics.DrawImage(headerImage, pic1)
+                End Using
 
             Case Else
-                Dim reportFont As New Font("Times New Roman", 16, FontStyle.Bold, GraphicsUnit.Point)
-                Dim reportFont2 As New Font("Times New Roman", 14, FontStyle.Regular, GraphicsUnit.Point)
+                Using reportFont As New Font("Times New Roman", 16, FontStyle.Bold, GraphicsUnit.Point), reportFont2 As New Font("Times New Roman", 14, FontStyle.Regular, GraphicsUnit.Point)
 
                 '*************Page Header***********
                 'Center the rescue name in large font
@@ -110,6 +110,7 @@ Public Class cReports
                 datestring = g_rescueCity + ", " + g_rescueState + "  " + g_rescueZip + "   " + g_rescuePhone
                 x_start = x_center - e.graphics.measurestring(datestring, reportFont2).width / 2
                 e.Graphics.DrawString(datestring, reportFont2, Brushes.Black, x_start, 80)
+                End Using
         End Select
         ''************End Page Header and Page Number Info**********
 
@@ -117,10 +118,11 @@ Public Class cReports
         e.Graphics.TextRenderingHint() = Drawing.Text.TextRenderingHint.AntiAlias
         ' The title is centred on the paper width, not the margins, at y 125, below header lines
         ' at 30, 55 and 80.
-        Dim fnt As New Font("Times New Roman", 22)
+        Using fnt As New Font("Times New Roman", 22)
         Dim ts As New SizeF
         ts = e.Graphics.MeasureString(m_reportTitle, fnt)
         e.Graphics.DrawString(m_reportTitle, fnt, Brushes.Black, m_paperWidth / 2 - ts.Width / 2, 125)
+        End Using
 
         ''*************End Report Name
     End Sub
