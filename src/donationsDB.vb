@@ -126,8 +126,8 @@ Module donationsDB
         Try
 
             ' The value is always written as a quoted string literal, whatever the column's type.
-            ' Rows are matched on donationID, not on ID.
-            s_sql = "UPDATE donations_Table SET " & QuoteIdentifier(s_fieldName) & " = " & sqlStr(s_fieldValue) & " WHERE donationID = " & s_donationId
+            ' Rows are matched on ID, which result sets alias as donationID.
+            s_sql = "UPDATE donations_Table SET " & QuoteIdentifier(s_fieldName) & " = " & sqlStr(s_fieldValue) & " WHERE ID = " & s_donationId
             b_ret = ExecuteNonQuery(s_sql, "")
 
         Catch ex As Exception
