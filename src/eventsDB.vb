@@ -1304,7 +1304,7 @@ Module eventsDB
             ' The count includes events dated today. GetPastEventsCount takes only those strictly
             ' before today, so the two counts do not overlap.
             s_SQL = "SELECT COUNT(ID) FROM events_Table" &
-                     " WHERE eventDate >= " & sqlStr(CStr(Today)) &
+                     " WHERE eventDate >= " & sqlStr(Today.ToString("yyyy-MM-dd")) &
                         " AND rescueID = " & g_RescueID
             ds_Count = DataAccess.ExecuteDataSet(s_SQL, dtUpcomingEvents, "")
 
@@ -1312,9 +1312,8 @@ Module eventsDB
             CommonHelper.WriteErrorLog("Error occurred: eventsDB.GetUpcomingEventsCount: " & ex.Message & " : " & ex.StackTrace & Environment.NewLine & s_SQL)
         End Try
 
-        ' COUNT(ID) has no alias in the SQL, so the count is read back by the name Column1. Giving
-        ' the count an alias means changing this name too.
-        GetUpcomingEventsCount = CInt(ds_Count.Tables("dtUpcomingEvents").Rows(0).Item("Column1"))
+        ' COUNT(ID) has no alias in the SQL, so the count is read back as the first column.
+        GetUpcomingEventsCount = CInt(ds_Count.Tables("dtUpcomingEvents").Rows(0).Item(0))
 
     End Function
 
@@ -1328,7 +1327,7 @@ Module eventsDB
         Try
 
             s_SQL = "SELECT COUNT(ID) FROM events_Table" &
-                     " WHERE eventDate < " & sqlStr(CStr(Today)) &
+                     " WHERE eventDate < " & sqlStr(Today.ToString("yyyy-MM-dd")) &
                         " AND rescueID = " & g_RescueID
             ds_Count = DataAccess.ExecuteDataSet(s_SQL, dtPastEvents, "")
 
@@ -1336,8 +1335,8 @@ Module eventsDB
             CommonHelper.WriteErrorLog("Error occurred: eventsDB.GetPastEventsCount: " & ex.Message & " : " & ex.StackTrace & Environment.NewLine & s_SQL)
         End Try
 
-        ' The same Column1 rule as in GetUpcomingEventsCount applies here.
-        GetPastEventsCount = CInt(ds_Count.Tables("dtPastEvents").Rows(0).Item("Column1"))
+        ' As in GetUpcomingEventsCount, the count is the first column.
+        GetPastEventsCount = CInt(ds_Count.Tables("dtPastEvents").Rows(0).Item(0))
 
     End Function
 
