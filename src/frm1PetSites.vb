@@ -12,6 +12,8 @@ Public Class frm1PetSites
             ' with its final AutoSize width.
             Call setFormCommonCode()
         Catch ex As Exception
+            WriteErrorLog("Error occurred:  frm1PetSites.frm1PetSites_Load: " & ex.Message & " : " & ex.StackTrace)
+            MessageBox.Show("Error occurred during form loading")
 
         End Try
     End Sub
