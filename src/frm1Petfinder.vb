@@ -129,9 +129,11 @@ Public Class frm1Petfinder
             g_recordID = CLng(dsPetfinderRecords.Tables("dtPetfinderRecords").Rows(i)("ID"))
             m_type = CStr(dsPetfinderRecords.Tables("dtPetfinderRecords").Rows(i)("Type"))
             Dim bType As Boolean = petfinderDB.checkAnimalType(m_type)
-            ' A failed type check writes no status, so that row keeps the status it already had.
+            ' A failed type check writes "F" for that row.
             If bType = False Then
                 passFailStatus = False
+                s_passFail = "F"
+                petfinderDB.UpdatePassFail(s_passFail)
             Else
                 m_primaryBreed = CStr(dsPetfinderRecords.Tables("dtPetfinderRecords").Rows(i)("PrimaryBreed"))
                 Dim bsp As Boolean = petfinderDB.checkSpecies(m_type, m_primaryBreed)
@@ -396,8 +398,8 @@ Public Class frm1Petfinder
 
     ''' <summary>
     ''' The export needs the organisation ID, the passing view and refreshed grids. C:\import\ and
-    ''' everything under it is deleted before the selection check, so a click with nothing selected
-    ''' still removes the previous export.
+    ''' everything under it is deleted after the selection check, so a click with nothing selected
+    ''' keeps the previous export.
     ''' </summary>
     Private Sub BtnSubmitToPetfinder_Click(sender As Object, e As EventArgs) Handles BtnSubmitToPetfinder.Click
         lblMessage.Text = String.Empty
@@ -413,9 +415,6 @@ Public Class frm1Petfinder
                 If m_gridsRefreshed = False Then
                     lblMessage.Text = "You must first refresh the grids"
                     Exit Sub
-                End If
-                If IO.Directory.Exists("C:\import\") = True Then
-                    System.IO.Directory.Delete("C:\import\", True)
                 End If
                 If dgvPetfinder.SelectedRows.Count = 0 Then
                     lblMessage.Text = "You must select at least one animal"
@@ -470,13 +469,13 @@ Public Class frm1Petfinder
                                     m_fileName = CStr(dsArtifacts.Tables("dtArtifacts").Rows(j)("fileName"))
                                     image500 = CType(dsArtifacts.Tables("dtArtifacts").Rows(j)("image500"), Byte())
                                     sFileName = "" & g_animalID.ToString & "-" & (j + 1)
-                                    ' The part after the first dot is taken as the extension, so
-                                    ' "a.b.jpg" yields "b". A name without a dot throws, and the
-                                    ' outer Catch ends the whole export. Only all-uppercase JPG
+                                    ' The part after the last dot is taken as the extension, so
+                                    ' "a.b.jpg" yields "jpg". A name without a dot gets an empty
+                                    ' extension. Only all-uppercase JPG
                                     ' and PNG are lowercased.
                                     Dim strArray As String() = m_fileName.Split("."c)
                                     Dim nameOfFile As String = strArray(0)
-                                    Dim extension As String = strArray(1)
+                                    Dim extension As String = Path.GetExtension(m_fileName).TrimStart("."c)
 
                                     If extension = "JPG" Then
                                         extension = "jpg"
