@@ -39,9 +39,9 @@ Public Class Frm1Vaccine
                     BtnSave.Focus()
                     TxtboxKind.Select()
             End Select
-            ' This is set after GetInfo, and setting MinDate raises any earlier Value to today, so
-            ' a stored expiry date in the past shows as today.
-            dtpExpirationDate.MinDate = Today()
+            ' This is set after GetInfo; a stored expiry date in the past becomes the minimum, so
+            ' it is kept as it is rather than raised to today.
+            dtpExpirationDate.MinDate = If(dtpExpirationDate.Value.Date < Today(), dtpExpirationDate.Value.Date, Today())
 
             ' This runs last so the baseline holds what the screen shows after loading and the
             ' MinDate change, and the form does not count as changed when it opens.
