@@ -841,7 +841,7 @@ Module healthDB
         Dim ds_DgvIndividualHealthEntries As DataSet = Nothing
 
         Try
-            sSQL_Select = "SELECT ID, animalID, dateEntered, animalName, type, kind " & "FROM animalHealth_Table " & "WHERE dateEntered = " & sqlStr(s_date) & " " & "AND reminder = 0  " & "ORDER BY animalName, ID"
+            sSQL_Select = "SELECT ID, animalID, dateEntered, animalName, type, kind " & "FROM animalHealth_Table " & "WHERE dateEntered = " & sqlStr(s_date.ToString("yyyy-MM-dd HH:mm:ss")) & " " & "AND reminder = 0  " & "ORDER BY animalName, ID"
             ds_DgvIndividualHealthEntries = ExecuteDataSet(sSQL_Select, dtHealthEntriesByDate, "")
         Catch ex As Exception
             WriteErrorLog("Error occurred: healthDB.DgvIndividualHealthEntriesPopulate: " & ex.Message & " : " & ex.StackTrace & Environment.NewLine & sSQL_Select & " : " & g_connShelterConnectionString)
@@ -893,14 +893,14 @@ Module healthDB
         Try
             ' Counts pending vaccination reminders due today or earlier, so overdue ones are
             ' included. Only available animals of the current rescue are counted.
-            sSQL_Select = "SELECT COUNT(animalHealth_Table.ID) " & "FROM animals_Table " & "INNER JOIN animalHealth_Table ON animals_Table.ID = animalHealth_Table.animalID " & "WHERE animalHealth_Table.reminder = 1  " & "AND animalHealth_Table.dueDate <= " & sqlStr(Today) & " " & "AND animalHealth_Table.status = " & sqlStr("Pending") & " " & "AND animalHealth_Table.type = " & sqlStr("Vaccination") & " " & "AND animals_Table.available = 1  " & "AND animals_Table.rescueID = " & g_rescueID
+            sSQL_Select = "SELECT COUNT(animalHealth_Table.ID) " & "FROM animals_Table " & "INNER JOIN animalHealth_Table ON animals_Table.ID = animalHealth_Table.animalID " & "WHERE animalHealth_Table.reminder = 1  " & "AND animalHealth_Table.dueDate <= " & sqlStr(Today.ToString("yyyy-MM-dd")) & " " & "AND animalHealth_Table.status = " & sqlStr("Pending") & " " & "AND animalHealth_Table.type = " & sqlStr("Vaccination") & " " & "AND animals_Table.available = 1  " & "AND animals_Table.rescueID = " & g_rescueID
 
             ds_VaccinationReminders = ExecuteDataSet(sSQL_Select, "dtVaccinationReminders", "")
 
         Catch ex As Exception
             WriteErrorLog("Error occurred: healthDB.GetVaccinationRemindersCount: " & ex.Message & " : " & ex.StackTrace & Environment.NewLine & sSQL_Select & " : " & g_connShelterConnectionString)
         End Try
-        Return ds_VaccinationReminders.Tables("dtVaccinationReminders").Rows(0)("Column1")
+        Return ds_VaccinationReminders.Tables("dtVaccinationReminders").Rows(0)(0)
 
     End Function
 
@@ -911,14 +911,14 @@ Module healthDB
         Try
             ' Same rule as the vaccination count: due on or before today, Pending, available
             ' animals of the current rescue, procedures only.
-            sSQL_Select = "SELECT COUNT(animalHealth_Table.ID) " & "FROM animals_Table " & "INNER JOIN animalHealth_Table ON animals_Table.ID = animalHealth_Table.animalID " & "WHERE animalHealth_Table.reminder = 1  " & "AND animalHealth_Table.dueDate <= " & sqlStr(Today) & " " & "AND animalHealth_Table.status = " & sqlStr("Pending") & " " & "AND animalHealth_Table.type = " & sqlStr("Procedure") & " " & "AND animals_Table.available = 1  " & "AND animals_Table.rescueID = " & g_rescueID
+            sSQL_Select = "SELECT COUNT(animalHealth_Table.ID) " & "FROM animals_Table " & "INNER JOIN animalHealth_Table ON animals_Table.ID = animalHealth_Table.animalID " & "WHERE animalHealth_Table.reminder = 1  " & "AND animalHealth_Table.dueDate <= " & sqlStr(Today.ToString("yyyy-MM-dd")) & " " & "AND animalHealth_Table.status = " & sqlStr("Pending") & " " & "AND animalHealth_Table.type = " & sqlStr("Procedure") & " " & "AND animals_Table.available = 1  " & "AND animals_Table.rescueID = " & g_rescueID
 
             ds_ProcedureReminders = ExecuteDataSet(sSQL_Select, "dtProcedureReminders", "")
 
         Catch ex As Exception
             WriteErrorLog("Error occurred: healthDB.GetProcedureRemindersCount: " & ex.Message & " : " & ex.StackTrace & Environment.NewLine & sSQL_Select & " : " & g_connShelterConnectionString)
         End Try
-        Return ds_ProcedureReminders.Tables("dtProcedureReminders").Rows(0)("Column1")
+        Return ds_ProcedureReminders.Tables("dtProcedureReminders").Rows(0)(0)
 
     End Function
 
@@ -929,14 +929,14 @@ Module healthDB
         Try
             ' Counts medicines not yet given whose dueDate equals today exactly. A dose left over
             ' from an earlier day is not counted here.
-            sSQL_Select = "SELECT COUNT(meds_Table.ID) As reminderCount " & "FROM animals_Table " & "INNER JOIN meds_Table ON animals_Table.ID = meds_Table.animalID " & "WHERE meds_Table.administered = 0  " & "AND meds_Table.dueDate = " & sqlStr(Today) & " " & "AND animals_Table.available = 1  " & "AND animals_Table.rescueID = " & g_rescueID
+            sSQL_Select = "SELECT COUNT(meds_Table.ID) As reminderCount " & "FROM animals_Table " & "INNER JOIN meds_Table ON animals_Table.ID = meds_Table.animalID " & "WHERE meds_Table.administered = 0  " & "AND meds_Table.dueDate = " & sqlStr(Today.ToString("yyyy-MM-dd")) & " " & "AND animals_Table.available = 1  " & "AND animals_Table.rescueID = " & g_rescueID
 
             ds_MedReminders = ExecuteDataSet(sSQL_Select, "dtMedReminders", "")
 
         Catch ex As Exception
             WriteErrorLog("Error occurred: healthDB.GetMedRemindersCount: " & ex.Message & " : " & ex.StackTrace & Environment.NewLine & sSQL_Select & " : " & g_connShelterConnectionString)
         End Try
-        Return ds_MedReminders.Tables("dtMedReminders").Rows(0)("Column1")
+        Return ds_MedReminders.Tables("dtMedReminders").Rows(0)("reminderCount")
 
     End Function
 
