@@ -151,7 +151,7 @@ Module mailingListDB
 
             ' The dates are compared as text, which orders correctly only while both sides are
             ' fixed-width, year-first digits.
-            sql = sql & " AND donations_Table.donationDate <= " & sqlStr(d_lookBackYears.ToString("yyyy-MM-dd HH:mm:ss"))
+            sql = sql & " AND donations_Table.donationDate >= " & sqlStr(d_lookBackYears.ToString("yyyy-MM-dd"))
 
             ds = DataAccess.ExecuteDataSet(sql, dtPeople, "")
 
