@@ -436,7 +436,7 @@ Module peopleDB
             ' A row comes back only when the ID exists and its dateEntered compares greater than
             ' the fixed cutoff. An empty table means one of those is false.
             s_sql = "SELECT dateEntered FROM people_Table WHERE ID = " & s_peopleID _
-                  & " AND dateEntered > " & CommonHelper.sqlStr("12/15/2012")
+                  & " AND dateEntered > " & CommonHelper.sqlStr("2012-12-15")
             ds = DataAccess.ExecuteDataSet(s_sql, dtRecentAdds, "")
 
         Catch ex As Exception
@@ -473,7 +473,7 @@ Module peopleDB
         Catch ex As Exception
             CommonHelper.WriteErrorLog("Error occurred: peopleDB.GetPeopleIDToAssign: " & ex.Message() & " : " & ex.StackTrace + Environment.NewLine + s_sql & " : " & g_connShelterConnectionString)
         End Try
-        ds.Clear()
+        If ds IsNot Nothing Then ds.Clear()
 
     End Function
 
@@ -609,7 +609,7 @@ Module peopleDB
 
         ' The count is read back from the table named "dtPCOs", not from the name passed in, so
         ' callers must pass that name. As in GetPersonName, this read is outside the Try.
-        totalRecs = ds.Tables("dtPCOs").Rows.Item(0).Item("Column1")
+        totalRecs = ds.Tables("dtPCOs").Rows.Item(0).Item(0)
         Return totalRecs
 
     End Function
