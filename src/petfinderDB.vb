@@ -300,7 +300,7 @@ Module petfinderDB
         Dim bSuccess As Boolean = False
 
         Try
-            sQuery = "UPDATE petfinder_Table SET passFail = " & sqlStr("")
+            sQuery = "UPDATE petfinder_Table SET passFail = " & sqlStr("") & " WHERE rescueID = " & g_rescueID
             bSuccess = DataAccess.ExecuteNonQuery(sQuery, "")
         Catch ex As Exception
             WriteErrorLog("Error occurred: petfinderDB.clearPassFailField: " & ex.Message & " : " & ex.StackTrace & _
@@ -459,6 +459,7 @@ Module petfinderDB
         Try
             sQuery = "SELECT petfinder_Table.ID, petfinder_Table.Internal, petfinder_Table.Status, animals_Table.animalName, animals_Table.animal, petfinder_Table.PrimaryBreed, petfinder_Table.SecondaryBreed, animals_Table.gender, petfinder_Table.Desc FROM petfinder_Table INNER JOIN animals_Table ON petfinder_Table.Internal = animals_Table.ID WHERE petfinder_Table.passFail = " &
                 sqlStr(s_passFail) &
+                " AND petfinder_Table.rescueID = " & g_rescueID &
                 " ORDER BY animals_Table.animalName"
             oDS = DataAccess.ExecuteDataSet(sQuery, dtPassFails, "")
         Catch ex As Exception
