@@ -64,6 +64,7 @@ Module vaccinationTypesDB
             SQLcmd = "SELECT ID, vaccinationType" &
                      " FROM vaccinationTypes_Table" &
                      " WHERE vaccinationTypes_Table.animalType = " & sqlStr(S_AnimalPlural) &
+                     " AND rescueID = " & g_rescueID &
                      " ORDER BY vaccinationType"
 
             dsVaccinationTypes = ExecuteDataSet(SQLcmd, dtVaccinationTypes, "")
