@@ -101,7 +101,7 @@ Public Class Frm1Donations
             End If
         Next
         lblDonationTotal.Text = FormatCurrency(m_totalOfDonations, 0)
-        lblDonationCount.Text = Format(m_noOfDonations, "##,#")
+        lblDonationCount.Text = Format(m_noOfDonations, "#,0")
     End Sub
 
     ''' <summary>
