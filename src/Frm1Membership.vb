@@ -373,9 +373,13 @@ Public Class Frm1Membership
             '-- Store the values in the this insertion record
             myMembership.receivedDate = dtpReceivedDate.Value.Date
             myMembership.recType = "Detail"
-            ' A blank amount is saved as 0.
+            ' A blank amount is saved as 0. Any other text must be a number, otherwise the save
+            ' stops with a message.
             If TxtboxAmount.Text.Trim.Length = 0 Then
                 myMembership.amount = 0
+            ElseIf Not IsNumeric(TxtboxAmount.Text) Then
+                lblMessage.Text = "Error - Amount must be a number"
+                Exit Sub
             Else
                 myMembership.amount = CType(TxtboxAmount.Text, Decimal)
             End If
