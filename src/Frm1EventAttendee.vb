@@ -123,7 +123,7 @@ Public Class Frm1EventAttendee
         If TxtboxAmount.Text.Trim = String.Empty Then
             attendee.amount = 0
         Else
-            attendee.amount = Convert.ToDecimal(TxtboxAmount.Text)
+            attendee.amount = CDec(TxtboxAmount.Text)
         End If
         attendee.electronic = chkboxElectronic.Checked
         attendee.spacesEncumbered = CInt(numupdSpaces.Value)
