@@ -290,7 +290,7 @@ Public Class Frm1DonationSearch
         ' early. Names match from the start and notes match anywhere; an empty box matches every
         ' row.
         Dim expression As String = String.Format("lastName LIKE '{0}*' AND firstName LIKE '{1}*' AND notes LIKE '%{2}%'",
-           TxtboxLastName.Text.Replace("'", "''"), TxtboxFirstName.Text.Replace("'", "''"), TxtboxNotes.Text.Replace("'", "''"))
+           EscapeLikeValue(TxtboxLastName.Text), EscapeLikeValue(TxtboxFirstName.Text), EscapeLikeValue(TxtboxNotes.Text))
         ' The grid is bound to this table, so it shows the DefaultView, and a filter set here
         ' takes effect in the grid at once.
         dsDonations.Tables("dtDonations").DefaultView.RowFilter = expression

@@ -82,11 +82,11 @@ Public Class Frm1HealthSearch
     Private Sub TextBoxes_TextChanged(sender As Object, e As EventArgs) Handles TxtboxName.TextChanged, TxtboxAnimal.TextChanged, TxtboxType.TextChanged, TxtboxKind.TextChanged, TxtboxNotes.TextChanged
         If dsHealthEntries Is Nothing OrElse dsHealthEntries.Tables("dtHealthEntries") Is Nothing Then Exit Sub
         Dim filterTxt As String = String.Format("IsNull(animalName,'') LIKE '{0}*' AND IsNull(animal,'') LIKE '{1}*' AND IsNull(type,'') LIKE '{2}*' AND IsNull(kind,'') LIKE '{3}*' AND IsNull(notes,'') LIKE '*{4}*'",
-                                                TxtboxName.Text.Replace("'", "''"),
-                                                TxtboxAnimal.Text.Replace("'", "''"),
-                                                TxtboxType.Text.Replace("'", "''"),
-                                                TxtboxKind.Text.Replace("'", "''"),
-                                                TxtboxNotes.Text.Replace("'", "''"))
+                                                EscapeLikeValue(TxtboxName.Text),
+                                                EscapeLikeValue(TxtboxAnimal.Text),
+                                                EscapeLikeValue(TxtboxType.Text),
+                                                EscapeLikeValue(TxtboxKind.Text),
+                                                EscapeLikeValue(TxtboxNotes.Text))
         dsHealthEntries.Tables("dtHealthEntries").DefaultView.RowFilter = filterTxt
         lblCount.Text = dgvHealthEntries.Rows.Count & " entries"
     End Sub

@@ -95,7 +95,7 @@ Public Class Frm1VoucherSearch
 
     ''' <summary>The box's text made safe inside a RowFilter LIKE pattern.</summary>
     Private Function Clean(box As TextBox) As String
-        Return box.Text.Replace("'", "''").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]")
+        Return EscapeLikeValue(box.Text)
     End Function
 
     Private Sub setVoucherSearchScreenVariables()

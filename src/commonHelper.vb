@@ -123,7 +123,7 @@ Public Class CommonHelper
             ' rows. Single quotes are doubled for the RowFilter string literal, and the trailing %
             ' makes this a starts-with match.
             If Not String.IsNullOrEmpty(txtBoxName.Text) Then
-                fil = fieldName & " Like '" & txtBoxName.Text.Replace("'", "''") & "%'"
+                fil = fieldName & " Like '" & EscapeLikeValue(txtBoxName.Text) & "%'"
             End If
             If dsName IsNot Nothing AndAlso dsName.Tables(dtName).Rows.Count > 0 Then
                 ' This Line can be directed to populate the grid view
