@@ -69,7 +69,7 @@ Module healthProceduresDB
 
         Try
 
-            sql = "SELECT ID, proced FROM healthProcedures_Table WHERE animalType = " & CommonHelper.sqlStr(S_AnimalPlural) & " ORDER BY proced"
+            sql = "SELECT ID, proced FROM healthProcedures_Table WHERE animalType = " & CommonHelper.sqlStr(S_AnimalPlural) & " AND rescueID = " & g_rescueID & " ORDER BY proced"
 
             ds = DataAccess.ExecuteDataSet(sql, dtProcedures, "")
 

@@ -211,7 +211,7 @@ Module rescueGroupsDB
 		Try
 			' There is no WHERE clause, so passFail is emptied on every row in the table, whatever
 			' its rescueID.
-			sqlQuery = "UPDATE rescueGroups_Table SET passFail = " & sqlStr("")
+			sqlQuery = "UPDATE rescueGroups_Table SET passFail = " & sqlStr("") & " WHERE rescueID = " & g_rescueID
 
 			recordUpdated = ExecuteNonQuery(sqlQuery, "")
 		Catch ex As Exception
@@ -403,7 +403,7 @@ Module rescueGroupsDB
 			' The inner join keeps only listings whose externalID still matches an animals_Table
 			' row. Name, type and gender come from the animal row, and breeds and description come
 			' from the listing. Rows are not narrowed by rescueID.
-			sqlQuery = "SELECT rescueGroups_Table.ID, rescueGroups_Table.externalID, rescueGroups_Table.status, animals_Table.animalName, animals_Table.animal, rescueGroups_Table.priBreed, rescueGroups_Table.secBreed, animals_Table.gender, rescueGroups_Table.dsc FROM rescueGroups_Table INNER JOIN animals_Table ON rescueGroups_Table.externalID = animals_Table.ID WHERE rescueGroups_Table.passFail = " & sqlStr(s_passFail) & " ORDER BY animals_Table.ID"
+			sqlQuery = "SELECT rescueGroups_Table.ID, rescueGroups_Table.externalID, rescueGroups_Table.status, animals_Table.animalName, animals_Table.animal, rescueGroups_Table.priBreed, rescueGroups_Table.secBreed, animals_Table.gender, rescueGroups_Table.dsc FROM rescueGroups_Table INNER JOIN animals_Table ON rescueGroups_Table.externalID = animals_Table.ID WHERE rescueGroups_Table.passFail = " & sqlStr(s_passFail) & " AND rescueGroups_Table.rescueID = " & g_rescueID & " ORDER BY animals_Table.ID"
 
 			ds = ExecuteDataSet(sqlQuery, dtPassFails, "")
 		Catch ex As Exception
