@@ -98,8 +98,8 @@ Public Class Frm1AnimalReport
 
         Dim dialogObj As New PrintDialog
         dialogObj.Document = m_PrintDocument
-        dialogObj.AllowSelection = True
-        dialogObj.AllowSomePages = True
+        dialogObj.AllowSelection = False
+        dialogObj.AllowSomePages = False
         Dim result As DialogResult = dialogObj.ShowDialog()
         If result.Equals(DialogResult.OK) = True Then
             m_PrintDocument.Print()

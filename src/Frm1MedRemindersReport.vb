@@ -182,8 +182,8 @@ Public Class Frm1MedRemindersReport
 
         Dim dlg = New PrintDialog()
         dlg.Document = m_PrintDocument
-        dlg.AllowSelection = True
-        dlg.AllowSomePages = True
+        dlg.AllowSelection = False
+        dlg.AllowSomePages = False
         If dlg.ShowDialog().Equals(DialogResult.OK) Then
             m_PrintDocument.Print()
         End If

@@ -88,8 +88,8 @@ Public Class Frm1ReminderReport
         fillReminderArray()
         Dim dialog As PrintDialog = New PrintDialog
         dialog.Document = m_PrintDocument
-        dialog.AllowSelection = True
-        dialog.AllowSomePages = True
+        dialog.AllowSelection = False
+        dialog.AllowSomePages = False
         If dialog.ShowDialog().Equals(DialogResult.OK) Then
             m_PrintDocument.Print()
         End If
