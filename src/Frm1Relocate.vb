@@ -17,7 +17,8 @@ Public Class Frm1Relocate
             ' Focus ends on the location box, while Enter still triggers Save.
             TxtboxLocation.Select()
         Catch ex As Exception
-
+            WriteErrorLog("Error occurred:  Frm1Relocate.Frm1Relocate_Load: " & ex.Message & " : " & ex.StackTrace)
+            MessageBox.Show("Error occurred during form loading")
         End Try
     End Sub
 
