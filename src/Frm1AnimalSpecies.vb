@@ -66,6 +66,10 @@ Public Class Frm1AnimalSpecies
         Dim selectedAnimal As String = lstboxAnimals.SelectedItem
 
         dsAnimalSpecies = animalSpeciesDB.getAnimalSpecies("dtAnimalSpecies", selectedAnimal)
+        If dsAnimalSpecies Is Nothing Then
+            dsAnimalSpecies = New DataSet
+            Exit Sub
+        End If
 
         FillGrid()
 

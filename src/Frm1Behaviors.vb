@@ -96,6 +96,10 @@ Public Class Frm1Behaviors
             dtBehaviors.Columns.Add("ID")
             dgvBehaviors.DataSource = dtBehaviors
         End If
+        If dsBehaviors Is Nothing Then
+            dsBehaviors = New DataSet
+            Exit Sub
+        End If
 
         'setup the view of the behaviors grid
         Call FillGrid()
