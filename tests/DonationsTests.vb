@@ -80,11 +80,24 @@ Public Class DonationsTests
         people.CmbboxNav.SelectedItem = "History*"
         Pump()
         Dim history = OpenForm(Of Frm1History)()
+        ' Cancel keeps the donation and leaves the history open.
+        MessageBoxAnswer = DialogResult.Cancel
         history.dgvTransactions.Rows(0).Selected = True
         Press(history.BtnDelete)
         Assert.True(MessageShown("Confirm Deletion of donation"))
+        Assert.False(history.IsDisposed)
+        Assert.Equal(1L, CLng(Scalar("SELECT COUNT(*) FROM donations_Table")))
+        MessageBoxAnswer = DialogResult.OK
+        history.dgvTransactions.Rows(0).Selected = True
+        Press(history.BtnDelete)
         Assert.Equal(0L, CLng(Scalar("SELECT COUNT(*) FROM donations_Table")))
-        Assert.Equal("Donation Deleted", OpenForm(Of Frm1People)().lblMessage.Text)
+        people = OpenForm(Of Frm1People)()
+        Assert.Equal("Donation Deleted", people.lblMessage.Text)
+        ' With no donations left, the history counts 0 of them.
+        SelectRow(people.DgvPeople, "ID", id)
+        people.CmbboxNav.SelectedItem = "History*"
+        Pump()
+        Assert.Equal("0", OpenForm(Of Frm1History)().lblDonationCount.Text)
     End Sub
 
     <Fact>

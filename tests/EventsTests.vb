@@ -91,8 +91,13 @@ Public Class EventsTests
         Dim donation = OpenForm(Of Frm1EventDonation)()
         Assert.Equal("Spring Gala", donation.lblEventName.Text)
         donation.rbMoney.Checked = True
-        donation.TxtboxAmount.Text = "500"
+        donation.TxtboxAmount.Text = "$500"
         donation.rb1.Checked = True
+        ' After Clear, a level can be chosen again.
+        donation.rbClear.Checked = True
+        Assert.False(donation.rb1.Checked)
+        donation.rb1.Checked = True
+        Assert.True(donation.rb1.Checked)
         donation.numupdNoOfSponsorships.Value = 2
         donation.BtnSave.PerformClick()
         personnel = OpenForm(Of Frm1EventPersonnel)()

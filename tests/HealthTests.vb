@@ -47,6 +47,7 @@ Public Class HealthTests
 
     <Fact>
     Public Sub SoapAddedFromSoapsIsSavedForTheAnimal()
+        Query("UPDATE users_Table SET clinicName = 'Oak Vets' WHERE ID = 1")
         LogInHome()
         Dim rex = AddAnimal("Rex")
         Dim soaps = OpenForAnimal(Of Frm1SOAPs)("SOAPs*", rex)
@@ -56,8 +57,9 @@ Public Class HealthTests
         soap.TxtboxWeight.Text = "31"
         Press(soap.BtnSave)
 
-        Dim row = Query("SELECT animalID, animalName, type, status, weight, soapPlan FROM animalHealth_Table").Rows(0)
+        Dim row = Query("SELECT animalID, animalName, type, status, weight, soapPlan, clinic FROM animalHealth_Table").Rows(0)
         Assert.Equal(rex, row("animalID"))
+        Assert.Equal("Oak Vets", row("clinic"))
         Assert.Equal("Rex", row("animalName"))
         Assert.Equal("SOAP", row("type"))
         Assert.Equal("Complete", row("status"))

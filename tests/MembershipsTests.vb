@@ -225,6 +225,11 @@ Public Class MembershipsTests
         Click(memberships.BtnSave)
         Assert.Equal("Error - Received date after Expiration Date", memberships.lblMessage.Text)
         memberships.dtpExpirationDate.Value = Today.AddYears(1)
+        memberships.TxtboxAmount.Text = "ten"
+        Click(memberships.BtnSave)
+        Assert.Equal("Error - Amount must be a number", memberships.lblMessage.Text)
+        Assert.Equal(0L, CLng(Scalar("SELECT COUNT(*) FROM membership_Table")))
+        memberships.TxtboxAmount.Text = String.Empty
         Click(memberships.BtnSave)
         memberships = OpenForm(Of Frm1Memberships)()
         SelectRow(memberships.DgvPeople, "ID", ann)

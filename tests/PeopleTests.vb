@@ -122,9 +122,14 @@ Public Class PeopleTests
     Public Sub PeopleSearchFindsAPersonAndReturnsFromTheirHistory()
         Dim id = AddPerson("Baker", "Ann")
         AddPerson("Cole", "Bob")
+        Query("UPDATE people_Table SET notes = 'Gives 50% at [fairs]*' WHERE ID = @p0", id)
         CloseAllForms()
         LogInHome().PCOsToolStripMenuItem.PerformClick()
         Dim search = OpenForm(Of Frm1PeopleSearch)()
+        ' Wildcard and bracket characters typed in a box match themselves.
+        search.TxtboxNotes.Text = "50% at [fairs]*"
+        Assert.Equal(1, search.DgvPeople.Rows.Count)
+        search.TxtboxNotes.Text = String.Empty
         search.TxtboxLastName.Text = "Bak"
         Assert.Equal(1, search.DgvPeople.Rows.Count)
         search.DgvPeople.Rows(0).Selected = True

@@ -74,6 +74,8 @@ Public Class PetSitesTests
 
     <Fact>
     Public Sub PetfinderValidationAndExportWriteTheRowsAndPhotos()
+        ' The extension is what follows the last dot of the file name.
+        Query("UPDATE artifacts_Table SET fileName = 'tom.at.play.jpg' WHERE animalID = @p0", tom)
         Dim list = CType(OpenSite("Petfinder"), frm1Petfinder)
         ' New listings have no size, so every animal fails until it is validated.
         Assert.Equal(0, list.dgvPetfinder.Rows.Count)
@@ -114,6 +116,12 @@ Public Class PetSitesTests
         Assert.Contains(",""" & tom & "-1.jpg"",", lines.Single(Function(l) l.StartsWith("""" & tom & """")))
         Assert.Equal("image of rex side.png", File.ReadAllText("C:\import\photos\" & rex & "-2.png"))
         Assert.Equal("image of tom.jpg", File.ReadAllText("C:\import\photos\" & tom & "-1.jpg"))
+        ' A submit with nothing selected keeps that export.
+        list = CType(OpenSite("Petfinder"), frm1Petfinder)
+        list.dgvPetfinder.ClearSelection()
+        list.BtnSubmitToPetfinder.PerformClick()
+        Assert.Equal("You must select at least one animal", list.lblMessage.Text)
+        Assert.True(File.Exists(Path.Combine("C:\import\", "IL99.csv")))
     End Sub
 
     <Fact>
@@ -133,6 +141,7 @@ Public Class PetSitesTests
 
     <Fact>
     Public Sub RescueGroupsValidationAndExportWriteTheHeaderRowsAndPhotos()
+        Query("UPDATE artifacts_Table SET fileName = 'tom.at.play.jpg' WHERE animalID = @p0", tom)
         Dim list = CType(OpenSite("RescueGroups"), Frm1RescueGroups)
         list.rbFails.Checked = True
         Assert.Equal("Odd,Rex,Tom", Names(list.dgvRescueGroups, "animalName"))

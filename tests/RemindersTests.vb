@@ -291,7 +291,13 @@ Public Class RemindersTests
         Dim row = Query("SELECT kind, dueDate FROM animalHealth_Table WHERE ID = @p0", reminderID).Rows(0)
         Assert.Equal("Rabies", row("kind"))
         Assert.Equal(Today.AddDays(10).ToString("yyyy-MM-dd"), row("dueDate"))
-        Assert.Equal("Reminder(s) modified", OpenForm(Of Frm1Vaccinations)().lblMessage.Text)
+        vaccinations = OpenForm(Of Frm1Vaccinations)()
+        Assert.Equal("Reminder(s) modified", vaccinations.lblMessage.Text)
+        ' A second edit returns to the reminders too.
+        vaccinations.dgvVaccinations.Rows(0).Selected = True
+        Press(vaccinations.BtnEdit)
+        Press(OpenForm(Of Frm1SingleVaccReminder)().BtnSave)
+        Assert.True(OpenForm(Of Frm1Vaccinations)().rbReminders.Checked)
     End Sub
 
     <Fact>

@@ -193,6 +193,8 @@ Public Class SetupListsTests
         Assert.Equal("Vaccine Saved", list.lblMessage.Text)
         Assert.Equal("Dogs", Scalar("SELECT animal FROM vaccines_Table WHERE kind = 'Rabies' AND active = 1"))
 
+        ' An expiry date already past is kept by an edit that does not touch it.
+        Query("UPDATE vaccines_Table SET expirationDate = '2020-06-01'")
         SelectRow(list.dgvVaccines, "Rabies")
         ClickOn(list, "BtnEdit")
         detail = OpenForm(Of Frm1Vaccine)()
@@ -202,6 +204,7 @@ Public Class SetupListsTests
         list = OpenForm(Of Frm1Vaccines)()
         Assert.Equal("Vaccine Modified", list.lblMessage.Text)
         Assert.Equal("Distemper", Scalar("SELECT kind FROM vaccines_Table"))
+        Assert.Equal("2020-06-01", Scalar("SELECT expirationDate FROM vaccines_Table"))
 
         SelectRow(list.dgvVaccines, "Distemper")
         ClickOn(list, "BtnEdit")
