@@ -12,7 +12,7 @@ VALUES (1, 'Example Rescue', '1 Main St', 'Springfield', 'IL', '62701', '555-010
 
 -- The first user. verifyCredentials (src/userDB.vb:254) needs active = 1 and the exact password;
 -- getUserGlobals (src/Frm1Login.vb:201) and userDB's readers cast every column below.
--- mainPagesColor etc. must be KnownColor names (Color.FromName, src/Frm1Home.2.vb:16).
+-- mainPagesColor etc. must be KnownColor names (Color.FromName, src/Frm1Home.Buttons.vb:16).
 INSERT INTO users_Table (ID, rescueID, rescueAcronym, dateEntered, enteredBy, userName, phone, email, role,
     clinicName, active, dateActive, dateInactive, authorizedToMakeBackups, userID, userPassword,
     mainPagesColor, subPagesColor, flaggedItemsColor, notes)
