@@ -12,14 +12,14 @@ Public Class Frm1EventDonation
     Private m_initialDonationDate As Date = Today.Date
     Private m_initialAmount As String = String.Empty
     Private m_initialElectronic As Boolean = False
-    Private m_initialAuctionRaffel As String = String.Empty
+    Private m_initialAuctionRaffle As String = String.Empty
     Private m_initialNote As String = String.Empty
     Private m_initialRb1 As Boolean = False
     Private m_initialRb2 As Boolean = False
     Private m_initialRb3 As Boolean = False
     Private m_initialRb4 As Boolean = False
     Private m_initialRb5 As Boolean = False
-    Private m_initialSponshership As Integer = 0
+    Private m_initialSponsorship As Integer = 0
     Private Sub Frm1EventDonation_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             lblTitle.Text = "Event Donation"
@@ -249,10 +249,10 @@ Public Class Frm1EventDonation
         End If
 
         'auction raffle
-        m_initialAuctionRaffel = TxtboxAuctionRaffleItem.Text.Trim
+        m_initialAuctionRaffle = TxtboxAuctionRaffleItem.Text.Trim
 
         'no of sponsorships
-        m_initialSponshership = CInt(numupdNoOfSponsorships.Value)
+        m_initialSponsorship = CInt(numupdNoOfSponsorships.Value)
 
         'notes
         m_initialNote = TxtboxNotes.Text.Trim
@@ -362,11 +362,11 @@ Public Class Frm1EventDonation
         End If
 
 
-        If TxtboxAuctionRaffleItem.Text.Trim <> m_initialAuctionRaffel Then
+        If TxtboxAuctionRaffleItem.Text.Trim <> m_initialAuctionRaffle Then
             Return True  'change detected 
         End If
 
-        If numupdNoOfSponsorships.Value <> m_initialSponshership Then
+        If numupdNoOfSponsorships.Value <> m_initialSponsorship Then
             Return True  'change detected 
         End If
 
@@ -753,7 +753,7 @@ Public Class Frm1EventDonation
         Dim participantString As String = String.Empty
         ' Builds the sponsored-participants label as one "first last" name per line. It is blank
         ' when none are linked.
-        Dim participantDS As DataSet = eventsDB.GetSponsorsedParticipants("dtEventSponsoredParticipants", CInt(g_peopleIDs(0)), g_recordID, CInt(g_eventID))
+        Dim participantDS As DataSet = eventsDB.GetSponsoredParticipants("dtEventSponsoredParticipants", CInt(g_peopleIDs(0)), g_recordID, CInt(g_eventID))
 
         If participantDS.Tables("dtEventSponsoredParticipants").Rows.Count > 0 Then
             Dim numberOfRows As Integer = participantDS.Tables("dtEventSponsoredParticipants").Rows.Count - 1

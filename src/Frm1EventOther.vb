@@ -10,7 +10,7 @@ Public Class Frm1EventOther
     Private m_initialVendor As Boolean = False
     Private m_initialSupplier As Boolean = False
     Private m_initialAuction As Boolean = False
-    Private m_initialRaffel As Boolean = False
+    Private m_initialRaffle As Boolean = False
     Private m_initialOther As Boolean = False
     Private m_initialDate As Date = Today.Date
     Private m_initialAmount As String = String.Empty
@@ -173,7 +173,7 @@ Public Class Frm1EventOther
         If rbVendor.Checked Then m_initialVendor = True
         If rbSupplier.Checked Then m_initialSupplier = True
         If rbAuction.Checked Then m_initialAuction = True
-        If rbRaffle.Checked Then m_initialRaffel = True
+        If rbRaffle.Checked Then m_initialRaffle = True
         If rbOther.Checked Then m_initialOther = True
         m_initialDate = dtpDonationDate.Value.Date
 
@@ -203,7 +203,7 @@ Public Class Frm1EventOther
 
         Dim currRaffle As Boolean = False
         If rbRaffle.Checked Then currRaffle = True Else currRaffle = False
-        If currRaffle <> m_initialRaffel Then Return True
+        If currRaffle <> m_initialRaffle Then Return True
 
         Dim currOther As Boolean = False
         If rbOther.Checked Then currOther = True Else currOther = False

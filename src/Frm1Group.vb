@@ -10,7 +10,7 @@ Public Class Frm1Group
 
     Dim m_initialName As String = String.Empty
     Dim m_initialDateActive As Date = Today.Date
-    Dim m_initialDateDeActive As Date = Today.Date
+    Dim m_initialDateInactive As Date = Today.Date
     Dim m_initialNotes As String = String.Empty
 
     Private Sub Frm1Group_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -123,7 +123,7 @@ Public Class Frm1Group
     Private Sub SetInitialValues()
         m_initialName = TxtboxGroupName.Text.Trim
         m_initialDateActive = dtpDateActive.Value.Date
-        m_initialDateDeActive = dtpDateInactive.Value.Date
+        m_initialDateInactive = dtpDateInactive.Value.Date
         m_initialNotes = TxtboxNotes.Text.Trim
     End Sub
 
@@ -134,7 +134,7 @@ Public Class Frm1Group
     Private Function CheckForFormChanges()
         If TxtboxGroupName.Text.Trim <> m_initialName Then Return True
         If dtpDateActive.Value.Date <> m_initialDateActive Then Return True
-        If dtpDateInactive.Value.Date <> m_initialDateDeActive Then Return True
+        If dtpDateInactive.Value.Date <> m_initialDateInactive Then Return True
         If TxtboxNotes.Text.Trim <> m_initialNotes Then Return True
         Return False
     End Function

@@ -37,6 +37,6 @@ Partial Public Class Frm1Home
     ''' <summary>
     ''' Starts at 0 until something assigns it, so 0 cannot be told apart from "never set".
     ''' </summary>
-    Private artifatIds As Integer
+    Private artifactIds As Integer
 
 End Class

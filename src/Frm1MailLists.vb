@@ -152,8 +152,8 @@ Public Class Frm1MailLists
                         filterDate = DateAdd(DateInterval.Year, (0 - cMailListQuery.addedToDatabase), Today)
 
 
-                        Dim dsAddedToDatabasen As DataSet = mailingListDB.getAddedToDatabase("dtAddedToDatabasen", nID, filterDate)
-                        If dsAddedToDatabasen.Tables("dtAddedToDatabasen").Rows.Count > 0 Then
+                        Dim dsAddedToDatabase As DataSet = mailingListDB.getAddedToDatabase("dtAddedToDatabasen", nID, filterDate)
+                        If dsAddedToDatabase.Tables("dtAddedToDatabasen").Rows.Count > 0 Then
                             AddToDtResults(rowPointer)
                             Continue For
                         End If
@@ -165,8 +165,8 @@ Public Class Frm1MailLists
                         filterDate = DateAdd(DateInterval.Year, (0 - cMailListQuery.adoptedAnAnimal), Today)
 
 
-                        Dim dsAdoptedAnAimal As DataSet = mailingListDB.getAdoptedAnAnimal("dtAdoptedAnAimal", nID, filterDate)
-                        If dsAdoptedAnAimal.Tables("dtAdoptedAnAimal").Rows.Count > 0 Then
+                        Dim dsAdoptedAnAnimal As DataSet = mailingListDB.getAdoptedAnAnimal("dtAdoptedAnAimal", nID, filterDate)
+                        If dsAdoptedAnAnimal.Tables("dtAdoptedAnAimal").Rows.Count > 0 Then
                             AddToDtResults(rowPointer)
                             Continue For
                         End If

@@ -199,8 +199,8 @@ Public Class Frm1MedReminders
             End If
             idx = idx + 1
         Next
-        Dim isVaild As Boolean = ValidData(selectCount)
-        If (isVaild = True) Then
+        Dim isValid As Boolean = ValidData(selectCount)
+        If (isValid = True) Then
             Dim isUpdated As Boolean = MedsDB.UpdateMedReminders(ids, selectCount)
             If (isUpdated = True) Then
                 g_message = "Med records updated"

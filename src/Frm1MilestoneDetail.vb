@@ -463,33 +463,33 @@ Public Class Frm1MilestoneDetail
     End Sub
     Private Sub BtnSave_Click(sender As Object, e As System.EventArgs) Handles BtnSave.Click
         If ValidData() Then
-            Dim animalMilestoness As New cAnimalMilestones
-            animalMilestoness.milestoneType = g_milestoneType
+            Dim animalMilestone As New cAnimalMilestones
+            animalMilestone.milestoneType = g_milestoneType
             'in the case of a birth milestone we can change the birth date on the animal record
             'that date will be displayed dynamically
-            animalMilestoness.milestoneDate = dtpDate.Value.Date
+            animalMilestone.milestoneDate = dtpDate.Value.Date
             ' The animal's birth date is written before the milestone row. A later failure returns
             ' to the form without undoing that write.
             If g_milestoneType = "Birth" Then
-                animalMilestoness.milestoneDate = dtpDate.Value.Date
+                animalMilestone.milestoneDate = dtpDate.Value.Date
                 If rbApproxBirthDate.Checked Then
-                    animalMilestoness.actualBirthDate = False
+                    animalMilestone.actualBirthDate = False
                 Else
-                    animalMilestoness.actualBirthDate = True
+                    animalMilestone.actualBirthDate = True
                 End If
-                If animalsDB.UpdateBirthdate(animalMilestoness) = False Then
+                If animalsDB.UpdateBirthdate(animalMilestone) = False Then
                     MessageBox.Show("Error occurred modifying record", "Error", MessageBoxButtons.OK)
                     Exit Sub 'if error return to the form
                 End If
             End If
             If TxtboxAmount.Text.Trim.Length = 0 Then
-                animalMilestoness.amount = 0.0
+                animalMilestone.amount = 0.0
             Else
-                animalMilestoness.amount = CDbl(TxtboxAmount.Text)
+                animalMilestone.amount = CDbl(TxtboxAmount.Text)
             End If
-            animalMilestoness.notes = TxtboxNotes.Text.Trim
-            animalMilestoness.personID = getPersonIDForRecord()
-            Dim boolReturnCode = animalMilestoneDB.UpdateAnimalMilestone(animalMilestoness, g_recordID)
+            animalMilestone.notes = TxtboxNotes.Text.Trim
+            animalMilestone.personID = getPersonIDForRecord()
+            Dim boolReturnCode = animalMilestoneDB.UpdateAnimalMilestone(animalMilestone, g_recordID)
             If boolReturnCode.Equals(False) Then
                 MessageBox.Show("Error occurred saving record", "Error", MessageBoxButtons.OK)
                 Exit Sub 'if error return to the form

@@ -560,7 +560,7 @@ Public Class Frm1RescueGroups
                                     Dim imagePart As String = al_fileParts(0)
                                     Dim imageExtension As String = Path.GetExtension(imageName)
                                     imageName = imageNameBase & imageExtension
-                                    Call downloadArtifat(imageName, image500, imageDirPath)
+                                    Call downloadArtifact(imageName, image500, imageDirPath)
                                     Select Case x
                                         Case 0
                                             rescueGroupsDB.updateRescueGroupsPhoto1Name(imageNameBase)
@@ -623,12 +623,12 @@ Public Class Frm1RescueGroups
         End Try
     End Sub
 
-    Private Sub downloadArtifat(ByVal imageName As String, ByVal image500 As Byte(), ByVal di As String)
+    Private Sub downloadArtifact(ByVal imageName As String, ByVal image500 As Byte(), ByVal directoryPath As String)
         ' Write errors are swallowed, so a failed photo does not stop the export, and the photo
-        ' name is still stored on the record. di must end with a path separator because it is
+        ' name is still stored on the record. directoryPath must end with a path separator because it is
         ' joined by plain concatenation.
         Try
-            Using fs As New FileStream(di & imageName, FileMode.Create)
+            Using fs As New FileStream(directoryPath & imageName, FileMode.Create)
                 fs.Write(image500, 0, image500.Length)
             End Using
         Catch ex As Exception

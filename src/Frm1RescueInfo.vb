@@ -2,7 +2,7 @@ Imports System.Windows
 Public Class Frm1RescueInfo
     Dim dsRescue As New System.Data.DataSet
     Private m_requestingForm As String = String.Empty
-    Dim artifatIds As Integer = 0
+    Dim artifactIds As Integer = 0
     Dim artifactEntity As String = "Rescue"
     Private m_organizationName As String = String.Empty
     Private m_street As String = String.Empty

@@ -7,7 +7,7 @@ Public Class Frm1SOAP
     Private m_initialObjective As String = String.Empty
     Private m_initialAssessment As String = String.Empty
     Private m_initialPlan As String = String.Empty
-    Private m_intialWeight As String = String.Empty
+    Private m_initialWeight As String = String.Empty
     '************************* form code *************************
 
     Private Sub Frm1SOAP_Load(sender As Object, e As EventArgs) Handles Me.Load
@@ -190,7 +190,7 @@ Public Class Frm1SOAP
         m_initialObjective = TxtboxObjective.Text.Trim()
         m_initialAssessment = TxtboxAssessment.Text.Trim()
         m_initialPlan = TxtboxPlan.Text.Trim()
-        m_intialWeight = TxtboxWeight.Text.Trim()
+        m_initialWeight = TxtboxWeight.Text.Trim()
     End Sub
 
     Private Sub cmdMeds_Click(sender As Object, e As EventArgs) Handles cmdMeds.Click
@@ -241,7 +241,7 @@ Public Class Frm1SOAP
         If TxtboxObjective.Text.Trim <> m_initialObjective Then Return True
         If TxtboxAssessment.Text.Trim <> m_initialAssessment Then Return True
         If TxtboxPlan.Text.Trim <> m_initialPlan Then Return True
-        If TxtboxWeight.Text.Trim <> m_intialWeight Then Return True
+        If TxtboxWeight.Text.Trim <> m_initialWeight Then Return True
         Return False
     End Function
 

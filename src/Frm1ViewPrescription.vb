@@ -72,14 +72,14 @@ Public Class Frm1ViewPrescription
                 lblWeightMeasure.Text = g_weightMeasure
                 lblPrescriptionDetails.Text = retDS.Tables("dtPrescriptionRecord").Rows(0).Item("kind").ToString()
                 Dim aryNotes As String()
-                Dim sandiwchNotes As String
+                Dim wrappedNotes As String
                 ' ct counts only the filled slots, so the join below skips any unused last slot.
                 Dim ct As Integer = 0
                 Dim nStartPosition As Integer = 0
                 Dim nTotalLen As Integer = 0
                 Dim nRemainingLen As Integer = 0
                 Dim nDefaultLen As Integer = 0
-                Dim nSurpacks As Integer = 0
+                Dim nFullLines As Integer = 0
                 Dim myObj = retDS.Tables("dtPrescriptionRecord").Rows(0).Item("notes")
                 If IsDBNull(myObj) Then myObj = String.Empty
                 nTotalLen = Len(myObj)
@@ -88,9 +88,9 @@ Public Class Frm1ViewPrescription
                 nStartPosition = 0
                 ' Notes are cut into 80-character lines. For 170 characters, 170 \ 80 = 2 gives
                 ' slots 0 to 2, filled with 80, 80 and 10 characters.
-                nSurpacks = nTotalLen \ 80
-                ReDim aryNotes(0 To nSurpacks)
-                For i As Integer = 0 To nSurpacks
+                nFullLines = nTotalLen \ 80
+                ReDim aryNotes(0 To nFullLines)
+                For i As Integer = 0 To nFullLines
                     ' Strictly greater, so a remainder of exactly 80 goes to the last-line branch.
                     ' For 160 characters this gives two full lines and stops the loop, leaving the
                     ' third slot unused.
@@ -107,11 +107,11 @@ Public Class Frm1ViewPrescription
                         Exit For
                     End If
                 Next
-                sandiwchNotes = String.Empty
+                wrappedNotes = String.Empty
                 For x As Integer = 0 To ct - 1
-                    sandiwchNotes = sandiwchNotes & aryNotes(x) & vbCrLf
+                    wrappedNotes = wrappedNotes & aryNotes(x) & vbCrLf
                 Next
-                lblNotes.Text = sandiwchNotes
+                lblNotes.Text = wrappedNotes
                 retDS.Clear()
 
             End If

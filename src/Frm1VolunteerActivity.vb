@@ -53,7 +53,7 @@ Public Class Frm1VolunteerActivity
         Try
             ' CInt throws if g_recordID is not numeric; the Catch below then shows "Error" and the
             ' text box stays empty.
-            dsVolunteerActivities = volunteerDB.GetVolunteerInterestPossibilitieByID("dtVolunteerActivities", CInt(g_recordID))
+            dsVolunteerActivities = volunteerDB.GetVolunteerInterestPossibilityByID("dtVolunteerActivities", CInt(g_recordID))
             If Not dsVolunteerActivities Is Nothing AndAlso dsVolunteerActivities.Tables("dtVolunteerActivities").Rows.Count > 0 Then
                 ' A DBNull interest becomes an empty string. When no row is returned, the text box
                 ' is left unchanged.

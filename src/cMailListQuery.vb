@@ -5,7 +5,7 @@
 Public Class cMailListQuery
     Public Shared PCOsOnMailList As Boolean = False
     Public Shared PCOsNotOnMailList As Boolean = False
-    Public Shared PCOsWithIncompleteAddess As Boolean = False
+    Public Shared PCOsWithIncompleteAddress As Boolean = False
     Public Shared PCOsWithNoEmailAddress As Boolean = False
     Public Shared PCOsWithInvalidEmailAddressFormat As Boolean = False
     Public Shared PCOsOnMailListAndWithValidEmailAddress As Boolean = False

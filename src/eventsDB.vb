@@ -527,7 +527,7 @@ Module eventsDB
 
     End Function
 
-    Public Function GetSponsorsedParticipants(dtEventSponsoredParticipants As String, s_peopleID As Integer, s_recordID As Long, s_eventID As Integer) As DataSet
+    Public Function GetSponsoredParticipants(dtEventSponsoredParticipants As String, s_peopleID As Integer, s_recordID As Long, s_eventID As Integer) As DataSet
 
         'DESCRIPTION:   This procedure retrieves the attendees for this event sponsored by the sponsor form.  The stored procedure also
         '               considers the particularly record the sponsor is bring processed during a reopen.
@@ -555,10 +555,10 @@ Module eventsDB
             ds_attendees = DataAccess.ExecuteDataSet(s_SQL, dtEventSponsoredParticipants, "")
 
         Catch ex As Exception
-            CommonHelper.WriteErrorLog("Error occurred: eventsDB.GetSponsorsedParticipants: " & ex.Message & " : " & ex.StackTrace & Environment.NewLine & s_SQL)
+            CommonHelper.WriteErrorLog("Error occurred: eventsDB.GetSponsoredParticipants: " & ex.Message & " : " & ex.StackTrace & Environment.NewLine & s_SQL)
         End Try
 
-        GetSponsorsedParticipants = ds_attendees
+        GetSponsoredParticipants = ds_attendees
 
     End Function
 

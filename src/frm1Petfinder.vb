@@ -487,7 +487,7 @@ Public Class frm1Petfinder
 
                                     End If
                                     m_fileName = sFileName & "." & extension
-                                    downloadArtifat(m_fileName, image500, filePathToPhotos)
+                                    downloadArtifact(m_fileName, image500, filePathToPhotos)
                                     ' The listing's photo columns name the files written here.
                                     Select Case j
                                         Case 0
@@ -579,12 +579,12 @@ Public Class frm1Petfinder
         ErasePetfinderPhotoFields(m_fileName)
     End Sub
     ''' <summary>
-    ''' The path is made by plain concatenation, so di must end with a separator. Write errors are
+    ''' The path is made by plain concatenation, so directoryPath must end with a separator. Write errors are
     ''' swallowed, so a failed photo does not stop the export.
     ''' </summary>
-    Private Sub downloadArtifat(imageName As String, image500 As Byte(), di As String)
+    Private Sub downloadArtifact(imageName As String, image500 As Byte(), directoryPath As String)
         Try
-            Using fs As New FileStream(di & imageName, FileMode.Create)
+            Using fs As New FileStream(directoryPath & imageName, FileMode.Create)
                 fs.Write(image500, 0, image500.Length)
             End Using
         Catch ex As Exception

@@ -409,7 +409,7 @@ Module peopleDB
 
     End Function
 
-    Public Function GetPeopleByIdAndMailist(ByVal dtPeople As String) As DataSet
+    Public Function GetPeopleByIdAndMailList(ByVal dtPeople As String) As DataSet
         Dim s_sql As String = String.Empty
         Dim ds As DataSet = Nothing
 
@@ -421,7 +421,7 @@ Module peopleDB
             ds = DataAccess.ExecuteDataSet(s_sql, dtPeople, "")
 
         Catch ex As Exception
-            CommonHelper.WriteErrorLog("Error occurred: peopleDB.GetPeopleByIdAndMailist: " & ex.Message() & " : " & ex.StackTrace + Environment.NewLine + s_sql & " : " & g_connShelterConnectionString)
+            CommonHelper.WriteErrorLog("Error occurred: peopleDB.GetPeopleByIdAndMailList: " & ex.Message() & " : " & ex.StackTrace + Environment.NewLine + s_sql & " : " & g_connShelterConnectionString)
         End Try
 
         Return ds

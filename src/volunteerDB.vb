@@ -9,14 +9,14 @@ Module volunteerDB
     ''' Lists the activity choices of the current rescue, sorted by interest. Returns Nothing if the
     ''' query throws.
     ''' </summary>
-    Public Function GetVolunteerActivities(ByVal dtVolunteeerActivities As Object) As DataSet
+    Public Function GetVolunteerActivities(ByVal dtVolunteerActivities As Object) As DataSet
         Dim tmpSQL As String = String.Empty
         Dim ds As DataSet = Nothing
 
         Try
             tmpSQL = "SELECT ID, interest FROM volunteerInterestPossibility_Table " &
                 "WHERE rescueID = " & g_rescueID & " ORDER BY interest"
-            ds = ExecuteDataSet(tmpSQL, dtVolunteeerActivities, "")
+            ds = ExecuteDataSet(tmpSQL, dtVolunteerActivities, "")
         Catch ex As Exception
             CommonHelper.WriteErrorLog("Error occurred: volunteerDB.GetVolunteerInterestPossibilities: " + ex.Message + " : " + ex.StackTrace + System.Environment.NewLine + tmpSQL & " : " & g_connShelterConnectionString)
         End Try
@@ -27,7 +27,7 @@ Module volunteerDB
     ''' Fetches one activity by ID. The rescueID condition limits it to the current rescue, so an ID
     ''' from another rescue matches no row.
     ''' </summary>
-    Public Function GetVolunteerInterestPossibilitieByID(ByVal dtVolunteeerInterestPossibilities As String, ByVal s_recordId As Integer) As DataSet
+    Public Function GetVolunteerInterestPossibilityByID(ByVal dtVolunteerInterestPossibilities As String, ByVal s_recordId As Integer) As DataSet
         Dim tmpSQL As String = String.Empty
         Dim ds As DataSet = Nothing
 
@@ -35,9 +35,9 @@ Module volunteerDB
 
             tmpSQL = "SELECT ID, interest FROM volunteerInterestPossibility_Table " &
                 "WHERE rescueID = " & g_rescueID & " AND ID = " & s_recordId
-            ds = ExecuteDataSet(tmpSQL, dtVolunteeerInterestPossibilities, "")
+            ds = ExecuteDataSet(tmpSQL, dtVolunteerInterestPossibilities, "")
         Catch ex As Exception
-            CommonHelper.WriteErrorLog("Error occurred: volunteerDB.GetVolunteerInterestPossibilitieByID: " + ex.Message + " : " + ex.StackTrace + System.Environment.NewLine + tmpSQL & " : " & g_connShelterConnectionString)
+            CommonHelper.WriteErrorLog("Error occurred: volunteerDB.GetVolunteerInterestPossibilityByID: " + ex.Message + " : " + ex.StackTrace + System.Environment.NewLine + tmpSQL & " : " & g_connShelterConnectionString)
         End Try
         Return ds
     End Function
