@@ -113,12 +113,12 @@ Public Class Frm1AnimalType
             Try
                 lblMessage.Text = String.Empty
                 g_message = String.Empty
-                Dim anil As cAnimalType = New cAnimalType
-                anil.animalType = TxtboxAnimalType.Text.Trim
+                Dim animalTypeRecord As cAnimalType = New cAnimalType
+                animalTypeRecord.animalType = TxtboxAnimalType.Text.Trim
                 If g_mode = "addNew" Then
-                    Dim addResult As Boolean = animalTypesDB.AddNewAnimalTypes(anil)
+                    Dim addResult As Boolean = animalTypesDB.AddNewAnimalTypes(animalTypeRecord)
                     If addResult = True Then
-                        g_message = anil.animalType + " saved"
+                        g_message = animalTypeRecord.animalType + " saved"
                         ' This reads the ID just assigned, so it must come straight after a
                         ' successful AddNewAnimalTypes.
                         g_recordID = animalTypesDB.GetIDJustAssigned()
@@ -127,9 +127,9 @@ Public Class Frm1AnimalType
                     End If
                 Else
                     Dim updateResult As Boolean
-                    updateResult = animalTypesDB.UpdateAnimalType(anil)
+                    updateResult = animalTypesDB.UpdateAnimalType(animalTypeRecord)
                     If updateResult = True Then
-                        g_message = anil.animalType + " modified"
+                        g_message = animalTypeRecord.animalType + " modified"
                     Else
                         g_message = "Error"
                     End If

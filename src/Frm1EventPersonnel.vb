@@ -237,7 +237,7 @@ Public Class Frm1EventPersonnel
     ''' Any exception from File.Delete becomes False. A path with no file returns True, since
     ''' File.Delete does not throw for a missing file.
     ''' </summary>
-    Private Function DeleteBlob(imagePath As String) As Boolean
+    Private Function DeleteImageFile(imagePath As String) As Boolean
         Dim tmpMessage As String
         Try
             System.IO.File.Delete(imagePath)
@@ -292,8 +292,8 @@ Public Class Frm1EventPersonnel
             'no associated event record exist
             Select Case MessageBox.Show("Confirm Deletion of" + vbCrLf + g_peopleNames(0) + ", " + m_firstName, "Are you sure?", MessageBoxButtons.OKCancel, MessageBoxIcon.Question)
                 Case Windows.Forms.DialogResult.OK
-                    'Delete the imagethumblin from the pictures folder
-                    Dim tmpImagethumbLin As String = String.Empty
+                    'Delete the thumbnail image from the pictures folder
+                    Dim thumbnailPath As String = String.Empty
                     Dim local_dsArtifacts As DataSet
                     ' The image path is read before the artifact rows are deleted, because those
                     ' rows are gone once DeleteArtifactByPeopleId runs.
@@ -308,8 +308,8 @@ Public Class Frm1EventPersonnel
                     'Delete the artifact records with the person id in the entity_id field with entity of 'Person'
                     Dim retArt As Boolean = artifactsDB.DeleteArtifactByPeopleId(g_peopleIDs(0))
 
-                    If Not String.IsNullOrEmpty(tmpImagethumbLin) Then
-                        retArt = DeleteBlob(tmpImagethumbLin)
+                    If Not String.IsNullOrEmpty(thumbnailPath) Then
+                        retArt = DeleteImageFile(thumbnailPath)
                         ' A failed file delete returns before DeletePerson, so the person record
                         ' stays while the artifact rows are already deleted.
                         If retArt = False Then

@@ -33,7 +33,7 @@ Public Class Frm1EventQuery
             ' This must follow GetTheEventList, since it selects list items by name and finds
             ' nothing until the list is filled.
             Dim restored As Boolean = cEventQueryScreenVariables.active
-            queryScreenVariablesTest()
+            restoreQueryScreenVariables()
             If g_eventName = String.Empty Then
             Else
                 For i = 0 To lstboxEvents.Items.Count - 1
@@ -153,7 +153,7 @@ Public Class Frm1EventQuery
 
     End Sub
 
-    Private Sub queryScreenVariablesTest()
+    Private Sub restoreQueryScreenVariables()
         ' The flag is cleared before restoring, so a later load with no new Go click leaves the
         ' controls alone.
         If cEventQueryScreenVariables.active = True Then

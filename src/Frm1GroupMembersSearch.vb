@@ -171,8 +171,8 @@ Public Class Frm1GroupMembersSearch
         ' Single quotes are doubled so a name like O'Brien does not end the string literal in the
         ' filter expression. The first four fields match from the start of the value ('*' suffix);
         ' notes matches anywhere in the text ('%' on both sides).
-        Dim strSuchen As String = String.Format("lastName LIKE '{0}*' AND firstName LIKE '{1}*' AND groupName LIKE '{2}*' AND positionInGroup LIKE '{3}*' AND notes LIKE '%{4}%'", EscapeLikeValue(TxtboxLastName.Text), EscapeLikeValue(TxtboxFirstName.Text), EscapeLikeValue(TxtboxGroupName.Text), EscapeLikeValue(TxtboxPositionInGroup.Text), EscapeLikeValue(TxtboxNotes.Text))
-        dsGroupMembers.Tables("dtGroupMemberSearchRecords").DefaultView.RowFilter = strSuchen
+        Dim rowFilter As String = String.Format("lastName LIKE '{0}*' AND firstName LIKE '{1}*' AND groupName LIKE '{2}*' AND positionInGroup LIKE '{3}*' AND notes LIKE '%{4}%'", EscapeLikeValue(TxtboxLastName.Text), EscapeLikeValue(TxtboxFirstName.Text), EscapeLikeValue(TxtboxGroupName.Text), EscapeLikeValue(TxtboxPositionInGroup.Text), EscapeLikeValue(TxtboxNotes.Text))
+        dsGroupMembers.Tables("dtGroupMemberSearchRecords").DefaultView.RowFilter = rowFilter
     End Sub
 
     Private Sub BtnClose_Click(sender As Object, e As EventArgs) Handles BtnClose.Click
@@ -195,9 +195,9 @@ Public Class Frm1GroupMembersSearch
 
     End Sub
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
-        Dim strSuchen As String = String.Format("lastName LIKE '{0}*' AND firstName LIKE '{1}*' AND groupName LIKE '{2}*' AND positionInGroup LIKE '{3}*' AND notes LIKE '%{4}%'", EscapeLikeValue(TxtboxLastName.Text), EscapeLikeValue(TxtboxFirstName.Text), EscapeLikeValue(TxtboxGroupName.Text), EscapeLikeValue(TxtboxPositionInGroup.Text), EscapeLikeValue(TxtboxNotes.Text))
+        Dim rowFilter As String = String.Format("lastName LIKE '{0}*' AND firstName LIKE '{1}*' AND groupName LIKE '{2}*' AND positionInGroup LIKE '{3}*' AND notes LIKE '%{4}%'", EscapeLikeValue(TxtboxLastName.Text), EscapeLikeValue(TxtboxFirstName.Text), EscapeLikeValue(TxtboxGroupName.Text), EscapeLikeValue(TxtboxPositionInGroup.Text), EscapeLikeValue(TxtboxNotes.Text))
         ' This builds the same expression as TextBoxes_TextChanged; keep the two in step.
-        dsGroupMembers.Tables("dtGroupMemberSearchRecords").DefaultView.RowFilter = strSuchen
+        dsGroupMembers.Tables("dtGroupMemberSearchRecords").DefaultView.RowFilter = rowFilter
 
     End Sub
     Private Sub PreNav()

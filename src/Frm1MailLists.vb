@@ -682,19 +682,19 @@ Public Class Frm1MailLists
 
             xlWkSht.Columns.AutoFit()
 
-            Dim s As String = "d:\mail-Excel.xls"
+            Dim exportPath As String = "d:\mail-Excel.xls"
 
             ' Deleting first means SaveAs does not meet an existing file, which would otherwise
             ' raise Excel's overwrite prompt.
-            If IO.File.Exists(s) Then IO.File.Delete(s)
+            If IO.File.Exists(exportPath) Then IO.File.Delete(exportPath)
 
-            xlWkBk.SaveAs(s)
+            xlWkBk.SaveAs(exportPath)
             xlWkBk.Close()
             xlApp.Quit()
             xlApp = Nothing
             ' The message goes into globals before navigating back, because the receiving form
             ' shows g_message in lblMessage when it is set up.
-            globals.g_message = "Excel import completed to " & (s) & " folder."
+            globals.g_message = "Excel import completed to " & (exportPath) & " folder."
 
             navigation.backwardNav()
             Me.Close()

@@ -79,9 +79,9 @@ Public Class Frm1MembershipDetails
     Private Sub populateRadioButtons()
 
         ' clear the radio buttons
-        For Each ctlTest As Control In grpboxTypes.Controls
-            If TypeOf (ctlTest) Is RadioButton Then
-                DirectCast(ctlTest, RadioButton).Visible = False
+        For Each ctl As Control In grpboxTypes.Controls
+            If TypeOf (ctl) Is RadioButton Then
+                DirectCast(ctl, RadioButton).Visible = False
             End If
         Next
 

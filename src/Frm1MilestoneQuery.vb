@@ -325,13 +325,13 @@ Public Class Frm1MilestoneQuery
 
         ' The "##,##0" format groups thousands and shows at least one digit. For example, 0
         ' becomes "0" and 1234 becomes "1,234".
-        Dim foRecordCount As String = Format(m_recordCount, "##,##0")
+        Dim formattedRecordCount As String = Format(m_recordCount, "##,##0")
         If mQscreenVar.milestone = "Intake" Then
             ' Example: "There were 1,234 animals taken in between 8/1/2018 and 8/9/2018
             ' inclusive."
-            lblResults.Text = "There were " & foRecordCount & " " & animalPluralText & " taken in between " & mQscreenVar.beginDate & " and " & mQscreenVar.endDate & " inclusive."
+            lblResults.Text = "There were " & formattedRecordCount & " " & animalPluralText & " taken in between " & mQscreenVar.beginDate & " and " & mQscreenVar.endDate & " inclusive."
         Else
-            lblResults.Text = "There were " & foRecordCount & " " & animalPluralText & " " & milestoneText & " between " & mQscreenVar.beginDate & " and " & mQscreenVar.endDate & " inclusive."
+            lblResults.Text = "There were " & formattedRecordCount & " " & animalPluralText & " " & milestoneText & " between " & mQscreenVar.beginDate & " and " & mQscreenVar.endDate & " inclusive."
         End If
 
         ' The text is saved in mQscreenVar so setControls can show it again without recomputing

@@ -768,7 +768,7 @@ Public Class Frm1NewMilestone
         Return False
     End Function
 
-    Private Function getPersonIDForRecord(x) As Long
+    Private Function getPersonIDForRecord(animalIndex) As Long
         'the person for the foster return is the same as for the foster milestone record
         'Note:  the personIDs correspond to:  lostID, foundID, releasedID (no person is associated with each milestone)
         Select Case m_milestoneType
@@ -796,7 +796,7 @@ Public Class Frm1NewMilestone
             Case "Adoption Return", "Foster Return"
                 'foster return uses the personID of the foster milestone record (no new foster milestone record is created at return)
                 'ditto adoption return
-                Dim ds As DataSet = animalMilestoneDB.GetPersonMilestoneRecsForAnAnimal("dtPerson", g_animalIDs(x))
+                Dim ds As DataSet = animalMilestoneDB.GetPersonMilestoneRecsForAnAnimal("dtPerson", g_animalIDs(animalIndex))
                 Dim personID As Long
                 ' Only the last row's personID is kept, so the record goes to the person on the
                 ' last row GetPersonMilestoneRecsForAnAnimal returns. With no rows the result is
@@ -1004,13 +1004,13 @@ Public Class Frm1NewMilestone
 
             ' A failed insert or update stops the loop with the form still open. Animals earlier
             ' in g_animalIDs already have their records saved; later ones do not.
-            Dim blinns As Boolean = animalMilestoneDB.InsertAnimalMilestone(animal_milestone)
-            If Not blinns Then
+            Dim saved As Boolean = animalMilestoneDB.InsertAnimalMilestone(animal_milestone)
+            If Not saved Then
                 MessageBox.Show("Error occurred saving record", "Error", MessageBoxButtons.OK)
                 Exit Sub
             End If
-            blinns = animalMilestoneDB.updateAnimalRecordAfterCUDMilestone()
-            If Not blinns Then
+            saved = animalMilestoneDB.updateAnimalRecordAfterCUDMilestone()
+            If Not saved Then
                 MessageBox.Show("Error occurred modifying record", "Error", MessageBoxButtons.OK)
                 Exit Sub
             End If

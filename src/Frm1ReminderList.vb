@@ -162,8 +162,8 @@ Public Class Frm1ReminderList
         If dgvReminders.SelectedRows.Count = 0 Then
             lblMessage.Text = "Please select a reminder"
         Else
-            Dim dlres = MessageBox.Show("Are you sure you want to delete this reminder(s)?", "Are you sure?", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
-            Select Case dlres
+            Dim answer = MessageBox.Show("Are you sure you want to delete this reminder(s)?", "Are you sure?", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
+            Select Case answer
                 ' Case MsgBoxResult.Yes matches because MsgBoxResult.Yes and DialogResult.Yes both
                 ' have the value 6. Cancel matches no case and does nothing.
                 Case MsgBoxResult.Yes
@@ -368,7 +368,7 @@ Public Class Frm1ReminderList
             Dim message As String = String.Empty
             Dim idCtr As Integer = 0
             Dim animalList As String = String.Empty
-            Dim dlres2 As DialogResult
+            Dim answer2 As DialogResult
             For idCtr = 0 To g_animalIDs.Count - 1
                 message += g_animalNames(idCtr) & vbNewLine
                 ' A line break goes before the 4th, 7th and 10th names. With 5 names the list
@@ -386,12 +386,12 @@ Public Class Frm1ReminderList
             ' More than 10 selected animals shows only the count, so the dialog stays short.
             ' Otherwise every name is listed.
             If g_animalIDs.Count > 10 Then
-                dlres2 = MessageBox.Show(g_animalIDs.Count & " animals selected.  Proceed?", "Are you sure?", MessageBoxButtons.YesNoCancel)
+                answer2 = MessageBox.Show(g_animalIDs.Count & " animals selected.  Proceed?", "Are you sure?", MessageBoxButtons.YesNoCancel)
             Else
-                dlres2 = MessageBox.Show(message & vbNewLine & vbNewLine & "Is this correct?", "Are you sure?", MessageBoxButtons.YesNoCancel)
+                answer2 = MessageBox.Show(message & vbNewLine & vbNewLine & "Is this correct?", "Are you sure?", MessageBoxButtons.YesNoCancel)
             End If
 
-            Select Case dlres2
+            Select Case answer2
                 Case MsgBoxResult.Yes
                     g_requestingForm = Me.Name
                     g_animalIdentification = animalList

@@ -7,8 +7,8 @@ Module reportsDB
     Public Function GetAnimalInfo(ByVal s_animalId As Integer) As mcReportinfo
 
         Dim strSql As String = String.Empty
-        Dim dtTable As DataSet = Nothing
-        Dim softieInfo As New mcReportinfo
+        Dim dsAnimal As DataSet = Nothing
+        Dim reportInfo As New mcReportinfo
 
         Try
 
@@ -22,41 +22,41 @@ Module reportsDB
                      & "FROM animals_Table INNER JOIN animalMilestones_Table ON animals_Table.ID = animalMilestones_Table.animalID " _
                      & "WHERE animals_Table.ID = " & s_animalId & " AND animalMilestones_Table.milestoneType = " & CommonHelper.sqlStr("Intake")
 
-            dtTable = DataAccess.ExecuteDataSet(strSql, "dtSelectAnimal", "")
+            dsAnimal = DataAccess.ExecuteDataSet(strSql, "dtSelectAnimal", "")
 
-            If Not dtTable Is Nothing AndAlso dtTable.Tables("dtSelectAnimal").Rows.Count > 0 Then
+            If Not dsAnimal Is Nothing AndAlso dsAnimal.Tables("dtSelectAnimal").Rows.Count > 0 Then
 
                 ' Only the first row is read, so with several Intake milestones the others are
                 ' ignored.
-                softieInfo.animalID = dtTable.Tables("dtSelectAnimal").Rows(0)("animalID")
+                reportInfo.animalID = dsAnimal.Tables("dtSelectAnimal").Rows(0)("animalID")
                 ' IIf evaluates both branches, so both arguments must be safe to evaluate.
-                softieInfo.otherIDNo = IIf(Not IsDBNull(dtTable.Tables("dtSelectAnimal").Rows(0)("otherIDNo")), dtTable.Tables("dtSelectAnimal").Rows(0)("otherIDNo"), String.Empty)
-                softieInfo.animalName = IIf(Not IsDBNull(dtTable.Tables("dtSelectAnimal").Rows(0)("animalName")), dtTable.Tables("dtSelectAnimal").Rows(0)("animalName"), String.Empty)
-                softieInfo.animal = IIf(Not IsDBNull(dtTable.Tables("dtSelectAnimal").Rows(0)("animal")), dtTable.Tables("dtSelectAnimal").Rows(0)("animal"), String.Empty)
-                softieInfo.breed = IIf(Not IsDBNull(dtTable.Tables("dtSelectAnimal").Rows(0)("breed")), dtTable.Tables("dtSelectAnimal").Rows(0)("breed"), String.Empty)
-                softieInfo.color = IIf(Not IsDBNull(dtTable.Tables("dtSelectAnimal").Rows(0)("color")), dtTable.Tables("dtSelectAnimal").Rows(0)("color"), String.Empty)
-                softieInfo.gender = IIf(Not IsDBNull(dtTable.Tables("dtSelectAnimal").Rows(0)("gender")), dtTable.Tables("dtSelectAnimal").Rows(0)("gender"), String.Empty)
+                reportInfo.otherIDNo = IIf(Not IsDBNull(dsAnimal.Tables("dtSelectAnimal").Rows(0)("otherIDNo")), dsAnimal.Tables("dtSelectAnimal").Rows(0)("otherIDNo"), String.Empty)
+                reportInfo.animalName = IIf(Not IsDBNull(dsAnimal.Tables("dtSelectAnimal").Rows(0)("animalName")), dsAnimal.Tables("dtSelectAnimal").Rows(0)("animalName"), String.Empty)
+                reportInfo.animal = IIf(Not IsDBNull(dsAnimal.Tables("dtSelectAnimal").Rows(0)("animal")), dsAnimal.Tables("dtSelectAnimal").Rows(0)("animal"), String.Empty)
+                reportInfo.breed = IIf(Not IsDBNull(dsAnimal.Tables("dtSelectAnimal").Rows(0)("breed")), dsAnimal.Tables("dtSelectAnimal").Rows(0)("breed"), String.Empty)
+                reportInfo.color = IIf(Not IsDBNull(dsAnimal.Tables("dtSelectAnimal").Rows(0)("color")), dsAnimal.Tables("dtSelectAnimal").Rows(0)("color"), String.Empty)
+                reportInfo.gender = IIf(Not IsDBNull(dsAnimal.Tables("dtSelectAnimal").Rows(0)("gender")), dsAnimal.Tables("dtSelectAnimal").Rows(0)("gender"), String.Empty)
                 ' Only the exact value "Unknown" is relabelled.
-                If Not String.IsNullOrEmpty(softieInfo.gender) AndAlso softieInfo.gender = "Unknown" Then
-                    softieInfo.gender = "Gender Unknown"
+                If Not String.IsNullOrEmpty(reportInfo.gender) AndAlso reportInfo.gender = "Unknown" Then
+                    reportInfo.gender = "Gender Unknown"
                 End If
 
                 ' A missing birth date becomes the current date and time, so the report shows
                 ' today rather than a blank.
-                softieInfo.dateOfBirth = CDate(IIf(Not IsDBNull(dtTable.Tables("dtSelectAnimal").Rows(0)("dateOfBirth")), dtTable.Tables("dtSelectAnimal").Rows(0)("dateOfBirth"), Date.Now))
-                softieInfo.howAcquired = IIf(Not IsDBNull(dtTable.Tables("dtSelectAnimal").Rows(0)("howAcquired")), dtTable.Tables("dtSelectAnimal").Rows(0)("howAcquired"), String.Empty)
-                softieInfo.otherRescue = IIf(Not IsDBNull(dtTable.Tables("dtSelectAnimal").Rows(0)("otherRescue")), dtTable.Tables("dtSelectAnimal").Rows(0)("otherRescue"), String.Empty)
-                softieInfo.otherRescueIDNo = IIf(Not IsDBNull(dtTable.Tables("dtSelectAnimal").Rows(0)("otherRescueIDNo")), dtTable.Tables("dtSelectAnimal").Rows(0)("otherRescueIDNo"), String.Empty)
+                reportInfo.dateOfBirth = CDate(IIf(Not IsDBNull(dsAnimal.Tables("dtSelectAnimal").Rows(0)("dateOfBirth")), dsAnimal.Tables("dtSelectAnimal").Rows(0)("dateOfBirth"), Date.Now))
+                reportInfo.howAcquired = IIf(Not IsDBNull(dsAnimal.Tables("dtSelectAnimal").Rows(0)("howAcquired")), dsAnimal.Tables("dtSelectAnimal").Rows(0)("howAcquired"), String.Empty)
+                reportInfo.otherRescue = IIf(Not IsDBNull(dsAnimal.Tables("dtSelectAnimal").Rows(0)("otherRescue")), dsAnimal.Tables("dtSelectAnimal").Rows(0)("otherRescue"), String.Empty)
+                reportInfo.otherRescueIDNo = IIf(Not IsDBNull(dsAnimal.Tables("dtSelectAnimal").Rows(0)("otherRescueIDNo")), dsAnimal.Tables("dtSelectAnimal").Rows(0)("otherRescueIDNo"), String.Empty)
 
                 ' A missing intake date becomes 1 January 1900.
-                softieInfo.dateOfIntake = CDate(IIf(Not IsDBNull(dtTable.Tables("dtSelectAnimal").Rows(0)("milestoneDate")), dtTable.Tables("dtSelectAnimal").Rows(0)("milestoneDate"), New Date(1900, 1, 1)))
-                softieInfo.description = IIf(Not IsDBNull(dtTable.Tables("dtSelectAnimal").Rows(0)("description")), dtTable.Tables("dtSelectAnimal").Rows(0)("description"), String.Empty)
-                softieInfo.whereFound = IIf(Not IsDBNull(dtTable.Tables("dtSelectAnimal").Rows(0)("whereFound")), dtTable.Tables("dtSelectAnimal").Rows(0)("whereFound"), String.Empty)
-                softieInfo.problem = IIf(Not IsDBNull(dtTable.Tables("dtSelectAnimal").Rows(0)("problem")), dtTable.Tables("dtSelectAnimal").Rows(0)("problem"), String.Empty)
-                softieInfo.notes = IIf(Not IsDBNull(dtTable.Tables("dtSelectAnimal").Rows(0)("notes")), dtTable.Tables("dtSelectAnimal").Rows(0)("notes"), String.Empty)
+                reportInfo.dateOfIntake = CDate(IIf(Not IsDBNull(dsAnimal.Tables("dtSelectAnimal").Rows(0)("milestoneDate")), dsAnimal.Tables("dtSelectAnimal").Rows(0)("milestoneDate"), New Date(1900, 1, 1)))
+                reportInfo.description = IIf(Not IsDBNull(dsAnimal.Tables("dtSelectAnimal").Rows(0)("description")), dsAnimal.Tables("dtSelectAnimal").Rows(0)("description"), String.Empty)
+                reportInfo.whereFound = IIf(Not IsDBNull(dsAnimal.Tables("dtSelectAnimal").Rows(0)("whereFound")), dsAnimal.Tables("dtSelectAnimal").Rows(0)("whereFound"), String.Empty)
+                reportInfo.problem = IIf(Not IsDBNull(dsAnimal.Tables("dtSelectAnimal").Rows(0)("problem")), dsAnimal.Tables("dtSelectAnimal").Rows(0)("problem"), String.Empty)
+                reportInfo.notes = IIf(Not IsDBNull(dsAnimal.Tables("dtSelectAnimal").Rows(0)("notes")), dsAnimal.Tables("dtSelectAnimal").Rows(0)("notes"), String.Empty)
 
                 ' Clear must stay after every field is copied, since the reads above need the row.
-                dtTable.Clear()
+                dsAnimal.Clear()
 
             End If
 
@@ -66,7 +66,7 @@ Module reportsDB
 
         End Try
 
-        Return softieInfo
+        Return reportInfo
 
     End Function
 
