@@ -49,7 +49,6 @@ Public Class DataAccess
             cn.Close()
             Return ds
         Catch ex As Exception
-            Dim strError As String = ex.Message
             CommonHelper.WriteErrorLog("Error occurred: DataAccess.ExecuteDataSet: " & ex.Message & " : " & ex.StackTrace & Environment.NewLine & cmd.CommandText)
             Return Nothing
         Finally
@@ -79,7 +78,6 @@ Public Class DataAccess
             cn.Close()
             Return ds
         Catch ex As Exception
-            Dim strError As String = ex.Message
             CommonHelper.WriteErrorLog("Error occurred:  DataAccess.ExecuteDataSet: " & ex.Message & " : " & ex.StackTrace & Environment.NewLine & sql & " : " & g_connShelterConnectionString)
             Return Nothing
         Finally
@@ -106,7 +104,6 @@ Public Class DataAccess
             cn.Close()
             Return dt
         Catch ex As Exception
-            Dim strError As String = ex.Message
             CommonHelper.WriteErrorLog("Error occurred: DataAccess.ExecuteDataTable: " & ex.Message & " : " & ex.StackTrace & Environment.NewLine & cmd.CommandText)
             Return Nothing
         Finally
@@ -137,7 +134,6 @@ Public Class DataAccess
             cn.Close()
             Return dt
         Catch ex As Exception
-            Dim strError As String = ex.Message
             CommonHelper.WriteErrorLog("Error occurred: DataAccess.ExecuteDataTable: " & ex.Message & " : " & ex.StackTrace & Environment.NewLine & sql)
             Return Nothing
         Finally
@@ -291,7 +287,6 @@ Public Class DataAccess
             result = cmd.ExecuteScalar()
             cn.Close()
         Catch ex As Exception
-            Dim strError As String = ex.Message
             CommonHelper.WriteErrorLog("Error occurred: DataAccess.ExecuteScalar: " & ex.Message & " : " & ex.StackTrace & Environment.NewLine & sql)
             result = Nothing
         Finally
@@ -318,7 +313,6 @@ Public Class DataAccess
             result = cmd.ExecuteScalar()
             cn.Close()
         Catch ex As Exception
-            Dim strError As String = ex.Message
             CommonHelper.WriteErrorLog("Error occurred: DataAccess.ExecuteScalar: " & ex.Message & " : " & ex.StackTrace & Environment.NewLine & cmd.CommandText)
             result = Nothing
         Finally
@@ -344,7 +338,6 @@ Public Class DataAccess
             cn.Close()
             Return True
         Catch ex1 As Exception
-            Dim strError As String = ex1.Message
             CommonHelper.WriteErrorLog("Error occurred: DataAccess.ExecuteNonQuery: " & ex1.Message & " : " & ex1.StackTrace & Environment.NewLine & cmd.CommandText)
             Return False
         Finally
@@ -423,7 +416,6 @@ Public Class DataAccess
 
                 dbConnection.Close()
             Catch ex2 As Exception
-                Dim strError As String = ex2.Message
                 CommonHelper.WriteErrorLog("Error occurred: DataAccess.InsertRecord: " & ex2.Message & " : " & ex2.StackTrace & Environment.NewLine & strSQL)
                 result = False
             End Try
@@ -481,7 +473,6 @@ Public Class DataAccess
 
                 dbConnection.Close()
             Catch ex As Exception
-                Dim strError As String = ex.Message
                 CommonHelper.WriteErrorLog("Error occurred: DataAccess.UpdateRecord: " & ex.Message & " : " & ex.StackTrace & Environment.NewLine & strSQL)
                 result = False
             End Try
@@ -520,7 +511,6 @@ Public Class DataAccess
                 End If
                 dbConnection.Close()
             Catch ex As Exception
-                Dim strError As String = ex.Message
                 CommonHelper.WriteErrorLog("Error occurred: DataAccess.DeleteRecord: " & ex.Message & " : " & ex.StackTrace & Environment.NewLine & strSQL)
                 result = False
             Finally

@@ -61,7 +61,6 @@ Public Class Frm1AcquisitionWay
 
     Private Sub GetAcquisitionWays()
         Dim tableName As String = "dtAcquisitionWays"
-        Dim tempMessage As String = ""
         Try
             dsAcquisitionWays = AcquisitionWaysDB.GetAcquisitionWayByID(tableName, g_recordID)
             If dsAcquisitionWays IsNot Nothing AndAlso dsAcquisitionWays.Tables(tableName).Rows.Count > 0 Then
@@ -70,7 +69,6 @@ Public Class Frm1AcquisitionWay
                 Me.TxtboxAcquisitionWay.Text = IIf(Not IsDBNull(dsAcquisitionWays.Tables(tableName).Rows(0).Item("acquisitionWay")), dsAcquisitionWays.Tables(tableName).Rows(0).Item("acquisitionWay"), String.Empty)
             End If
         Catch ex As Exception
-            tempMessage = ex.Message
             Throw
         End Try
 
@@ -145,7 +143,6 @@ Public Class Frm1AcquisitionWay
             Exit Sub
         End If
 
-        Dim tempMessage As String = String.Empty
         Try
             Dim result As Boolean
 
@@ -172,7 +169,6 @@ Public Class Frm1AcquisitionWay
             End If
 
         Catch ex As Exception
-            tempMessage = ex.Message
             CommonHelper.WriteErrorLog("Error occurred:  Frm1AcquisitionWay.BtnSave_Click: " & ex.Message & " : " & ex.StackTrace)
             MessageBox.Show("Error")
             Exit Sub

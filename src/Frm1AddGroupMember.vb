@@ -253,7 +253,6 @@ Public Class Frm1AddGroupMember
             End If
 
         Catch ex As Exception
-            Dim test = ex.Message
             WriteErrorLog("Error occurred:  Frm1AddGroupMember.BtnSave_Click " & ex.Message & " : " & ex.StackTrace)
             MessageBox.Show("Error")
         End Try

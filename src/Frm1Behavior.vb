@@ -66,8 +66,6 @@ Public Class Frm1Behavior
 
     Private Sub getBehavior()
 
-        Dim msg As String
-
         Try
 
             ' A g_recordID that CInt cannot convert throws, and the catch below shows "Error".
@@ -81,8 +79,7 @@ Public Class Frm1Behavior
             End If
 
         Catch ex As Exception
-            msg = ex.Message
-            WriteErrorLog("Error occurred:  Frm1Behavior.getBehavior: " & msg & " : " & ex.StackTrace)
+            WriteErrorLog("Error occurred:  Frm1Behavior.getBehavior: " & ex.Message & " : " & ex.StackTrace)
             MessageBox.Show("Error")
             TxtboxAnimalBehavior.ReadOnly = True
             BtnSave.Enabled = False

@@ -55,7 +55,6 @@ Public Class Frm1ClinicsVet
                 TxtboxVetType.Text = IIf(Not IsDBNull(dsVets.Tables("dtVets").Rows(0).Item("vetName")), dsVets.Tables("dtVets").Rows(0).Item("vetName"), String.Empty)
             End If
         Catch ex As Exception
-            Dim test = ex.Message
             CommonHelper.WriteErrorLog("Error occurred:  Frm1ClinicsVet.getVetType: " & ex.Message & " : " & ex.StackTrace)
             BtnSave.Enabled = False
             MessageBox.Show("Error")

@@ -238,12 +238,10 @@ Public Class Frm1EventPersonnel
     ''' File.Delete does not throw for a missing file.
     ''' </summary>
     Private Function DeleteImageFile(imagePath As String) As Boolean
-        Dim tmpMessage As String
         Try
             System.IO.File.Delete(imagePath)
             Return True
         Catch ex As Exception
-            tmpMessage = ex.Message
             Return False
         End Try
 

@@ -84,7 +84,6 @@ Public Class Frm1Group
 
             End If
         Catch ex As Exception
-            Dim s = ex.Message
             MessageBox.Show("Error")
         End Try
     End Sub

@@ -295,7 +295,6 @@ Public Class Frm1GroupMember
 
 
         Catch ex As Exception
-            Dim message As String = ex.Message()
             WriteErrorLog("Error occurred:  Frm1GroupMember.BtnSave_Click: " + ex.Message + " : " + ex.StackTrace)
             MessageBox.Show("Error")
 

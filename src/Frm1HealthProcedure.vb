@@ -67,8 +67,7 @@ Public Class Frm1HealthProcedure
             End If
 
         Catch ex As Exception
-            Dim err1 As String = ex.Message
-            CommonHelper.WriteErrorLog("Error occurred:  Frm1HealthProcedure.getHealthProcedure: " & err1 & " : " & ex.StackTrace)
+            CommonHelper.WriteErrorLog("Error occurred:  Frm1HealthProcedure.getHealthProcedure: " & ex.Message & " : " & ex.StackTrace)
             TxtboxAnimalHealthProcedure.Enabled = False
             BtnSave.Enabled = False
             MessageBox.Show("Error")

@@ -74,7 +74,6 @@ Public Class Frm1MembershipType
             End If
 
         Catch ex As Exception
-            Dim m As String = ex.Message
             MessageBox.Show("Error")
         Finally
         End Try
@@ -159,7 +158,6 @@ Public Class Frm1MembershipType
                 End If
 
             Catch ex As Exception
-                Dim m As String = ex.Message
                 MessageBox.Show("Error")
             Finally
 

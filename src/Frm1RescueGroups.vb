@@ -618,8 +618,7 @@ Public Class Frm1RescueGroups
                 lblMessage.Text = "You must select Pass animals"
             End If
         Catch ex As Exception
-            Dim s_ex = ex.Message
-            MessageBox.Show(s_ex)
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -632,7 +631,6 @@ Public Class Frm1RescueGroups
                 fs.Write(image500, 0, image500.Length)
             End Using
         Catch ex As Exception
-            Dim s_ex = ex.Message
         End Try
     End Sub
 

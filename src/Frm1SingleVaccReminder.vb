@@ -90,7 +90,6 @@ Public Class Frm1SingleVaccReminder
 
         Catch ex As Exception
             ' The error is shown but Load continues, so the form opens with default values.
-            Dim x As String = ex.Message
             MessageBox.Show("Error")
         End Try
 
@@ -316,7 +315,6 @@ Public Class Frm1SingleVaccReminder
 
         Catch ex As Exception
             ' A failure here is swallowed and leaves the list empty or only partly filled.
-            Dim x As String = ex.Message
         End Try
 
     End Sub

@@ -123,7 +123,6 @@ Public Class Frm1VaccinationType
             End If
 
         Catch objErr As Exception
-            Dim strEx As String = objErr.Message
             MessageBox.Show("Error")
         End Try
 

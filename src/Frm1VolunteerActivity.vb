@@ -62,7 +62,6 @@ Public Class Frm1VolunteerActivity
 
             End If
         Catch ex As Exception
-            Dim errorMessage As String = ex.Message
             MessageBox.Show("Error")
         End Try
     End Sub
@@ -167,7 +166,6 @@ Public Class Frm1VolunteerActivity
             End Select
 
         Catch ex As Exception
-            Dim errorMessage As String = ex.Message
             MessageBox.Show("Error")
         End Try
         ' Runs even when the save failed or threw. After an exception g_message stays empty,

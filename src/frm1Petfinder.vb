@@ -568,8 +568,7 @@ Public Class frm1Petfinder
                 Exit Sub
             End If
         Catch ex As Exception
-            Dim m = ex.Message
-            MessageBox.Show(m)
+            MessageBox.Show(ex.Message)
         End Try
 
 
@@ -588,7 +587,6 @@ Public Class frm1Petfinder
                 fs.Write(image500, 0, image500.Length)
             End Using
         Catch ex As Exception
-            Dim m = ex.Message
         End Try
     End Sub
 
