@@ -21,7 +21,7 @@ Module acquisitionWaysDB
 
         Try
 
-            Dim dateformat As String = CommonHelper.cultureSpecificDateFormat("USA")
+            CommonHelper.cultureSpecificDateFormat("USA")
 
             ' rescueID comes from the global, not the passed object. dateEntered is read once here
             ' as the current time and stored as fixed-width yyyy-MM-dd HH:mm:ss text, so values
@@ -160,7 +160,7 @@ Module acquisitionWaysDB
         Dim result As Boolean = False
         Dim sql As String = String.Empty
 
-        Dim dateformat As String = CommonHelper.cultureSpecificDateFormat("USA")
+        CommonHelper.cultureSpecificDateFormat("USA")
 
         Try
             ' Only the name changes; rescueID, dateEntered and enteredBy keep their values from

@@ -10,7 +10,7 @@ Module behaviorDB
     ''' </summary>
     Public Function addNewBehavior(behavior As cBehavior) As Boolean
 
-        Dim dateFormat As String = cultureSpecificDateFormat("USA")
+        cultureSpecificDateFormat("USA")
 
 
         Dim query As String = String.Empty
@@ -49,7 +49,7 @@ Module behaviorDB
     ''' </summary>
     Public Function UpdateBehavior(behavior As cBehavior) As Boolean
 
-        Dim dateFormat As String = cultureSpecificDateFormat("USA")
+        cultureSpecificDateFormat("USA")
 
         Dim query As String = String.Empty
 

@@ -95,7 +95,7 @@ Module donationsDB
 
     Public Function UpdateDonation(donation As cDonations, s_recordID As Integer) As Boolean
 
-        Dim date_format As String = cultureSpecificDateFormat("USA")
+        cultureSpecificDateFormat("USA")
         Dim electronic As Integer = IIf(donation.electronic.Equals(True), 1, 0)
         Dim inKind As Integer = IIf(donation.inKind.Equals(True), 1, 0)
 
@@ -279,7 +279,7 @@ Module donationsDB
 
     Public Function GetRecordsForDonationsQuery(dtRecords As String, s_beginDate As DateTime, s_endDate As DateTime, b_all As Boolean, b_electronic As Boolean, b_inKind As Boolean) As DataSet
 
-        Dim date_format As String = cultureSpecificDateFormat("USA")
+        cultureSpecificDateFormat("USA")
         Dim s_sql As String = String.Empty
         Dim ds As DataSet = Nothing
         Try
@@ -481,7 +481,7 @@ Module donationsDB
 
     Public Function GetUpdateDonationThankYous(s_donationType As String, s_thankYouDate As DateTime, s_recordId As Integer) As Boolean
 
-        Dim date_format As String = cultureSpecificDateFormat("USA")
+        cultureSpecificDateFormat("USA")
         Dim s_sql As String = String.Empty
         Dim b_ret As Boolean = False
 

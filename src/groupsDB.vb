@@ -17,7 +17,7 @@ Module groupsDB
     Public Function InsertMasterRecord(groupMember As cGroupMember) As Boolean
         ' rectype is always written as "Master" here, whatever groupMember.rectype holds. rescueID
         ' always comes from the global g_rescueID.
-        Dim tempDate As Date = CommonHelper.cultureSpecificDateFormat("USA")
+        CommonHelper.cultureSpecificDateFormat("USA")
         Dim s_SQL As String = String.Empty   'SQL statement
         Dim b_flag As Boolean = False  'whether SQL succeeded
         Try
@@ -81,7 +81,7 @@ Module groupsDB
     ''' appear in the history, profile and search queries. Those queries read only rectype "Detail".
     ''' </summary>
     Public Function InsertDetailRecord(groupMember As cGroupMember) As Boolean
-        Dim tempDate As Date = CommonHelper.cultureSpecificDateFormat("USA")
+        CommonHelper.cultureSpecificDateFormat("USA")
         ' active is written as 1 or 0 because the member and search queries compare active with 1.
         Dim active As Integer = IIf(groupMember.active.Equals(True), 1, 0)
         Dim s_SQL As String = String.Empty   'SQL statement
@@ -114,7 +114,7 @@ Module groupsDB
     ''' The new ID is not returned; GetIDOfGroupJustAdded takes the highest ID from groups_Table.
     ''' </summary>
     Public Function AddNewGroup(group As cGroups) As Boolean
-        Dim tempDate As Date = CommonHelper.cultureSpecificDateFormat("USA")
+        CommonHelper.cultureSpecificDateFormat("USA")
         Dim active As Integer = IIf(group.active.Equals(True), 1, 0)
         Dim s_SQL As String = String.Empty   'SQL statement
         Dim b_flag As Boolean = False  'whether SQL succeeded
@@ -231,7 +231,7 @@ Module groupsDB
     ''' groups_Table.active.
     ''' </summary>
     Public Function UpdateGroup(group As cGroups, s_groupID As Integer) As Boolean
-        Dim tempDate As Date = CommonHelper.cultureSpecificDateFormat("USA")
+        CommonHelper.cultureSpecificDateFormat("USA")
         Dim s_SQL As String = String.Empty  'SQL statement
         Dim b_flag As Boolean = False            'whether SQL succeeded
 
@@ -258,7 +258,7 @@ Module groupsDB
     ''' </summary>
     Public Function DeactivateGroup(group As cGroups, s_groupID As Integer) As Boolean
         Dim active As Integer = IIf(group.active.Equals(True), 1, 0)
-        Dim tempDate As Date = CommonHelper.cultureSpecificDateFormat("USA")
+        CommonHelper.cultureSpecificDateFormat("USA")
         Dim s_SQL As String = String.Empty  'SQL statement
         Dim b_flag As Boolean = False            'whether SQL succeeded
 
@@ -282,7 +282,7 @@ Module groupsDB
     ''' This statement touches only groups_Table.
     ''' </summary>
     Public Function deleteGroup() As Boolean
-        Dim tempDate As Date = CommonHelper.cultureSpecificDateFormat("USA")
+        CommonHelper.cultureSpecificDateFormat("USA")
         Dim s_SQL As String = String.Empty  'SQL statement
         Dim b_flag As Boolean = False            'whether SQL succeeded
 
@@ -305,7 +305,7 @@ Module groupsDB
     ''' beforehand.
     ''' </summary>
     Public Function deleteMember() As Boolean
-        Dim tempDate As Date = CommonHelper.cultureSpecificDateFormat("USA")
+        CommonHelper.cultureSpecificDateFormat("USA")
         Dim s_SQL As String = String.Empty  'SQL statement
         Dim b_flag As Boolean = False            'whether SQL succeeded
 
@@ -490,7 +490,7 @@ Module groupsDB
     ''' groupID.
     ''' </summary>
     Public Function UpdateMemberDetailRecord(groupMember As cGroupMember, s_recordID As Integer) As Boolean
-        Dim tempDate As Date = CommonHelper.cultureSpecificDateFormat("USA")
+        CommonHelper.cultureSpecificDateFormat("USA")
         Dim s_SQL As String = String.Empty  'SQL statement
         Dim b_flag As Boolean = False            'whether SQL succeeded
 

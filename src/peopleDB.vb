@@ -144,7 +144,7 @@ Module peopleDB
 
     End Function
     Public Function InsertPerson(ByVal person As cPeople) As Boolean
-        Dim s_dateForDB As String = CommonHelper.cultureSpecificDateFormat("USA")
+        CommonHelper.cultureSpecificDateFormat("USA")
         Dim s_sql As String = String.Empty
         Dim b_ret = False
         Dim s_systemRecord As Integer
@@ -632,7 +632,7 @@ Module peopleDB
     End Function
     Public Function GetPhotoForPeopleScreen(ByVal dtArtifact As String, ByVal s_personID As Integer) As DataSet
 
-        Dim s_dateForDB As String = CommonHelper.cultureSpecificDateFormat("USA")
+        CommonHelper.cultureSpecificDateFormat("USA")
         Dim s_sql As String = String.Empty
         Dim ds As DataSet = Nothing
 

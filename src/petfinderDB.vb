@@ -19,7 +19,7 @@ Module petfinderDB
     End Function
 
     Public Function InsertPetfinderRecord(ByVal petfinderAnimal As cPetfinder) As Boolean
-        Dim sDateFormat As String = cultureSpecificDateFormat("USA")
+        cultureSpecificDateFormat("USA")
         Dim sQuery As String = String.Empty
         Dim bSuccess As Boolean = False
         Try

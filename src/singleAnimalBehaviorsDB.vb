@@ -1,7 +1,7 @@
 Module singleAnimalBehaviorsDB
 
     Public Function InsertAnimalBehavior(ByVal behavior As cSingleAnimalBehavior) As Boolean
-        Dim cultureSpeificDateFormat = CommonHelper.cultureSpecificDateFormat("USA")
+        CommonHelper.cultureSpecificDateFormat("USA")
 
 
         Dim s_sql As String = String.Empty

@@ -1,7 +1,7 @@
 Module userDB
 
     Public Function insertUserRecord(ByVal user As cUser) As Boolean
-        Dim cultureSpeificDateFormat = CommonHelper.cultureSpecificDateFormat("USA")
+        CommonHelper.cultureSpecificDateFormat("USA")
         Dim active As Integer = IIf(user.active = True, 1, 0)
         Dim authorizedToMakeBackups As Integer = IIf(user.authorizedToMakeBackups = True, 1, 0)
 
@@ -167,7 +167,7 @@ Module userDB
 
 
     Public Function updateUserRecord(ByVal user As cUser, ByVal recordID As Integer) As Boolean
-        Dim cultureSpeificDateFormat = CommonHelper.cultureSpecificDateFormat("USA")
+        CommonHelper.cultureSpecificDateFormat("USA")
         Dim active As Integer = IIf(user.active = True, 1, 0)
         Dim authorizedToMakeBackups As Integer = IIf(user.authorizedToMakeBackups = True, 1, 0)
 

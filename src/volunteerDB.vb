@@ -47,7 +47,7 @@ Module volunteerDB
     ''' with fixed-width fields, so the stored text sorts in date order.
     ''' </summary>
     Public Function AddNewVolunteerInterestPossibility(ByVal volunteerInterestPossibility As cVolunteerInterestPossibility) As Boolean
-        Dim usDate As String = CommonHelper.cultureSpecificDateFormat("USA")
+        CommonHelper.cultureSpecificDateFormat("USA")
         Dim tmpSQL As String = String.Empty
         Dim retVal As Boolean = False
 
@@ -98,7 +98,7 @@ Module volunteerDB
     ''' set first. Shows its own message box on failure.
     ''' </summary>
     Public Function UpdateVolunteerActivities(ByVal volunteerInterestPossibility As cVolunteerInterestPossibility) As Boolean
-        Dim usDate As String = CommonHelper.cultureSpecificDateFormat("USA")
+        CommonHelper.cultureSpecificDateFormat("USA")
         Dim tmpSQL As String = String.Empty
         Dim retVal As Boolean = False
 
@@ -180,7 +180,7 @@ Module volunteerDB
     ''' dateInactive are stored date-only, while dateEntered keeps the time of day.
     ''' </summary>
     Public Function InsertVolunteer(ByVal volunteer As cVolunteer) As Boolean
-        Dim usDate As String = CommonHelper.cultureSpecificDateFormat("USA")
+        CommonHelper.cultureSpecificDateFormat("USA")
         Dim tmpActive As Integer = IIf(volunteer.active, 1, 0)
         Dim tmpSQL As String = String.Empty
         Dim retVal As Boolean = False
@@ -206,7 +206,7 @@ Module volunteerDB
     End Function
 
     Public Function UpdateVolunteer(ByVal volunteer As cVolunteer) As Boolean
-        Dim usDate As String = CommonHelper.cultureSpecificDateFormat("USA")
+        CommonHelper.cultureSpecificDateFormat("USA")
         Dim tmpActive As Integer = IIf(volunteer.active, 1, 0)
         Dim retVal As Boolean = True
         Dim tmpSQL As String = String.Empty
@@ -300,7 +300,7 @@ Module volunteerDB
     ''' column.
     ''' </summary>
     Public Function AddNewVolunteerInterest(ByVal volunteerInterest As cVolunteerInterests) As Boolean
-        Dim usDate As String = CommonHelper.cultureSpecificDateFormat("USA")
+        CommonHelper.cultureSpecificDateFormat("USA")
         Dim tmpSQL As String = String.Empty
         Dim retVal As Boolean = False
 

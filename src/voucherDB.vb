@@ -69,7 +69,7 @@ Module voucherDB
     End Function
 
     Public Function CloseUsedVoucherRecord(ByVal voucher As cVoucher) As Boolean
-        Dim dateFormat As String = CultureSpecificDateFormat("USA")
+        CultureSpecificDateFormat("USA")
         Dim fIsUsed As Integer = CInt(IIf(voucher.used.Equals(True), 1, 0))
         Dim sqlText As String = String.Empty
         Dim updateSuccessful As Boolean = False
@@ -123,7 +123,7 @@ Module voucherDB
     End Function
 
     Public Function ModifyOpenVoucherRecord(ByVal voucher As cVoucher, ByVal s_recordId As Long) As Boolean
-        Dim dateFormat As String = CultureSpecificDateFormat("USA")
+        CultureSpecificDateFormat("USA")
         Dim fApproved As Integer = CInt(IIf(voucher.approved.Equals(True), 1, 0))
         Dim sqlText As String = String.Empty
         Dim updateSuccessful As Boolean = False
@@ -156,7 +156,7 @@ Module voucherDB
     End Function
 
     Public Function ModifyClosedVoucherRecord(ByVal voucher As cVoucher) As Boolean
-        Dim dateFormat As String = CultureSpecificDateFormat("USA")
+        CultureSpecificDateFormat("USA")
         Dim fIsUsed As Integer = CInt(IIf(voucher.used.Equals(True), 1, 0))
         Dim sqlText As String = String.Empty
         Dim updateSuccessful As Boolean = False
@@ -185,7 +185,7 @@ Module voucherDB
     End Function
 
     Public Function ReopenVoucher() As Boolean
-        Dim dateFormat As String = CultureSpecificDateFormat("USA")
+        CultureSpecificDateFormat("USA")
         Dim sqlText As String = String.Empty
         Dim updateSuccessful As Boolean = False
 
@@ -443,7 +443,7 @@ Module voucherDB
     End Function
 
     Public Function GetQueryRecords(ByVal dtVouchers As String, ByVal certAnimal As String, ByVal certGender As String, ByVal voucherCategory As String, ByVal beginDate As Date, ByVal endDate As Date) As DataSet
-        Dim dateFormat As String = CultureSpecificDateFormat("USA")
+        CultureSpecificDateFormat("USA")
         Dim sqlText As String = String.Empty
         Dim ds As DataSet = Nothing
 
