@@ -50,7 +50,7 @@ Public Class Frm1AnimalReport
         Me.Icon = icon
         ' Drops the first four characters, so "Frm1AnimalReport" becomes "AnimalReport".
         Dim frmTitleName As String = Me.Name.Remove(0, 4)
-        Me.Text = myAppName & " - " & "" & myAppVersion & " - " & frmTitleName
+        Me.Text = myAppName & " - " & myAppVersion & " - " & frmTitleName
 
         CommonHelper.CommonControlLocationOne(lblTitle, lblMessage, Me)
 

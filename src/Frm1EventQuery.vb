@@ -294,7 +294,7 @@ Public Class Frm1EventQuery
 
         For i = 0 To dsEvents.Tables("dtEvents").Rows.Count - 1
             ' Is compares object identity, not text. The text match is done with = below.
-            If g_eventName Is CType(String.Empty, String) Then
+            If g_eventName Is String.Empty Then
                 Continue For
             Else
                 If lstboxEvents.Items(i) = g_eventName Then
@@ -346,11 +346,9 @@ Public Class Frm1EventQuery
             Dim cmpColumn As New DataGridViewColumn
             Dim cellTemplate As New DataGridViewTextBoxCell
             Dim cellTemplate2 As New DataGridViewCheckBoxCell
-            Dim cmpcell As DataGridViewCell = cellTemplate
             ' the first row determines the type of cell within the column. we will set up the dummy cell as a textbox cell
             ' to be used by all cells in theat column if all the cells are to show text. However, if a couple of cells want
             ' a checkbox, it needs to be separately handled like for Mail List
-            cmpcell = Nothing
             ' Mail List (index 11) uses a check box cell template, so its cells show the maillist
             ' value as a check box.
             If index = 11 Then   ' this is the column that wants to show checkboxes but the header row column header is text
@@ -487,11 +485,9 @@ Public Class Frm1EventQuery
             Dim cmpColumn As New DataGridViewColumn
             Dim cellTemplate As New DataGridViewTextBoxCell
             Dim cellTemplate2 As New DataGridViewCheckBoxCell
-            Dim cmpcell As DataGridViewCell = cellTemplate
             ' the first row determines the type of cell within the column. we will set up the dummy cell as a textbox cell
             ' to be used by all cells in theat column if all the cells are to show text. However, if a couple of cells want
             ' a checkbox, it needs to be separately handled like for Mail List
-            cmpcell = Nothing
             If index = 10 Then   ' this is the column that wants to show checkboxes but the header row column header is text
                 With cmpColumn
                     .CellTemplate = cellTemplate2
@@ -556,7 +552,7 @@ Public Class Frm1EventQuery
                 ' here and left holding this sponsor's ID, replacing whatever it held before.
                 g_peopleIDs.Clear()
                 g_peopleIDs.Add(DgvPeople(2, i).Value)
-                Dim dsSponsor As DataSet = New DataSet()
+                Dim dsSponsor As DataSet
                 dsSponsor = peopleDB.GetPerson("dtPerson", g_peopleIDs(0))
                 ' Only the first returned row is used.
                 DgvPeople(7, i).Value = dsSponsor.Tables("dtPerson").Rows(0).Item("lastname")
@@ -612,11 +608,9 @@ Public Class Frm1EventQuery
             Dim cmpColumn As New DataGridViewColumn
             Dim cellTemplate As New DataGridViewTextBoxCell
             Dim cellTemplate2 As New DataGridViewCheckBoxCell
-            Dim cmpcell As DataGridViewCell = cellTemplate
             ' the first row determines the type of cell within the column. we will set up the dummy cell as a textbox cell
             ' to be used by all cells in theat column if all the cells are to show text. However, if a couple of cells want
             ' a checkbox, it needs to be separately handled like for Mail List
-            cmpcell = Nothing
             If index = 6 Then   ' this is the column that wants to show checkboxes but the header row column header is text
                 With cmpColumn
                     .CellTemplate = cellTemplate2
@@ -693,11 +687,9 @@ Public Class Frm1EventQuery
             Dim cmpColumn As New DataGridViewColumn
             Dim cellTemplate As New DataGridViewTextBoxCell
             Dim cellTemplate2 As New DataGridViewCheckBoxCell
-            Dim cmpcell As DataGridViewCell = cellTemplate
             ' the first row determines the type of cell within the column. we will set up the dummy cell as a textbox cell
             ' to be used by all cells in theat column if all the cells are to show text. However, if a couple of cells want
             ' a checkbox, it needs to be separately handled like for Mail List
-            cmpcell = Nothing
             If index = 7 Then   ' this is the column that wants to show checkboxes but the header row column header is text
                 With cmpColumn
                     .CellTemplate = cellTemplate2
@@ -779,11 +771,9 @@ Public Class Frm1EventQuery
             Dim cmpColumn As New DataGridViewColumn
             Dim cellTemplate As New DataGridViewTextBoxCell
             Dim cellTemplate2 As New DataGridViewCheckBoxCell
-            Dim cmpcell As DataGridViewCell = cellTemplate
             ' the first row determines the type of cell within the column. we will set up the dummy cell as a textbox cell
             ' to be used by all cells in theat column if all the cells are to show text. However, if a couple of cells want
             ' a checkbox, it needs to be separately handled like for Mail List
-            cmpcell = Nothing
             If index = 7 Then   ' this is the column that wants to show checkboxes but the header row column header is text
                 With cmpColumn
                     .CellTemplate = cellTemplate2
@@ -866,11 +856,9 @@ Public Class Frm1EventQuery
             Dim cmpColumn As New DataGridViewColumn
             Dim cellTemplate As New DataGridViewTextBoxCell
             Dim cellTemplate2 As New DataGridViewCheckBoxCell
-            Dim cmpcell As DataGridViewCell = cellTemplate
             ' the first row determines the type of cell within the column. we will set up the dummy cell as a textbox cell
             ' to be used by all cells in theat column if all the cells are to show text. However, if a couple of cells want
             ' a checkbox, it needs to be separately handled like for Mail List
-            cmpcell = Nothing
             If index = 7 Then   ' this is the column that wants to show checkboxes but the header row column header is text
                 With cmpColumn
                     .CellTemplate = cellTemplate2
@@ -949,11 +937,9 @@ Public Class Frm1EventQuery
             Dim cmpColumn As New DataGridViewColumn
             Dim cellTemplate As New DataGridViewTextBoxCell
             Dim cellTemplate2 As New DataGridViewCheckBoxCell
-            Dim cmpcell As DataGridViewCell = cellTemplate
             ' the first row determines the type of cell within the column. we will set up the dummy cell as a textbox cell
             ' to be used by all cells in theat column if all the cells are to show text. However, if a couple of cells want
             ' a checkbox, it needs to be separately handled like for Mail List
-            cmpcell = Nothing
             If index = 7 Then   ' this is the column that wants to show checkboxes but the header row column header is text
                 With cmpColumn
                     .CellTemplate = cellTemplate2
@@ -1028,11 +1014,9 @@ Public Class Frm1EventQuery
             Dim cmpColumn As New DataGridViewColumn
             Dim cellTemplate As New DataGridViewTextBoxCell
             Dim cellTemplate2 As New DataGridViewCheckBoxCell
-            Dim cmpcell As DataGridViewCell = cellTemplate
             ' the first row determines the type of cell within the column. we will set up the dummy cell as a textbox cell
             ' to be used by all cells in theat column if all the cells are to show text. However, if a couple of cells want
             ' a checkbox, it needs to be separately handled like for Mail List
-            cmpcell = Nothing
             If index = 7 Then   ' this is the column that wants to show checkboxes but the header row column header is text
                 With cmpColumn
                     .CellTemplate = cellTemplate2

@@ -406,7 +406,7 @@ Public Class Frm1History
     End Sub
     Private Sub DgvTransactions_KeyPress(sender As Object, e As KeyPressEventArgs) Handles dgvTransactions.KeyPress
 
-        Const keyTab As String = "" & vbTab
+        Const keyTab As String = vbTab
 
         ' InStr returns 1 only when the pressed key is the tab character.
         If InStr(keyTab, e.KeyChar) = 1 Then        '--- force tab to go to first cell in next row 

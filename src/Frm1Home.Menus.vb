@@ -206,11 +206,9 @@ Partial Public Class Frm1Home
         forwardNav(g_navChoice)
     End Sub
     Private Sub SpayNeuterVouchersToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SpayNeuterVouchersToolStripMenuItem.Click
-        ' The explainer opens only when GetAllVouchers returns Nothing. The empty DataSet made
-        ' above is always replaced by the call's result, so only the returned value decides the
-        ' branch.
+        ' The explainer opens only when GetAllVouchers returns Nothing.
         PreNav()
-        Dim dsVouchers As New DataSet
+        Dim dsVouchers As DataSet
         dsVouchers = voucherDB.GetAllVouchers("dtVouchers")
         If dsVouchers Is Nothing Then
             ' The explainer is shown modelessly and bypasses forwardNav, so g_navChoice keeps
@@ -229,7 +227,7 @@ Partial Public Class Frm1Home
     ''' </summary>
     Private Sub SpayNeuterVouchersToolStripMenuItem_Click_1(sender As Object, e As EventArgs) Handles SpayNeuterVouchersToolStripMenuItem1.Click
         PreNav()
-        Dim dsVouchers As New DataSet
+        Dim dsVouchers As DataSet
         dsVouchers = voucherDB.GetAllVouchers("dtVouchers")
         If dsVouchers Is Nothing Then
             Dim fVoucherExplainer = New Frm1VoucherExplainer

@@ -200,8 +200,6 @@ Public Class Frm1MembershipQuery
             Dim dgvColumn = New DataGridViewColumn()
             Dim dgvCell = New DataGridViewTextBoxCell()
             Dim dgvCheckBoxCell = New DataGridViewCheckBoxCell()
-            Dim tmp = dgvCell
-            tmp = Nothing
             ' Column 8 (mailList) gets a check-box cell template; every other column is text.
             If i = 8 Then
                 With dgvColumn
@@ -271,8 +269,6 @@ Public Class Frm1MembershipQuery
             Dim dgvColumn = New DataGridViewColumn()
             Dim dgvCell = New DataGridViewTextBoxCell()
             Dim dgvCheckBoxCell = New DataGridViewCheckBoxCell()
-            Dim tmp = dgvCell
-            tmp = Nothing
 
             ' Column 9 is mailList here because newOrRenewal sits at position 5.
             If i = 9 Then

@@ -134,7 +134,7 @@ Partial Public Class Frm1People
                 For r = 0 To DgvPeople.RowCount - 1
                     ' The string id is compared with the cell value under late binding, so "42"
                     ' matches a numeric 42.
-                    If CType(g_peopleIDs(i), String) = DgvPeople.Rows(r).Cells(0).Value Then
+                    If g_peopleIDs(i) = DgvPeople.Rows(r).Cells(0).Value Then
                         DgvPeople.Rows(r).Selected = True
                     End If
                 Next
@@ -964,7 +964,7 @@ Partial Public Class Frm1People
 
     Private Sub SpayNeuterVouchersToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SpayNeuterVouchersToolStripMenuItem.Click
         PreNav()
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = voucherDB.GetAllVouchers("dtVouchers")
         ' Only a Nothing result shows the explainer; an empty DataSet still goes to the search.
         If ds Is Nothing Then
@@ -1010,7 +1010,7 @@ Partial Public Class Frm1People
 
     Private Sub SpayNeuterVouchersToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles SpayNeuterVouchersToolStripMenuItem1.Click
         PreNav()
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = voucherDB.GetAllVouchers("dtVouchers")
         If ds Is Nothing Then
             Dim frm As New Frm1VoucherExplainer

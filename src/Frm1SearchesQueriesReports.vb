@@ -338,7 +338,7 @@ Public Class Frm1SearchesQueriesReports
         ' Vouchers are loaded first only to decide where to go. If GetAllVouchers returns Nothing,
         ' the explainer opens non-modally and this screen stays open. A DataSet that is not
         ' Nothing, even an empty one, still navigates.
-        Dim DS As New DataSet
+        Dim DS As DataSet
         DS = GetAllVouchers("dtVouchers")
         If DS Is Nothing Then
             Dim frm1 As New Frm1VoucherExplainer
@@ -361,7 +361,7 @@ Public Class Frm1SearchesQueriesReports
         'Return to this screen
         g_requestingForm = Me.Name
 
-        Dim DS As New DataSet
+        Dim DS As DataSet
         DS = GetAllVouchers("dtVouchers")
         If DS Is Nothing Then
             Dim frm1 As New Frm1VoucherExplainer

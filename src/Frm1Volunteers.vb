@@ -119,8 +119,6 @@ Public Class Frm1Volunteers
             Dim tColumn As New DataGridViewColumn
             Dim tCell As New DataGridViewTextBoxCell
             Dim cCell As New DataGridViewCheckBoxCell
-            Dim Cell As DataGridViewCell = tCell
-            Cell = Nothing
             Select Case True
                 Case idx = 6
                     With tColumn

@@ -129,7 +129,6 @@ Module commonRoutines
 
             Dim m_criteria As String = "All"
             Dim dtOpenVouchers As DataSet
-            dtOpenVouchers = New DataSet
             dtOpenVouchers = voucherDB.GetOpenOrClosedVouchers("dtVouchers", m_criteria)
             ' When the voucher list is Nothing, g_voucherRecordsCount is not refreshed and keeps
             ' its previous value.

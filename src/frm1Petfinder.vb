@@ -468,7 +468,7 @@ Public Class frm1Petfinder
                                 If Not String.IsNullOrEmpty(CStr(dsArtifacts.Tables("dtArtifacts").Rows(j)("fileName"))) Then
                                     m_fileName = CStr(dsArtifacts.Tables("dtArtifacts").Rows(j)("fileName"))
                                     image500 = CType(dsArtifacts.Tables("dtArtifacts").Rows(j)("image500"), Byte())
-                                    sFileName = "" & g_animalID.ToString & "-" & (j + 1)
+                                    sFileName = g_animalID.ToString & "-" & (j + 1)
                                     ' The part after the last dot is taken as the extension, so
                                     ' "a.b.jpg" yields "jpg". A name without a dot gets an empty
                                     ' extension. Only all-uppercase JPG
