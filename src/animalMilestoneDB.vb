@@ -1185,7 +1185,7 @@ Module animalMilestoneDB
                 Case "Adoption", "Foster", "Returned to Owner",
                      "Transfer"
                     If g_personID = 0 Then
-                        g_personID = 1
+                        g_personID = g_IDofSystemRecord
                     End If
                     ' The person is read from row 0, the newest row, and is assigned before
                     ' GetPersonName is called.
@@ -1203,13 +1203,13 @@ Module animalMilestoneDB
                 Case "Adoption Return", "Foster Return",
                      "ReIntake", "Found"
                     s_currentLocation = "At Rescue"
-                    g_personID = 1
+                    g_personID = g_IDofSystemRecord
                 Case "Lost"
                     s_currentLocation = "Unknown"
-                    g_personID = 1
+                    g_personID = g_IDofSystemRecord
                 Case "Death"
                     s_currentLocation = "Heaven"
-                    g_personID = 1
+                    g_personID = g_IDofSystemRecord
                 ' Released sets no location, so an empty location is passed on.
                 Case "Released"
             End Select
