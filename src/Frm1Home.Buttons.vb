@@ -12,10 +12,10 @@ Partial Public Class Frm1Home
 
         Try
 
-            '2)   Set the Background Color of the main pages from the Global Variable g_mainPagesColor
+            ' Set the Background Color of the main pages from the Global Variable g_mainPagesColor
             Me.BackColor = Drawing.Color.FromName(g_mainPagesColor)
 
-            SetFormCommonCode() '3) set colors and fonts of controls
+            SetFormCommonCode() ' set colors and fonts of controls
 
             ' Windows 10 Fix 
             'determine resolution (x & y)

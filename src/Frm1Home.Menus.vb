@@ -1,7 +1,7 @@
 Partial Public Class Frm1Home
     Inherits Form
 
-#Region "Main (namely reports) Menu"
+#Region "Customization and Administration Menus"
     ''' <summary>
     ''' Every navigation handler keeps the same order: PreNav first, then g_navChoice is set, then
     ''' the same value is passed to forwardNav. g_navChoice is shared state and keeps the last
@@ -79,7 +79,7 @@ Partial Public Class Frm1Home
 
     End Sub
 #End Region
-#Region "Maintenance (namely querying) Menu"
+#Region "Searches Menu"
     ''' <summary>
     ''' The items in this region open search screens, while the items with the same captions in the
     ''' query region open query screens. The trailing digit in a handler name separates the
@@ -163,7 +163,7 @@ Partial Public Class Frm1Home
         forwardNav(g_navChoice)
     End Sub
 #End Region
-#Region "ReportMenu"
+#Region "Reports Menu"
     Private Sub AnimalToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AnimalToolStripMenuItem.Click
         PreNav()
         ' The Animal and Health reports share one selection screen. g_animalReport is the only
@@ -194,7 +194,7 @@ Partial Public Class Frm1Home
         forwardNav(g_navChoice)
     End Sub
 #End Region
-#Region "TodsMenu"
+#Region "Spay/Neuter Vouchers"
     ''' <summary>
     ''' This button opens the voucher form directly, without the voucher existence check used by the
     ''' menu items.
