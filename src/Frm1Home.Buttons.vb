@@ -511,11 +511,11 @@ Partial Public Class Frm1Home
     Private Function CheckForMembershipTypes() As Boolean
 
         'dataset
-        Dim m_dataset As DataSet
+        Dim dsMembershipTypes As DataSet
 
-        m_dataset = membershipDB.GetMembershipTypes("dtMembershipTypes")
+        dsMembershipTypes = membershipDB.GetMembershipTypes("dtMembershipTypes")
 
-        If m_dataset.Tables("dtMembershipTypes").Rows.Count = 0 Then
+        If dsMembershipTypes.Tables("dtMembershipTypes").Rows.Count = 0 Then
             Return False
         End If
 

@@ -157,14 +157,14 @@ Public Class Frm1MembershipSearch
         TxtboxEmail.TextChanged, _
         TxtboxNotes.TextChanged
 
-        Dim m_str As String
+        Dim rowFilter As String
 
         If dsMembershipSearchRecords Is Nothing Then Exit Sub
 
         ' Five fields match as prefixes, but notes matches anywhere in the text. Single quotes are
         ' doubled because the values sit inside quoted literals of the DataView filter expression.
         ' For example, O'Brien becomes lastName Like 'O''Brien*'.
-        m_str = String.Format("" _
+        rowFilter = String.Format("" _
                               & "lastName Like '{0}*' AND " _
                               & "firstName LIKE '{1}*' AND " _
                               & "zip LIKE '{2}*' AND " _
@@ -180,7 +180,7 @@ Public Class Frm1MembershipSearch
                               )
         ' The grid is bound to this table, so it shows the table's DefaultView. Setting the filter
         ' here re-filters the grid on every keystroke without reloading the data.
-        dsMembershipSearchRecords.Tables("dtMembershipSearchRecords").DefaultView.RowFilter = m_str
+        dsMembershipSearchRecords.Tables("dtMembershipSearchRecords").DefaultView.RowFilter = rowFilter
 
     End Sub
     Private Sub setMemberShipSearchScreenVariables()

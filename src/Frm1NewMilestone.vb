@@ -187,20 +187,20 @@ Public Class Frm1NewMilestone
     ''' describe only the last animal in the list, and the choices offered follow that one animal.
     ''' </summary>
     Private Sub GetLastMilestoneInfo()
-        Dim dtMilestoneRecsForAnAnimal As DataSet
+        Dim dsMilestoneRecsForAnAnimal As DataSet
         Dim intRowCount As Integer
         Dim strLastMilestone As String = String.Empty
         Dim dtMax As Date = CDate("1900/01/01")
         For i As Integer = 0 To g_animalIDs.Count - 1
-            dtMilestoneRecsForAnAnimal = animalMilestoneDB.GetMilestoneRecsForSingleAnimal("dtMilestoneRecsForAnAnimal", g_animalIDs.Item(i))
-            intRowCount = dtMilestoneRecsForAnAnimal.Tables("dtMilestoneRecsForAnAnimal").Rows.Count
+            dsMilestoneRecsForAnAnimal = animalMilestoneDB.GetMilestoneRecsForSingleAnimal("dtMilestoneRecsForAnAnimal", g_animalIDs.Item(i))
+            intRowCount = dsMilestoneRecsForAnAnimal.Tables("dtMilestoneRecsForAnAnimal").Rows.Count
             ' The last row returned is taken as the latest milestone, so this relies on
             ' GetMilestoneRecsForSingleAnimal returning rows oldest first. An animal with no
             ' milestone rows gives an index of -1, which throws. The exception reaches the Try in
             ' Frm1NewMilestone_Load, is logged, and the form shows "Error occurred during form
             ' loading".
-            M_lastMilestone = dtMilestoneRecsForAnAnimal.Tables("dtMilestoneRecsForAnAnimal").Rows(intRowCount - 1)("milestoneType")
-            M_lastMilestoneDate = dtMilestoneRecsForAnAnimal.Tables("dtMilestoneRecsForAnAnimal").Rows(intRowCount - 1)("milestoneDate")
+            M_lastMilestone = dsMilestoneRecsForAnAnimal.Tables("dtMilestoneRecsForAnAnimal").Rows(intRowCount - 1)("milestoneType")
+            M_lastMilestoneDate = dsMilestoneRecsForAnAnimal.Tables("dtMilestoneRecsForAnAnimal").Rows(intRowCount - 1)("milestoneDate")
             If M_lastMilestoneDate > dtMax Then
                 dtMax = M_lastMilestoneDate
             End If

@@ -53,16 +53,16 @@ Public Class Frm1PeopleMilestoneDetail
 
     Private Sub GetInfo()
 
-        Dim dtAnimalMilestoneRec As DataSet = GetInfoForPeopleMilestoneDetail("dtAnimalMilestoneRec", g_recordID)
+        Dim dsAnimalMilestoneRec As DataSet = GetInfoForPeopleMilestoneDetail("dtAnimalMilestoneRec", g_recordID)
         ' Rows(0) needs the query to return a row. An empty result throws, and the Load handler
         ' catches it.
-        dtpDate.Value = CDate(dtAnimalMilestoneRec.Tables("dtAnimalMilestoneRec").Rows(0)("milestoneDate"))
+        dtpDate.Value = CDate(dsAnimalMilestoneRec.Tables("dtAnimalMilestoneRec").Rows(0)("milestoneDate"))
         Dim amtStr As String = ""
-        If Not (IsDBNull(dtAnimalMilestoneRec.Tables("dtAnimalMilestoneRec").Rows(0)("amount"))) Then
-            If dtAnimalMilestoneRec.Tables("dtAnimalMilestoneRec").Rows(0)("amount").ToString.StartsWith("$") Then
-                amtStr = dtAnimalMilestoneRec.Tables("dtAnimalMilestoneRec").Rows(0)("amount").ToString.Remove(0, 1)
+        If Not (IsDBNull(dsAnimalMilestoneRec.Tables("dtAnimalMilestoneRec").Rows(0)("amount"))) Then
+            If dsAnimalMilestoneRec.Tables("dtAnimalMilestoneRec").Rows(0)("amount").ToString.StartsWith("$") Then
+                amtStr = dsAnimalMilestoneRec.Tables("dtAnimalMilestoneRec").Rows(0)("amount").ToString.Remove(0, 1)
             Else
-                amtStr = Convert.ToDecimal(dtAnimalMilestoneRec.Tables("dtAnimalMilestoneRec").Rows(0)("amount")).ToString(" 0.00;-0.00")
+                amtStr = Convert.ToDecimal(dsAnimalMilestoneRec.Tables("dtAnimalMilestoneRec").Rows(0)("amount")).ToString(" 0.00;-0.00")
             End If
         Else
             amtStr = "0"
@@ -77,24 +77,24 @@ Public Class Frm1PeopleMilestoneDetail
             Me.TxtboxAmount.Text = IIf(Not String.IsNullOrEmpty(amtStr) AndAlso amtStr.EndsWith(".00"), amtStr.Replace(".00", ""), amtStr)
         End If
 
-        Me.TxtboxNotes.Text = CStr(dtAnimalMilestoneRec.Tables("dtAnimalMilestoneRec").Rows(0)("notes"))
+        Me.TxtboxNotes.Text = CStr(dsAnimalMilestoneRec.Tables("dtAnimalMilestoneRec").Rows(0)("notes"))
 
-        Dim animalID As Long = CLng(dtAnimalMilestoneRec.Tables("dtAnimalMilestoneRec").Rows(0)("ID"))
-        Dim animalNo As String = CStr(dtAnimalMilestoneRec.Tables("dtAnimalMilestoneRec").Rows(0)("animal"))
+        Dim animalID As Long = CLng(dsAnimalMilestoneRec.Tables("dtAnimalMilestoneRec").Rows(0)("ID"))
+        Dim animalNo As String = CStr(dsAnimalMilestoneRec.Tables("dtAnimalMilestoneRec").Rows(0)("animal"))
         g_animalIDs.Clear()
         g_animalNames.Clear()
-        g_animalIDs.Add(CStr(dtAnimalMilestoneRec.Tables("dtAnimalMilestoneRec").Rows(0)("ID")))
-        g_animalNames.Add(CStr(dtAnimalMilestoneRec.Tables("dtAnimalMilestoneRec").Rows(0)("animalName")))
+        g_animalIDs.Add(CStr(dsAnimalMilestoneRec.Tables("dtAnimalMilestoneRec").Rows(0)("ID")))
+        g_animalNames.Add(CStr(dsAnimalMilestoneRec.Tables("dtAnimalMilestoneRec").Rows(0)("animalName")))
 
-        Dim animalIdNo As Long = CLng(dtAnimalMilestoneRec.Tables("dtAnimalMilestoneRec").Rows(0)("animalID"))
-        Dim animalName As String = CStr(dtAnimalMilestoneRec.Tables("dtAnimalMilestoneRec").Rows(0)("animalName"))
-        Dim breed As String = CStr(dtAnimalMilestoneRec.Tables("dtAnimalMilestoneRec").Rows(0)("breed"))
-        g_milestoneType = CStr(dtAnimalMilestoneRec.Tables("dtAnimalMilestoneRec").Rows(0)("milestoneType"))
+        Dim animalIdNo As Long = CLng(dsAnimalMilestoneRec.Tables("dtAnimalMilestoneRec").Rows(0)("animalID"))
+        Dim animalName As String = CStr(dsAnimalMilestoneRec.Tables("dtAnimalMilestoneRec").Rows(0)("animalName"))
+        Dim breed As String = CStr(dsAnimalMilestoneRec.Tables("dtAnimalMilestoneRec").Rows(0)("breed"))
+        g_milestoneType = CStr(dsAnimalMilestoneRec.Tables("dtAnimalMilestoneRec").Rows(0)("milestoneType"))
 
         g_animalIdentification = animalName & " -  ID No - " & CStr(animalIdNo) & vbCrLf &
                                 animalNo & " - " & breed & vbCrLf & g_gender
         ' The data set is cleared only after every field has been read from it.
-        dtAnimalMilestoneRec.Clear()
+        dsAnimalMilestoneRec.Clear()
 
     End Sub
 

@@ -113,12 +113,12 @@ Partial Public Class Frm1VolunteerReport
     Private Sub BtnPrintReport_Click(sender As Object, e As EventArgs) Handles BtnPrintReport.Click
         g_message = String.Empty
         lblMessage.Text = String.Empty
-        Dim m_dialogServices As New PrintDialog
+        Dim dialog As New PrintDialog
 
-        m_dialogServices.Document = m_PrintDocument
-        m_dialogServices.AllowSelection = False
-        m_dialogServices.AllowSomePages = False
-        Dim result As DialogResult = m_dialogServices.ShowDialog()
+        dialog.Document = m_PrintDocument
+        dialog.AllowSelection = False
+        dialog.AllowSomePages = False
+        Dim result As DialogResult = dialog.ShowDialog()
         If result.Equals(DialogResult.OK) Then
             m_PrintDocument.Print()
         End If

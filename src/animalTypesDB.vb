@@ -118,19 +118,19 @@ Module animalTypesDB
     Public Function GetIDJustAssigned() As Integer
 
         Dim strSQL As String = String.Empty
-        Dim dtAnimalTypes As DataSet = Nothing
+        Dim dsAnimalTypes As DataSet = Nothing
 
         Try
 
             strSQL = "SELECT ID FROM animalTypes_Table WHERE enteredBy = " & sqlStr(g_userID) & " AND rescueID = " & g_rescueID & " ORDER BY ID DESC"
 
-            dtAnimalTypes = ExecuteDataSet(strSQL, "dtAnimalTypes", "")
+            dsAnimalTypes = ExecuteDataSet(strSQL, "dtAnimalTypes", "")
 
         Catch ex As Exception
             WriteErrorLog("Error occurred: animalTypesDB.GetIDJustAssigned: " & ex.Message & " : " & ex.StackTrace & Environment.NewLine & strSQL & " : " & g_connShelterConnectionString)
         End Try
 
-        Return CInt(dtAnimalTypes.Tables("dtAnimalTypes").Rows(0).Item("ID"))
+        Return CInt(dsAnimalTypes.Tables("dtAnimalTypes").Rows(0).Item("ID"))
 
     End Function
 

@@ -80,7 +80,7 @@ Public Class cPeople
         ' * Retrieves existing information for a PCO and stores the results in global fields
         ' ************************* Get People Information ************************************** 
 
-        Dim dtPCO As New DataSet
+        Dim dsPCO As New DataSet
         Dim lastName As String = String.Empty
         Dim firstName As String = String.Empty
         Dim street As String = String.Empty
@@ -95,59 +95,59 @@ Public Class cPeople
         g_pcoPhoto = Nothing
 
         ' Next, extract the demographic values from the primary contact record
-        dtPCO = peopleDB.GetPersonalInfo("dtPerson", g_peopleIDs(0))
+        dsPCO = peopleDB.GetPersonalInfo("dtPerson", g_peopleIDs(0))
         ' With no matching row, both globals stay cleared and no photo lookup happens.
-        If dtPCO.Tables("dtPerson").Rows.Count > 0 Then
-            If IsDBNull(dtPCO.Tables("dtPerson").Rows(0)("lastName")) Then
+        If dsPCO.Tables("dtPerson").Rows.Count > 0 Then
+            If IsDBNull(dsPCO.Tables("dtPerson").Rows(0)("lastName")) Then
                 lastName = String.Empty
             Else
-                lastName = dtPCO.Tables("dtPerson").Rows(0)("lastName")
+                lastName = dsPCO.Tables("dtPerson").Rows(0)("lastName")
                 ' A single & in a Windows Forms label is taken as a mnemonic marker and hidden.
                 ' Doubling it shows it literally, so "A & B" is stored as "A && B". Phone is not
                 ' doubled.
                 lastName = lastName.Replace("&", "&&")
             End If
 
-            If IsDBNull(dtPCO.Tables("dtPerson").Rows(0)("firstName")) Then
+            If IsDBNull(dsPCO.Tables("dtPerson").Rows(0)("firstName")) Then
                 firstName = String.Empty
             Else
-                firstName = dtPCO.Tables("dtPerson").Rows(0)("firstName")
+                firstName = dsPCO.Tables("dtPerson").Rows(0)("firstName")
                 firstName = firstName.Replace("&", "&&")
             End If
-            If IsDBNull(dtPCO.Tables("dtPerson").Rows(0)("street")) Then
+            If IsDBNull(dsPCO.Tables("dtPerson").Rows(0)("street")) Then
                 street = String.Empty
             Else
-                street = dtPCO.Tables("dtPerson").Rows(0)("street")
+                street = dsPCO.Tables("dtPerson").Rows(0)("street")
                 street = street.Replace("&", "&&")
             End If
-            If IsDBNull(dtPCO.Tables("dtPerson").Rows(0)("street2")) Then
+            If IsDBNull(dsPCO.Tables("dtPerson").Rows(0)("street2")) Then
                 street2 = String.Empty
             Else
-                street2 = dtPCO.Tables("dtPerson").Rows(0)("street2")
+                street2 = dsPCO.Tables("dtPerson").Rows(0)("street2")
                 street2 = street2.Replace("&", "&&")
             End If
-            If IsDBNull(dtPCO.Tables("dtPerson").Rows(0)("city")) Then
+            If IsDBNull(dsPCO.Tables("dtPerson").Rows(0)("city")) Then
                 city = String.Empty
             Else
-                city = dtPCO.Tables("dtPerson").Rows(0)("city")
+                city = dsPCO.Tables("dtPerson").Rows(0)("city")
                 city = city.Replace("&", "&&")
             End If
-            If IsDBNull(dtPCO.Tables("dtPerson").Rows(0)("state")) Then
+            If IsDBNull(dsPCO.Tables("dtPerson").Rows(0)("state")) Then
                 state = String.Empty
             Else
-                state = dtPCO.Tables("dtPerson").Rows(0)("state")
+                state = dsPCO.Tables("dtPerson").Rows(0)("state")
                 state = state.Replace("&", "&&")
             End If
-            If IsDBNull(dtPCO.Tables("dtPerson").Rows(0)("zip")) Then
+            If IsDBNull(dsPCO.Tables("dtPerson").Rows(0)("zip")) Then
                 zip = String.Empty
             Else
-                zip = dtPCO.Tables("dtPerson").Rows(0)("zip")
+                zip = dsPCO.Tables("dtPerson").Rows(0)("zip")
                 zip = zip.Replace("&", "&&")
             End If
-            If IsDBNull(dtPCO.Tables("dtPerson").Rows(0)("phone")) Then
+            If IsDBNull(dsPCO.Tables("dtPerson").Rows(0)("phone")) Then
                 phone = String.Empty
             Else
-                phone = dtPCO.Tables("dtPerson").Rows(0)("phone")
+                phone = dsPCO.Tables("dtPerson").Rows(0)("phone")
             End If
 
             ' Reads as (street2 = "") = True. The street2 line is added only when it has text.

@@ -127,12 +127,12 @@ Module commonRoutines
                 g_associatedRecordsExist = True
             End If
 
-            Dim m_criteria As String = "All"
-            Dim dtOpenVouchers As DataSet
-            dtOpenVouchers = voucherDB.GetOpenOrClosedVouchers("dtVouchers", m_criteria)
+            Dim criteria As String = "All"
+            Dim dsOpenVouchers As DataSet
+            dsOpenVouchers = voucherDB.GetOpenOrClosedVouchers("dtVouchers", criteria)
             ' When the voucher list is Nothing, g_voucherRecordsCount is not refreshed and keeps
             ' its previous value.
-            If dtOpenVouchers Is Nothing Then
+            If dsOpenVouchers Is Nothing Then
             Else
                 Dim dsVoucherRecords As DataSet
                 dsVoucherRecords = voucherDB.GetVoucherRecords("dtVouchers", g_peopleIDs(0))

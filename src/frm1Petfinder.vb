@@ -117,36 +117,36 @@ Public Class frm1Petfinder
     ''' </summary>
     Private Sub editAnimals()
         Dim passFailStatus As Boolean = True
-        Dim m_type As String = String.Empty
-        Dim m_primaryBreed As String = String.Empty
-        Dim m_secondaryBreed As String = String.Empty
-        Dim m_primaryColor As String = String.Empty
-        Dim m_secondaryColor As String = String.Empty
+        Dim animalType As String = String.Empty
+        Dim primaryBreed As String = String.Empty
+        Dim secondaryBreed As String = String.Empty
+        Dim primaryColor As String = String.Empty
+        Dim secondaryColor As String = String.Empty
 
         Dim dsPetfinderRecords As DataSet = GetPetfinderRecords("dtPetfinderRecords")
         For i = 0 To dsPetfinderRecords.Tables("dtPetfinderRecords").Rows.Count - 1
             s_passFail = "P"
             g_recordID = CLng(dsPetfinderRecords.Tables("dtPetfinderRecords").Rows(i)("ID"))
-            m_type = CStr(dsPetfinderRecords.Tables("dtPetfinderRecords").Rows(i)("Type"))
-            Dim bType As Boolean = petfinderDB.checkAnimalType(m_type)
+            animalType = CStr(dsPetfinderRecords.Tables("dtPetfinderRecords").Rows(i)("Type"))
+            Dim bType As Boolean = petfinderDB.checkAnimalType(animalType)
             ' A failed type check writes "F" for that row.
             If bType = False Then
                 passFailStatus = False
                 s_passFail = "F"
                 petfinderDB.UpdatePassFail(s_passFail)
             Else
-                m_primaryBreed = CStr(dsPetfinderRecords.Tables("dtPetfinderRecords").Rows(i)("PrimaryBreed"))
-                Dim bsp As Boolean = petfinderDB.checkSpecies(m_type, m_primaryBreed)
+                primaryBreed = CStr(dsPetfinderRecords.Tables("dtPetfinderRecords").Rows(i)("PrimaryBreed"))
+                Dim bsp As Boolean = petfinderDB.checkSpecies(animalType, primaryBreed)
                 If bsp = False Then
                     s_passFail = "F"
                     petfinderDB.UpdatePassFail(s_passFail)
                 Else
-                    m_secondaryBreed = CStr(dsPetfinderRecords.Tables("dtPetfinderRecords").Rows(i)("SecondaryBreed"))
+                    secondaryBreed = CStr(dsPetfinderRecords.Tables("dtPetfinderRecords").Rows(i)("SecondaryBreed"))
 
                     ' An empty secondary breed is allowed; only a non-empty one is checked against
                     ' the type.
-                    If m_secondaryBreed.Trim.Length > 0 Then
-                        Dim bss As Boolean = petfinderDB.checkSpecies(m_type, m_secondaryBreed)
+                    If secondaryBreed.Trim.Length > 0 Then
+                        Dim bss As Boolean = petfinderDB.checkSpecies(animalType, secondaryBreed)
                         If bss = False Then
                             s_passFail = "F"
                             petfinderDB.UpdatePassFail(s_passFail)
@@ -155,14 +155,14 @@ Public Class frm1Petfinder
                     End If
                     ' Primary and secondary breed must differ. The comparison is exact, with no
                     ' trimming or case folding.
-                    If m_secondaryBreed = m_primaryBreed Then '2023-09-01
+                    If secondaryBreed = primaryBreed Then '2023-09-01
                         s_passFail = "F"
                         petfinderDB.UpdatePassFail(s_passFail)
                     Else
-                        m_primaryColor = CStr(dsPetfinderRecords.Tables("dtPetfinderRecords").Rows(i)("primaryColor"))
+                        primaryColor = CStr(dsPetfinderRecords.Tables("dtPetfinderRecords").Rows(i)("primaryColor"))
                         ' A blank primary colour skips the colour check and moves on to size.
-                        If m_primaryColor.Trim.Length > 0 Then
-                            Dim bC As Boolean = petfinderDB.checkColor(m_type, m_primaryColor)
+                        If primaryColor.Trim.Length > 0 Then
+                            Dim bC As Boolean = petfinderDB.checkColor(animalType, primaryColor)
                             If bC = False Then
                                 s_passFail = "F"
                                 petfinderDB.UpdatePassFail(s_passFail)
@@ -458,7 +458,7 @@ Public Class frm1Petfinder
                         Dim dsPetfinderInfo As DataSet = GetPetfinderInfo("dtPetfinderRecord")
                         Dim colCount As Integer = dsPetfinderInfo.Tables("dtPetfinderRecord").Columns.Count
 
-                        Dim m_fileName As String = String.Empty
+                        Dim photoFileName As String = String.Empty
                         dsArtifacts = GetImage500PhotosForPetfinder("dtArtifacts")
                         For j = 0 To dsArtifacts.Tables("dtArtifacts").Rows.Count - 1
                             ' Only the first seven photo rows are used. A row with a blank file
@@ -466,16 +466,16 @@ Public Class frm1Petfinder
                             ' 42-1.jpg and 42-3.jpg.
                             If j < 7 Then
                                 If Not String.IsNullOrEmpty(CStr(dsArtifacts.Tables("dtArtifacts").Rows(j)("fileName"))) Then
-                                    m_fileName = CStr(dsArtifacts.Tables("dtArtifacts").Rows(j)("fileName"))
+                                    photoFileName = CStr(dsArtifacts.Tables("dtArtifacts").Rows(j)("fileName"))
                                     image500 = CType(dsArtifacts.Tables("dtArtifacts").Rows(j)("image500"), Byte())
                                     sFileName = g_animalID.ToString & "-" & (j + 1)
                                     ' The part after the last dot is taken as the extension, so
                                     ' "a.b.jpg" yields "jpg". A name without a dot gets an empty
                                     ' extension. Only all-uppercase JPG
                                     ' and PNG are lowercased.
-                                    Dim strArray As String() = m_fileName.Split("."c)
+                                    Dim strArray As String() = photoFileName.Split("."c)
                                     Dim nameOfFile As String = strArray(0)
-                                    Dim extension As String = Path.GetExtension(m_fileName).TrimStart("."c)
+                                    Dim extension As String = Path.GetExtension(photoFileName).TrimStart("."c)
 
                                     If extension = "JPG" Then
                                         extension = "jpg"
@@ -486,22 +486,22 @@ Public Class frm1Petfinder
                                         extension = "png"
 
                                     End If
-                                    m_fileName = sFileName & "." & extension
-                                    downloadArtifact(m_fileName, image500, filePathToPhotos)
+                                    photoFileName = sFileName & "." & extension
+                                    downloadArtifact(photoFileName, image500, filePathToPhotos)
                                     ' The listing's photo columns name the files written here.
                                     Select Case j
                                         Case 0
-                                            petfinderDB.updatePetfinderPhoto1Name(m_fileName)
+                                            petfinderDB.updatePetfinderPhoto1Name(photoFileName)
                                         Case 1
-                                            petfinderDB.updatePetfinderPhoto2Name(m_fileName)
+                                            petfinderDB.updatePetfinderPhoto2Name(photoFileName)
                                         Case 2
-                                            petfinderDB.updatePetfinderPhoto3Name(m_fileName)
+                                            petfinderDB.updatePetfinderPhoto3Name(photoFileName)
                                         Case 3
-                                            petfinderDB.UpdatePetfinderPhoto4Name(m_fileName)
+                                            petfinderDB.UpdatePetfinderPhoto4Name(photoFileName)
                                         Case 4
-                                            petfinderDB.UpdatePetfinderPhoto5Name(m_fileName)
+                                            petfinderDB.UpdatePetfinderPhoto5Name(photoFileName)
                                         Case 5
-                                            petfinderDB.UpdatePetfinderPhoto6Name(m_fileName)
+                                            petfinderDB.UpdatePetfinderPhoto6Name(photoFileName)
                                     End Select
 
                                 End If
@@ -574,8 +574,7 @@ Public Class frm1Petfinder
 
     End Sub
     Private Sub erasePhotoFields()
-        Dim m_fileName As String = ""
-        ErasePetfinderPhotoFields(m_fileName)
+        ErasePetfinderPhotoFields(String.Empty)
     End Sub
     ''' <summary>
     ''' The path is made by plain concatenation, so directoryPath must end with a separator. Write errors are
