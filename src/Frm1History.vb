@@ -427,7 +427,6 @@ Public Class Frm1History
         g_message = String.Empty
 
         Dim typeSelected As String = String.Empty
-        Dim selectedRowCount As Integer = 0
 
         ' SelectedRows counts only rows selected as whole rows, so selecting individual cells
         ' leaves it at zero.

@@ -620,7 +620,6 @@ Public Class Frm1Memberships
                 lblMessage.Text = "You may select only one PCO"
                 Exit Sub
             End If
-            Dim i As Integer = 0
             ' Direct deletion is offered only when the person has no associated records. Otherwise
             ' the choice is handed to Frm1DeletePerson.
             If g_associatedRecordsExist = False Then

@@ -154,7 +154,6 @@ Public Class Frm1MilestoneQuery
 
     Private Sub FillAnimalTypesComboBox()
         Dim dsAnimalTypes As New DataSet
-        Dim dtAnimalTypes As New DataTable
         dsAnimalTypes = animalsDB.GetAnimalTypes("dtAnimalTypes", g_rescueID)
         For i = 0 To dsAnimalTypes.Tables("dtAnimalTypes").Rows.Count - 1
             ' The types are appended after the "All" entry set in the designer.

@@ -36,7 +36,6 @@ Public Class Frm1MultipleAnimalBehaviors
         Const ANIMAL_TYPE As Integer = 0
         Const ANIMAL As Integer = 1
         Dim animalTypeID As String = String.Empty
-        Dim animalBehavior As String = String.Empty
 
         ' Row 1 of g_animalTypesArray holds the name and row 0 the type ID; with no match
         ' animalTypeID stays empty.

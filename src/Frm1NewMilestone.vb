@@ -189,7 +189,6 @@ Public Class Frm1NewMilestone
     Private Sub GetLastMilestoneInfo()
         Dim dsMilestoneRecsForAnAnimal As DataSet
         Dim intRowCount As Integer
-        Dim strLastMilestone As String = String.Empty
         Dim dtMax As Date = CDate("1900/01/01")
         For i As Integer = 0 To g_animalIDs.Count - 1
             dsMilestoneRecsForAnAnimal = animalMilestoneDB.GetMilestoneRecsForSingleAnimal("dtMilestoneRecsForAnAnimal", g_animalIDs.Item(i))

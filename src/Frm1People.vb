@@ -673,7 +673,6 @@ Partial Public Class Frm1People
                 Exit Sub
             End If
 
-            Dim success As Integer = 0
             ' With no associated records the user is asked to confirm before the delete.
             If Not g_associatedRecordsExist Then
                 ' An OK/Cancel box; closing it with the title-bar X returns Cancel.

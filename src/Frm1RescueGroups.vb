@@ -465,7 +465,6 @@ Public Class Frm1RescueGroups
 
                 Dim animalCount As Integer = 0
                 Dim imagesTransferred As Boolean = False
-                Dim currentAnimalPhotoCount As Integer = 0
 
                 Dim dirPath As String = "C:\imports\"
                 Dim imageDirPath As String = "C:\imports\pictures\"
@@ -473,7 +472,6 @@ Public Class Frm1RescueGroups
                 Dim fileName As String = g_rescueGroupsID & ".csv"
                 Dim filePath As String = System.IO.Path.Combine(dirPath, fileName)
 
-                Dim strFileName As String = String.Empty
 
                 If System.IO.Directory.Exists(dirPath) Then
                     System.IO.Directory.Delete(dirPath, True)
@@ -486,14 +484,12 @@ Public Class Frm1RescueGroups
                 System.IO.Directory.CreateDirectory(imageDirPath)
 
                 'handle no photos
-                Dim photoFilePath As String = String.Empty
 
                 Dim imageName As String = String.Empty
                 Dim imageNameBase As String = String.Empty
                 Dim image500 As Byte() = {}
 
                 Dim headerBytes As Byte()
-                Dim headerLine As String = String.Empty
 
                 Dim sb As New StringBuilder
 

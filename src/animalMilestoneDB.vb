@@ -414,7 +414,6 @@ Module animalMilestoneDB
         Dim d_dateOfBirth As Date = "1900-01-01"
         Dim s_sql As String = String.Empty
         Dim ds_milestones As New DataSet
-        Dim dt As New DataTable
 
         Try
             s_sql = "SELECT *" &
@@ -444,7 +443,6 @@ Module animalMilestoneDB
         Dim d_dateOfBirth As Date = "1900-01-01"
         Dim s_sql As String = String.Empty
         Dim ds_milestones As New DataSet
-        Dim dt As New DataTable
 
         Try
             s_sql = "SELECT *" &

@@ -75,7 +75,6 @@ Public Class cReports
 
                 Dim startX As Integer = (m_paperWidth - nWidth) / 2
 
-                Dim startY As Integer = 30
 
                 e.Graphics.DrawImage(headerImage, pic1)
                 End Using

@@ -102,7 +102,6 @@ Module eventsDB
 
         'DESCRIPTION:   This function pulls the name of the event given the event id sent to this.
 
-        Dim s_return As String = String.Empty
         Dim s_SQL As String = String.Empty
         Dim ds_Event As DataSet = Nothing
 

@@ -121,7 +121,6 @@ Public Class frm1Petfinder
         Dim primaryBreed As String = String.Empty
         Dim secondaryBreed As String = String.Empty
         Dim primaryColor As String = String.Empty
-        Dim secondaryColor As String = String.Empty
 
         Dim dsPetfinderRecords As DataSet = GetPetfinderRecords("dtPetfinderRecords")
         For i = 0 To dsPetfinderRecords.Tables("dtPetfinderRecords").Rows.Count - 1
@@ -421,7 +420,6 @@ Public Class frm1Petfinder
                     Exit Sub
                 End If
                 Dim recordCount As Integer = 0
-                Dim isFirstRowHeading As Boolean = False
 
                 Dim j As Integer = 0
                 Dim filePath As [String] = "C:\import\"
@@ -431,17 +429,14 @@ Public Class frm1Petfinder
                 Dim fileName = g_petfinderID & ".csv"
                 Dim fileFullName As [String] = Path.Combine(filePath, fileName)
 
-                Dim stringArr As String = String.Empty
                 If IO.Directory.Exists(filePath) = True Then
                     System.IO.Directory.Delete(filePath, True)
                 End If
                 System.IO.Directory.CreateDirectory(filePath)
                 System.IO.Directory.CreateDirectory(filePathToPhotos)
-                Dim lastRowOfData As String = String.Empty
                 Dim sFileName As String = String.Empty
                 Dim image500 As Byte() = {}
                 Dim sb As New Text.StringBuilder()
-                Dim exitFor As Boolean = True
                 For p As Integer = 0 To dgvPetfinder.Rows.Count - 1
 
                     If dgvPetfinder.Rows(p).Selected = True Then

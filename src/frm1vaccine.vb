@@ -15,7 +15,6 @@ Public Class Frm1Vaccine
             lblTitle.Text = "Shelter Vaccine"
             SetFormCommonCode()
             Dim dsAnimalTypes As DataSet = New DataSet
-            Dim dtAnimalTypes As DataTable = New DataTable
             dsAnimalTypes = animalsDB.GetAnimalTypes("dtAnimalTypes", g_rescueID)
             For i As Integer = 0 To dsAnimalTypes.Tables("dtAnimalTypes").Rows.Count - 1
                 lstboxAnimals.Items.Add(dsAnimalTypes.Tables("dtAnimalTypes").Rows(i)("animalType"))

@@ -177,7 +177,6 @@ Module groupsDB
             'SQL setup. Use all records instead of just current records to get last record
             s_SQL = "SELECT ID FROM groups_Table ORDER by ID Desc"
 
-            Dim _dataTable As New DataTable
             Dim dsGroupID As DataSet = DataAccess.ExecuteDataSet(s_SQL, "dtGroups", "")
 
             ' On an empty table or a failed query this line throws and the error is logged.

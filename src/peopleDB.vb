@@ -546,7 +546,6 @@ Module peopleDB
     Public Function GetPersonName() As String
         Dim s_sql As String = String.Empty
         Dim ds As DataSet = Nothing
-        Dim dt As DataTable = Nothing
         Dim s_personNames As String
         Try
 
@@ -668,7 +667,6 @@ Module peopleDB
         g_pcoPhoto = Nothing
 
         Dim ds_Person As DataSet = New DataSet()
-        Dim dt_Person As DataTable = New DataTable()
         Dim s_Lastname As String = String.Empty
         Dim s_Firstname As String = String.Empty
         Dim s_Street As String = String.Empty

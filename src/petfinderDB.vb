@@ -313,7 +313,6 @@ Module petfinderDB
         Dim bSuccess As Boolean = False
         Dim sQuery As String = String.Empty
         Dim oDS As DataSet = New DataSet
-        Dim oDT As DataTable = Nothing
 
         Try
             sQuery = "SELECT * FROM petfinderSpecies_Table WHERE animal = " &
@@ -338,7 +337,6 @@ Module petfinderDB
         Dim bSuccess As Boolean = False
         Dim sQuery As String = String.Empty
         Dim oDS As DataSet = Nothing
-        Dim oDT As DataTable = Nothing
 
         Try
             sQuery = "SELECT * FROM petfinderColors_Table WHERE animal = " &
@@ -360,7 +358,6 @@ Module petfinderDB
     End Function
 
     Public Function getAnimalSpecies(ByVal dtAnimalSpecies, ByVal g_animal)
-        Dim bSuccess As Boolean = False
         Dim sQuery As String = String.Empty
         Dim oDS As DataSet = Nothing
 
@@ -378,7 +375,6 @@ Module petfinderDB
 
     Public Function getAnimalColors(ByVal dtAnimalColors, ByVal g_animal)
         'returns color for selected animal
-        Dim bSuccess As Boolean = False
         Dim sQuery As String = String.Empty
         Dim oDS As DataSet = Nothing
 
@@ -395,7 +391,6 @@ Module petfinderDB
     End Function
 
     Public Function getAnimalCoatLengths(ByVal dtAnimalCoatLengths, ByVal g_animal)
-        Dim bSuccess As Boolean = False
         Dim sQuery As String = String.Empty
         Dim oDS As DataSet = Nothing
 
@@ -412,7 +407,6 @@ Module petfinderDB
     End Function
 
     Public Function getAnimalPatterns(ByVal dtAnimalPatterns, ByVal g_animal)
-        Dim bSuccess As Boolean = False
         Dim sQuery As String = String.Empty
         Dim oDS As DataSet = Nothing
 
@@ -431,7 +425,6 @@ Module petfinderDB
         Dim bSuccess As Boolean = False
         Dim sQuery As String = String.Empty
         Dim oDS As DataSet = Nothing
-        Dim oDT As DataTable = Nothing
 
         Try
             sQuery = "SELECT * FROM petfinderSpecies_Table WHERE animal = " &

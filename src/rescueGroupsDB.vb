@@ -229,7 +229,6 @@ Module rescueGroupsDB
 		Dim recordFound As Boolean = False
 		Dim sqlQuery As String = String.Empty
 		Dim ds As New DataSet
-		Dim dt As DataTable = Nothing
 
 		Try
 			' A type counts as known when the species table has any entry for it. No separate type
@@ -259,7 +258,6 @@ Module rescueGroupsDB
 		Dim recordFound As Boolean = False
 		Dim sqlQuery As String = String.Empty
 		Dim ds As DataSet = Nothing
-		Dim dt As DataTable = Nothing
 
 		Try
 			sqlQuery = "SELECT * FROM rescueGroupsSpecies_Table WHERE animal = " & sqlStr(s_type) & " AND species = " & sqlStr(s_Species)
@@ -287,7 +285,6 @@ Module rescueGroupsDB
 		Dim recordFound As Boolean = False
 		Dim sqlQuery As String = String.Empty
 		Dim ds As DataSet = Nothing
-		Dim dt As DataTable = Nothing
 
 		Try
 			sqlQuery = "SELECT * FROM rescueGroupsPatterns_Table WHERE animal = " & sqlStr(s_type) & " AND pattern = " & sqlStr(s_Pattern)
@@ -315,7 +312,6 @@ Module rescueGroupsDB
 		Dim recordFound As Boolean = False
 		Dim sqlQuery As String = String.Empty
 		Dim ds As DataSet = Nothing
-		Dim dt As DataTable = Nothing
 
 		Try
 			sqlQuery = "SELECT * FROM rescueGroupsColors_Table WHERE animal = " & sqlStr(s_type) & " AND color = " & sqlStr(s_color)
@@ -340,7 +336,6 @@ Module rescueGroupsDB
 	''' result table is always named "dtAnimalSpecies".
 	''' </summary>
 	Public Function getAnimalSpecies(dtAnimalSpecies, g_animal)
-		Dim recordFound As Boolean = False
 		Dim sqlQuery As String = String.Empty
 		Dim ds As DataSet = Nothing
 
@@ -360,7 +355,6 @@ Module rescueGroupsDB
 	''' "dtAnimalColors".
 	''' </summary>
 	Public Function getAnimalColors(dtAnimalColors, g_animal)
-		Dim recordFound As Boolean = False
 		Dim sqlQuery As String = String.Empty
 		Dim ds As DataSet = Nothing
 
@@ -380,7 +374,6 @@ Module rescueGroupsDB
 	''' "dtAnimalPatterns".
 	''' </summary>
 	Public Function getAnimalPatterns(dtAnimalPatterns, g_animal)
-		Dim recordFound As Boolean = False
 		Dim sqlQuery As String = String.Empty
 		Dim ds As DataSet = Nothing
 

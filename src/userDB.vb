@@ -377,7 +377,6 @@ Module userDB
     End Function
     Public Function checkColumnExist(dtUsers As String) As Boolean
         Dim success As Boolean = False
-        Dim currentCursor As Cursor = Nothing
         Try
             Dim s_sql As String = "Select userCompanyTest FROM users_Table"
             Dim ds As DataSet = DataAccess.ExecuteDataSet(s_sql, dtUsers, "")
