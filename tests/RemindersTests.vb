@@ -415,14 +415,15 @@ Public Class RemindersTests
 
     ''' <summary>Closes the print preview dialog the next click opens, as a user would.</summary>
     Private Sub ClosePrintPreviewSoon()
+        previewCloser?.Stop()
         previewCloser = New Timer With {.Interval = 100}
         previewCloser.Start()
     End Sub
 
+    ' A Close that comes while the dialog is still being shown is lost, so it is repeated while the dialog shows.
     Private Sub previewCloser_Tick(sender As Object, e As EventArgs) Handles previewCloser.Tick
-        For Each f In Application.OpenForms.OfType(Of PrintPreviewDialog)().ToList()
+        For Each f In Application.OpenForms.OfType(Of PrintPreviewDialog)().Where(Function(d) d.Visible).ToList()
             f.Close()
-            previewCloser.Stop()
         Next
     End Sub
 
