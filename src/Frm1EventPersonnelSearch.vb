@@ -101,7 +101,6 @@ Public Class Frm1EventPersonnelSearch
             For rowID = 0 To DgvPeople.Rows.Count - 1
                 If DgvPeople.Rows(rowID).Selected = True Then
 
-                    Dim index As Integer = rowID
 
                     g_recordID = DgvPeople.Item(0, rowID).Value
                     g_peopleIDs.Add(DgvPeople.Item(1, rowID).Value)
@@ -339,7 +338,6 @@ Public Class Frm1EventPersonnelSearch
             For rowID = 0 To DgvPeople.Rows.Count - 1
                 If DgvPeople.Rows(rowID).Selected = True Then
 
-                    Dim index As Integer = rowID
 
                     ' Cell indexes 0, 1, 2, 3 and 6 follow the column order of the returned table.
                     ' When users drag columns, only DisplayIndex changes, so these indexes stay

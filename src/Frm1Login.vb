@@ -71,7 +71,7 @@ Public Class Frm1Login
         Dim exists As Boolean = Directory.Exists(filePath)
 
         If Not exists Then
-            Dim directoryInfo As DirectoryInfo = Directory.CreateDirectory(filePath)
+            Directory.CreateDirectory(filePath)
         End If
 
         If di.Exists Then

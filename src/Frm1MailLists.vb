@@ -414,7 +414,7 @@ Public Class Frm1MailLists
 
             ' On .NET Framework, Process.Start with a URL opens the default browser. Any failure
             ' falls to the message below.
-            Dim p As Process = Process.Start("https://docs.example/user-guide/viewing___managing_mail_lists.htm")
+            Process.Start("https://docs.example/user-guide/viewing___managing_mail_lists.htm")
 
         Catch ex As Exception
             MessageBox.Show("Document not complete yet")

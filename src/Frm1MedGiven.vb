@@ -334,7 +334,7 @@ Public Class Frm1MedGiven
 
             oMedicine.medicineName = TxtboxOtherMed.Text.Trim
 
-            Dim retCode As Boolean = medicinesDB.InsertMedicine(oMedicine)
+            medicinesDB.InsertMedicine(oMedicine)
         End If
 
         navigation.backwardNav()

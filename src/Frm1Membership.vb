@@ -481,7 +481,7 @@ Public Class Frm1Membership
     Private Sub BtnDelete_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnDelete.Click
         Dim result As DialogResult = MessageBox.Show("Confirm Deletion of membership", "Are you sure?", MessageBoxButtons.OKCancel, MessageBoxIcon.Question)
         If result = DialogResult.OK Then
-            Dim myReturn As Boolean = membershipDB.DeleteMembership(g_recordID)
+            membershipDB.DeleteMembership(g_recordID)
             cMemberShip.updateTheMasterRecord()
             g_message = "Membership Deleted"
             navigation.backwardNav()

@@ -208,7 +208,7 @@ Public Class Frm1PCOMemberships
                                              "Are you sure?",
                                              MessageBoxButtons.OKCancel, MessageBoxIcon.Question)
                     If result = DialogResult.OK Then
-                        Dim returnCode As Boolean = membershipDB.DeleteMembership(g_recordID)
+                        membershipDB.DeleteMembership(g_recordID)
                         cMemberShip.updateTheMasterRecord()
                         g_message = "Membership Deleted"
                         ' Navigation happens before Close, and this form is closed rather than

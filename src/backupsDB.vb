@@ -118,7 +118,7 @@ Module backupsDB
         backUpDestination = backUpDestination & backFileName & ".bak"
         Dim query = "BACKUP DATABASE TESTDB TO DISK = N'" & backUpDestination.Replace("'", "''") & "' WITH COPY_ONLY"
 
-        Dim result As Boolean = ExecuteNonQuery(query)
+        ExecuteNonQuery(query)
 
     End Sub
 

@@ -9,7 +9,6 @@ Public Class cImportantGroupDates
     ''' return at least one row, or Rows(0) throws.
     ''' </summary>
     Public Shared Sub getMaxAndMinDates()
-        Dim groupDates As New cImportantGroupDates
 
         '-- dates the group became active and inactive
         Dim ds As DataSet = GetGroupDates("dtGroup", g_groupID)

@@ -48,7 +48,7 @@ Public Class CommonHelper
             ' If the insert throws, the Catch below returns an empty string, not the error HTML.
             ' The raw message sits in a hidden div, so only the generic text is visible to the
             ' user.
-            Dim myResultbool As Boolean = DataAccess.ExecuteNonQuery(strSQL, g_connShelterConnectionString)
+            DataAccess.ExecuteNonQuery(strSQL, g_connShelterConnectionString)
             myResult += "<table width='550'><tr><td>"
             myResult += "<font size='3' color='red'>"
             myResult += "Errors have occured while executing the program. Please contact your administrator. <br>"
