@@ -61,16 +61,12 @@ Public Class Frm1AcquisitionWay
 
     Private Sub GetAcquisitionWays()
         Dim tableName As String = "dtAcquisitionWays"
-        Try
-            dsAcquisitionWays = AcquisitionWaysDB.GetAcquisitionWayByID(tableName, g_recordID)
-            If dsAcquisitionWays IsNot Nothing AndAlso dsAcquisitionWays.Tables(tableName).Rows.Count > 0 Then
-                ' A DBNull value shows as an empty box; if no row is found, the box keeps its
-                ' current text.
-                Me.TxtboxAcquisitionWay.Text = IIf(Not IsDBNull(dsAcquisitionWays.Tables(tableName).Rows(0).Item("acquisitionWay")), dsAcquisitionWays.Tables(tableName).Rows(0).Item("acquisitionWay"), String.Empty)
-            End If
-        Catch ex As Exception
-            Throw
-        End Try
+        dsAcquisitionWays = AcquisitionWaysDB.GetAcquisitionWayByID(tableName, g_recordID)
+        If dsAcquisitionWays IsNot Nothing AndAlso dsAcquisitionWays.Tables(tableName).Rows.Count > 0 Then
+            ' A DBNull value shows as an empty box; if no row is found, the box keeps its
+            ' current text.
+            Me.TxtboxAcquisitionWay.Text = IIf(Not IsDBNull(dsAcquisitionWays.Tables(tableName).Rows(0).Item("acquisitionWay")), dsAcquisitionWays.Tables(tableName).Rows(0).Item("acquisitionWay"), String.Empty)
+        End If
 
     End Sub
 
