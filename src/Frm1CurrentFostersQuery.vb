@@ -174,7 +174,7 @@ Public Class Frm1CurrentFostersQuery
                     ' This reads by position, like the edit path. Reordering the query's columns
                     ' changes what ends up in g_animalIDs and g_animalNames.
                     g_animalIDs.Add(dgvFosters.Rows(rowIndex).Cells(0).Value)
-                    g_animalNames.Add(dgvFosters.Rows(rowIndex).Cells(1).Value)
+                    g_animalNames.Add(dgvFosters.Rows(rowIndex).Cells(3).Value)
                     g_rowNumbers.Add(rowIndex)
                 End If
             Next

@@ -265,6 +265,8 @@ Public Class Frm1DonationSearch
             dsDonations = donationsDB.GetRecordsForDonationsAsInKindCheckBox("dtDonations", "ALL")
         End If
         Fillgrid()
+        ' The new table has no filter yet, so the typed names and notes are applied again.
+        TextBoxes_TextChanged(sender, e)
 
     End Sub
 
@@ -281,6 +283,7 @@ Public Class Frm1DonationSearch
             dsDonations = donationsDB.GetRecordsForDonationsAsElectronicCheckBox("dtDonations", "ALL")
         End If
         Fillgrid()
+        TextBoxes_TextChanged(sender, e)
     End Sub
 
 

@@ -977,7 +977,7 @@ Public Class Frm1EventQuery
         Dim columnNames() As String = New String() {"ID", "personID", "lastName", "firstName", "Amount", "phone", "email", "maillist", "notes"}
         For row As Integer = 0 To dsEventPersonnelRecords.Tables("dtEventPrizeWinners").Rows.Count - 1
             cntColumn = 0
-            For indx As Integer = 0 To 7
+            For indx As Integer = 0 To 8
                 DgvPeople(cntColumn, row).Value = dsEventPersonnelRecords.Tables("dtEventPrizeWinners").Rows(row).Item(columnNames(indx))
                 cntColumn += 1
             Next
@@ -1054,7 +1054,7 @@ Public Class Frm1EventQuery
         Dim columnNames() As String = New String() {"ID", "personID", "lastName", "firstName", "amount", "phone", "email", "maillist", "notes"}
         For row As Integer = 0 To dsEventPersonnelRecords.Tables("dtEventOthers").Rows.Count - 1
             cntColumn = 0
-            For indx As Integer = 0 To 7
+            For indx As Integer = 0 To 8
                 DgvPeople(cntColumn, row).Value = dsEventPersonnelRecords.Tables("dtEventOthers").Rows(row).Item(columnNames(indx))
                 cntColumn += 1
             Next
@@ -1382,7 +1382,7 @@ Public Class Frm1EventQuery
                         g_peopleNames.Add(DgvPeople(3, i).Value)
                         peopleDB.SetPCOGlobals()
                         g_navChoice = "Frm1EventAttendee"
-                    Case "Volunteer", "Vendor", "Supplier", "Auction Winner", "Raffle Winner"
+                    Case "Event Volunteer", "Vendor", "Supplier", "Auction Winner", "Prize Winner"
                         g_recordID = DgvPeople(0, i).Value
                         g_peopleIDs.Add(DgvPeople(1, i).Value)
                         g_peopleNames.Add(DgvPeople(3, i).Value)

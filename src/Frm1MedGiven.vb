@@ -8,6 +8,7 @@ Public Class Frm1MedGiven
     Private m_originalVet As String = String.Empty
     Private m_originalAdministerer As String = String.Empty
     Private m_originalMedicine As String = String.Empty
+    Private m_originalOtherMed As String = String.Empty
     Private m_originalDosage As String = String.Empty
     Private m_originalDate As Date = "1900-01-01"
     Private m_originalMonthlyMed As Boolean = False
@@ -233,6 +234,8 @@ Public Class Frm1MedGiven
 
         m_originalMedicine = lstboxMedicines.Text.Trim
 
+        m_originalOtherMed = TxtboxOtherMed.Text.Trim
+
         m_originalDosage = TxtboxDosage.Text.Trim
 
         m_originalDate = dtpDateGiven.Value.Date
@@ -249,6 +252,7 @@ Public Class Frm1MedGiven
 
         If TxtboxAdministeredBy.Text.Trim <> m_originalAdministerer Then Return True
         If lstboxMedicines.Text.Trim <> m_originalMedicine Then Return True
+        If TxtboxOtherMed.Text.Trim <> m_originalOtherMed Then Return True
         If TxtboxDosage.Text.Trim <> m_originalDosage Then Return True
         If dtpDateGiven.Value.Date <> m_originalDate Then Return True
         Dim addToSavedMeds As Boolean = False
@@ -378,6 +382,8 @@ Public Class Frm1MedGiven
     ''' Picking a saved medicine leaves Other Med mode and discards the typed name.
     ''' </summary>
     Private Sub lstboxMedicines_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstboxMedicines.SelectedIndexChanged
+        ' Ticking Other Med clears the selection, which raises this too; that is not a pick.
+        If lstboxMedicines.SelectedIndex = -1 Then Exit Sub
         TxtboxOtherMed.Enabled = False
         TxtboxOtherMed.Text = String.Empty
         chkboxOtherMed.Checked = False

@@ -527,9 +527,10 @@ Public Class Frm1MembershipQuery
 
                     ' Exit For takes only the first selected row in grid order, not in the order
                     ' it was clicked. g_recordID comes from column 0 (ID), the person ID from
-                    ' column 1 and the name from column 2 (lastName).
+                    ' m_IdIndex (column 1, or 0 for those never a member, who have no membership
+                    ' row) and the name from column 2 (lastName).
                     g_recordID = CLng(DgvPeople.Rows(i).Cells(0).Value)
-                    g_peopleIDs.Add(CStr(DgvPeople.Rows(i).Cells(1).Value))
+                    g_peopleIDs.Add(CStr(DgvPeople.Rows(i).Cells(m_IdIndex).Value))
                     g_peopleNames.Add(CStr(DgvPeople.Rows(i).Cells(2).Value))
                     Exit For
 
@@ -793,7 +794,7 @@ Public Class Frm1MembershipQuery
                 For i As Integer = 0 To DgvPeople.Rows.Count - 1
                     If DgvPeople.Rows(i).Selected Then
                         g_peopleIDs.Add(CStr(DgvPeople(0, i).Value))
-                        g_peopleNames.Add(CStr(DgvPeople(1, i).Value))
+                        g_peopleNames.Add(CStr(DgvPeople(2, i).Value))
                         Exit For
                     End If
                 Next

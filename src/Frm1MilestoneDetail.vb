@@ -30,8 +30,8 @@ Public Class Frm1MilestoneDetail
             lblTitle.Text = g_milestoneType
             SetFormCommonCode()
 
-            ' Types without a person hide the grid and never load it. DgvPeople.Visible then
-            ' decides whether the person is compared for changes.
+            ' Types without a person hide the grid and never load it, so it has no rows, and no
+            ' person is compared for changes.
             Select Case g_milestoneType
                 Case "Death", "Lost", "Found", "Note", "Released", "Birth"
                     TxtboxAmount.Visible = False
@@ -360,8 +360,9 @@ Public Class Frm1MilestoneDetail
             m_initialActualBirthdate = True
         End If
         ' If no row is selected, m_initialPerson stays 0. The change check then finds no selected
-        ' row, so no person change is reported.
-        If DgvPeople.Visible Then
+        ' row, so no person change is reported. Visible is False for every control while the form
+        ' loads, so the rows decide here.
+        If DgvPeople.Rows.Count > 0 Then
             For i = 0 To DgvPeople.Rows.Count - 1
                 If DgvPeople.Rows(i).Selected Then
                     m_initialPerson = DgvPeople.Item(0, i).Value

@@ -1185,9 +1185,9 @@ Module animalMilestoneDB
                     If g_personID = 0 Then
                         g_personID = g_IDofSystemRecord
                     End If
-                    ' The person is read from row 0, the newest row, and is assigned before
-                    ' GetPersonName is called.
-                    g_personID = ds_milestones.Tables("dtAnimalMilestones").Rows(0).Item("personID")
+                    ' The person is read from row i, the newest non-Note row, and is assigned
+                    ' before GetPersonName is called.
+                    g_personID = ds_milestones.Tables("dtAnimalMilestones").Rows(i).Item("personID")
                     s_currentLocation = peopleDB.GetPersonName()
                 Case "Intake"
                     ' A location set by the caller is used for this one Intake only. It is then

@@ -152,7 +152,7 @@ Public Class CommonHelper
 
     Public Shared Function validateEmail(ByVal emailAddress As String) As Boolean
 
-        Dim emailRegEx As Regex = New Regex("([\w-+]+(?:\.[\w-+]+)*@(?:[\w-]+\.)+[a-zA-Z]{2,7})")
+        Dim emailRegEx As Regex = New Regex("([\w+-]+(?:\.[\w+-]+)*@(?:[\w-]+\.)+[a-zA-Z]{2,7})")
 
         If String.IsNullOrEmpty(emailAddress) Then
             Return True

@@ -408,7 +408,7 @@ Module membershipDB
                     Dim s_expirationDate As Date = "1900-01-01"
                     Select Case s_rescueAcronym
                         Case "ROAR"
-                            s_expirationDate = CDate("31/12/" & DateTime.Now.Year)
+                            s_expirationDate = DateSerial(DateTime.Now.Year, 12, 31)
                         Case Else
                             s_expirationDate = CDate("12/31/" & DateTime.Now.Year)
                     End Select
@@ -447,7 +447,7 @@ Module membershipDB
                     Dim s_expirationDate As Date = "1900-01-01"
                     Select Case s_rescueAcronym
                         Case "ROAR"
-                            s_expirationDate = CDate("31/12/" & DateTime.Now.Year)
+                            s_expirationDate = DateSerial(DateTime.Now.Year, 12, 31)
                         Case Else
                             s_expirationDate = CDate("12/31/" & DateTime.Now.Year)
                     End Select

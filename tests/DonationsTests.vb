@@ -126,6 +126,7 @@ Public Class DonationsTests
         search.chkboxInKind.Checked = True
         Assert.False(search.chkboxElectronic.Checked)
         Assert.True(search.chkboxInKind.Checked)
+        Assert.Equal(0, search.dgvDonations.Rows.Count)
         search.TxtboxLastName.Text = ""
         Assert.Equal("Cole", search.dgvDonations.Rows.Cast(Of DataGridViewRow)().Single().Cells(3).Value)
     End Sub

@@ -263,19 +263,21 @@ Public Class EventsTests
         Dim gala = NewEvent("Spring Gala")
         Dim pat = NewPerson("Winner", "Pat")
         home.EventPersonnelToolStripMenuItem1.PerformClick()
-        Dim roles = {"Auction Winner", "Prize Winner", "Event Volunteer"}
-        Dim roleButtons = Function(q As Frm1EventQuery) {q.rbAuctionWinners, q.rbPrizeWinners, q.rbVolunteers}
-        For i = 0 To 2
+        Dim roles = {"Auction Winner", "Prize Winner", "Event Volunteer", "Other"}
+        Dim roleButtons = Function(q As Frm1EventQuery) {q.rbAuctionWinners, q.rbPrizeWinners, q.rbVolunteers, q.rbOther}
+        For i = 0 To 3
             Connect(gala, pat, roles(i), amount:=40)
             Dim query = OpenForm(Of Frm1EventQuery)()
             roleButtons(query)(i).Checked = True
             ClickOn(query.lblGo)
+            Assert.Equal("seed", query.DgvPeople(query.DgvPeople.ColumnCount - 1, 0).Value)
             query.DgvPeople.Rows(0).Selected = True
             ClickOn(query.BtnEdit)
             OpenForm(Of Frm1EventOther)().BtnSave.PerformClick()
             query = OpenForm(Of Frm1EventQuery)()
             Assert.True(roleButtons(query)(i).Checked, roles(i))
             Assert.Equal(1, query.DgvPeople.RowCount)
+            If i < 3 Then Assert.Equal("Pat as " & roles(i) & " modified", query.lblMessage.Text)
         Next
     End Sub
 

@@ -180,6 +180,10 @@ Public Class HealthTests
         Dim meds = OpenForAnimal(Of Frm1Meds)("Meds*", rex)
         Press(meds.BtnAddNew)
         Dim given = OpenForm(Of Frm1MedGiven)()
+        ' Other Med ticked after a saved medicine stays ticked; picking a saved one again unticks it.
+        given.lstboxMedicines.SelectedItem = "Carprofen"
+        given.chkboxOtherMed.Checked = True
+        Assert.True(given.chkboxOtherMed.Checked)
         given.lstboxMedicines.SelectedItem = "Carprofen"
         given.TxtboxDosage.Text = "25 mg"
         given.TxtboxAdministeredBy.Text = "Sam"
@@ -205,6 +209,12 @@ Public Class HealthTests
         Press(meds.BtnEdit)
         Dim given = OpenForm(Of Frm1MedGiven)()
         Assert.Equal(#5/1/2024#, given.dtpDateGiven.Value.Date)
+        ' A changed Other Med name is an unsaved change; Cancel keeps the screen.
+        given.TxtboxOtherMed.Text = "Carprofen 100"
+        MessageBoxAnswer = DialogResult.Cancel
+        Press(given.BtnClose)
+        Assert.True(MessageShown("save your changes"))
+        given.TxtboxOtherMed.Text = "Carprofen"
         given.TxtboxDosage.Text = "30 mg"
         Press(given.BtnSave)
 

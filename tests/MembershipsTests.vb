@@ -165,6 +165,27 @@ Public Class MembershipsTests
         Else
             Assert.Equal("Renewals must occur between November and February", query.lblMessage.Text)
         End If
+
+        ' The day-first rescue lists the members whose membership ends this year.
+        TestSupport.Query("UPDATE membership_Table SET expirationDate = @p0 WHERE rectype = 'Master'", Today.Year & "-12-31")
+        g_rescueAcronym = "ROAR"
+        query.rbExpiringMembers.Checked = True
+        Click(query.lblGo)
+        Assert.Equal("There are 1 expiring members", query.lblResults.Text)
+
+        ' One who never was a member opens their history.
+        query.rbNeverAMember.Checked = True
+        Click(query.lblGo)
+        query.DgvPeople.Rows(0).Selected = True
+        Click(query.BtnHistory)
+        Assert.StartsWith("Baker, Bob", OpenForm(Of Frm1History)().lblObjectIdentification.Text)
+        Click(OpenForm(Of Frm1History)().BtnClose)
+        query = OpenForm(Of Frm1MembershipQuery)()
+        query.rbNeverAMember.Checked = True
+        Click(query.lblGo)
+        query.DgvPeople.Rows(0).Selected = True
+        Click(query.BtnEdit)
+        Assert.Equal("Baker", OpenForm(Of Frm1Person)().TxtboxLastName.Text)
         AssertNoErrorShown()
     End Sub
 

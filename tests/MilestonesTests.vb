@@ -96,6 +96,17 @@ Public Class MilestonesTests
         Assert.Equal("Smith, Ann", a("location"))
         Assert.Equal("Adoption of Rex recorded", OpenForm(Of Frm1People)().lblMessage.Text)
         Assert.Null(OpenForm(Of Frm1Adoption)())
+
+        ' A Note kept from before the diary, edited after the adoption, leaves the animal with Smith.
+        Query("INSERT INTO animalMilestones_Table (rescueID, milestoneDate, personID, animalID, milestoneType, animal, animalName, notes) VALUES (1, @p0, 1, @p1, 'Note', 'Dog', 'Rex', 'Vet visit')", Today.ToString("yyyy-MM-dd"), rex)
+        Dim milestones = AnimalMilestones(rex)
+        SelectRow(milestones.dgvMilestones, "milestoneType", "Note")
+        ClickOn(milestones.BtnEdit)
+        Dim detail = OpenForm(Of Frm1MilestoneDetail)()
+        detail.TxtboxNotes.Text = "Vet visit on Monday"
+        detail.BtnSave.PerformClick()
+        Assert.Equal("Vet visit on Monday", LastMilestone(rex)("notes"))
+        Assert.Equal("Smith, Ann", AnimalRow(rex)("location"))
     End Sub
 
     <Fact>
