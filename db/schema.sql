@@ -109,8 +109,7 @@ CREATE TABLE animalMilestones_Table (
     longitude                    REAL,
     strandDate                   TEXT,
     problem                      TEXT,
-    notes                        TEXT,
-    milestoneID                  INTEGER  -- ORDER BY at animalMilestoneDB.vb:571, WHERE at :675,:700; never written (the code elsewhere aliases animalMilestones_Table.ID AS milestoneID)
+    notes                        TEXT
 );
 
 -- animalNames_Table  (SQL in: animalsDB.vb)

@@ -185,9 +185,9 @@ Public Class Frm1CurrentFostersQuery
 #Region "Events"
 
     Private Sub TxtboxAnimalName_TextChanged(sender As Object, e As EventArgs) Handles TxtboxAnimalName.TextChanged
-        ' Filtering is skipped while the grid has no rows, which includes a load with no current
-        ' fosters.
-        If dgvFosters.Rows.Count > 0 Then
+        ' Filtering is skipped while the bound table has no rows, which includes a load with no
+        ' current fosters. A filter that hides every row still lets a later change filter again.
+        If dgvFosters.DataSource IsNot Nothing AndAlso CType(dgvFosters.DataSource, DataTable).Rows.Count > 0 Then
             gridFilter(TxtboxAnimalName, "animalName", dsFosters, "dtCurrentFosters", dgvFosters)
         End If
     End Sub

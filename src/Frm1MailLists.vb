@@ -192,6 +192,9 @@ Public Class Frm1MailLists
                 ' Fill grid with all those that meet the criteria
                 FillGrid()
             End If
+        Else
+            ' With no rows the grid lets go of the last query's table, so it shows none of them.
+            DgvPeople.DataSource = Nothing
         End If
 
         If DgvPeople.Rows.Count = 0 Then
@@ -730,7 +733,7 @@ Public Class Frm1MailLists
     Private Sub TxtboxLastName_TextChanged(sender As Object, e As EventArgs) Handles TxtboxLastName.TextChanged
         ' Filter this entity type
 
-        If DgvPeople.Rows.Count > 0 Then
+        If DgvPeople.DataSource IsNot Nothing AndAlso CType(DgvPeople.DataSource, DataTable).Rows.Count > 0 Then
             CommonHelper.gridFilter(TxtboxLastName, "lastName", dsPeople, "dtPeople", DgvPeople)
         End If
     End Sub

@@ -438,8 +438,9 @@ Public Class Frm1MembershipQuery
     End Sub
 
     Private Sub TxtboxLastName_TextChanged(sender As Object, e As EventArgs) Handles TxtboxLastName.TextChanged
-        ' Filtering is skipped while the grid has no rows, for example before the first query.
-        If DgvPeople.Rows.Count > 0 Then gridFilter(TxtboxLastName, "lastName", dsQueryRecs, "dtMembershipQueryRecords", DgvPeople)
+        ' Filtering is skipped while the bound table has no rows, for example before the first
+        ' query. A filter that hides every row still lets a later change filter again.
+        If DgvPeople.DataSource IsNot Nothing AndAlso CType(DgvPeople.DataSource, DataTable).Rows.Count > 0 Then gridFilter(TxtboxLastName, "lastName", dsQueryRecs, "dtMembershipQueryRecords", DgvPeople)
     End Sub
 
     ''' <summary>
@@ -673,9 +674,9 @@ Public Class Frm1MembershipQuery
                 ' Worked example: in October of year Y this is December 31 of Y. In November or
                 ' December it is December 31 of Y+1.
                 If (mo < 11) Then
-                    newExp = CType("12/31/" & CType(DateTime.Now.Year, String), DateTime)
+                    newExp = DateSerial(DateTime.Now.Year, 12, 31)
                 Else
-                    newExp = CType("12/31/" & CType(DateTime.Now.Year + 1, String), DateTime)
+                    newExp = DateSerial(DateTime.Now.Year + 1, 12, 31)
                 End If
                 ' A person whose expiration already equals that date is skipped, so repeating a
                 ' comp adds no second record for them.
@@ -692,13 +693,13 @@ Public Class Frm1MembershipQuery
                 ' Column 4 is membershipType, so the comp keeps the type shown in the grid.
                 cMemberShip.membershipType = CStr(DgvPeople(4, i).Value)
 
-                ' Only December moves the new expiration into the next year. A comp on January 10
-                ' of Y runs to December 31 of Y; one on December 2 of Y runs to December 31 of
-                ' Y+1.
-                If DateTime.Now.Month = 12 Then
-                    cMemberShip.expirationDate = CType("12/31/" & CType(DateTime.Now.Year + 1, String), DateTime)
+                ' As in the skip check above, November and December move the new expiration into
+                ' the next year. A comp on January 10 of Y runs to December 31 of Y; one on
+                ' November 2 of Y runs to December 31 of Y+1.
+                If DateTime.Now.Month > 10 Then
+                    cMemberShip.expirationDate = DateSerial(DateTime.Now.Year + 1, 12, 31)
                 Else
-                    cMemberShip.expirationDate = CType("12/31/" & CType(DateTime.Now.Year, String), DateTime)
+                    cMemberShip.expirationDate = DateSerial(DateTime.Now.Year, 12, 31)
                 End If
 
                 cMemberShip.notes = CStr(s_notes)

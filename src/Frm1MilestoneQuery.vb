@@ -470,8 +470,8 @@ Public Class Frm1MilestoneQuery
     End Sub
 
     Private Sub TxtboxAnimalName_TextChanged(sender As Object, e As EventArgs) Handles TxtboxAnimalName.TextChanged
-        ' The name filter applies only when the grid has rows to filter.
-        If Me.dgvMilestones.Rows.Count > 0 Then
+        ' The name filter applies only when the bound table has rows to filter.
+        If Me.dgvMilestones.DataSource IsNot Nothing AndAlso CType(Me.dgvMilestones.DataSource, DataTable).Rows.Count > 0 Then
             Call gridFilter(TxtboxAnimalName, "animalName", dsRecords, "dtMilestoneQueryRecs", dgvMilestones)
         End If
     End Sub

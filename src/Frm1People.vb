@@ -408,8 +408,8 @@ Partial Public Class Frm1People
     End Sub
 
     Private Sub TxtboxLastName_TextChanged(sender As Object, e As EventArgs) Handles TxtboxLastName.TextChanged
-        ' With an empty grid, typing does not filter.
-        If DgvPeople.Rows.Count > 0 Then
+        ' With an empty bound table, typing does not filter.
+        If DgvPeople.DataSource IsNot Nothing AndAlso CType(DgvPeople.DataSource, DataTable).Rows.Count > 0 Then
             gridFilter(Me.TxtboxLastName, "lastName", dsPeople, "dtPeople", DgvPeople)
         End If
     End Sub

@@ -566,7 +566,7 @@ Module animalMilestoneDB
             s_sql = "SELECT milestoneType, milestoneDate" &
                     " FROM animalMilestones_Table" &
                     " WHERE animalID = " & s_animalId &
-                    " ORDER BY milestoneDate, milestoneID"
+                    " ORDER BY milestoneDate, ID"
 
             ds_animalMilestones = DataAccess.ExecuteDataSet(s_sql, dtMilestones, "")
 
@@ -670,7 +670,7 @@ Module animalMilestoneDB
 
             s_sql = "UPDATE animalMilestones_Table" &
                     " SET " & s_fieldName & " = " & CommonHelper.sqlStr(s_fieldValue) &
-                    " WHERE milestoneID = " & s_milestoneID
+                    " WHERE ID = " & s_milestoneID
 
             success = DataAccess.ExecuteNonQuery(s_sql, "")
 
@@ -695,7 +695,7 @@ Module animalMilestoneDB
 
             s_sql = "UPDATE animalMilestones_Table" &
                     " SET " & s_fieldName & " = " & s_fieldValue &
-                    " WHERE milestoneID = " & s_milestoneID
+                    " WHERE ID = " & s_milestoneID
 
             success = DataAccess.ExecuteNonQuery(s_sql, "")
 

@@ -143,6 +143,10 @@ Public Class MembershipsTests
         Assert.Equal(1, query.DgvPeople.Rows.Count)
         Assert.Equal("Archer", query.DgvPeople(2, 0).Value)
         Assert.Equal("There are 1 current members", query.lblResults.Text)
+        ' A name that matches nothing, once cleared, lists the members again.
+        query.TxtboxLastName.Text = "Zz"
+        query.TxtboxLastName.Text = ""
+        Assert.Equal(1, query.DgvPeople.Rows.Count)
 
         query.rbNeverAMember.Checked = True
         Click(query.lblGo)
@@ -161,7 +165,7 @@ Public Class MembershipsTests
             Assert.Equal("Membership(s) comp'ed", query.lblMessage.Text)
             Dim comp = Member(ann).Rows(1)
             Assert.Equal("Board member", comp("notes"))
-            Assert.Equal(New Date(If(Today.Month = 12, Today.Year + 1, Today.Year), 12, 31).ToString("yyyy-MM-dd"), comp("expirationDate"))
+            Assert.Equal(New Date(If(Today.Month > 10, Today.Year + 1, Today.Year), 12, 31).ToString("yyyy-MM-dd"), comp("expirationDate"))
         Else
             Assert.Equal("Renewals must occur between November and February", query.lblMessage.Text)
         End If
@@ -172,6 +176,16 @@ Public Class MembershipsTests
         query.rbExpiringMembers.Checked = True
         Click(query.lblGo)
         Assert.Equal("There are 1 expiring members", query.lblResults.Text)
+        ' A query of renewals leaves the day-first culture in place; its comp still saves.
+        query.chkboxOther.Checked = True
+        query.rbRenewals.Checked = True
+        Click(query.lblGo)
+        query.DgvPeople.Rows(0).Selected = True
+        inputBoxTimer.Start()
+        Click(query.BtnCompSelected)
+        inputBoxTimer.Stop()
+        If {1, 11, 12}.Contains(Today.Month) Then Assert.Equal(3, Member(ann).Rows.Count)
+        query.chkboxOther.Checked = False
 
         ' One who never was a member opens their history.
         query.rbNeverAMember.Checked = True

@@ -369,6 +369,9 @@ Public Class MilestonesTests
         Assert.Equal(1, query.dgvMilestones.Rows.Count)
         Assert.StartsWith("There were 1 animals adopted between", query.lblResults.Text)
         Assert.StartsWith("There were $150 in adoption fees", query.lblTotalDollars.Text)
+        query.TxtboxAnimalName.Text = "Zz"
+        query.TxtboxAnimalName.Text = ""
+        Assert.Equal(1, query.dgvMilestones.Rows.Count)
 
         query.dgvMilestones.Rows(0).Selected = True
         ClickOn(query.BtnEdit)
@@ -430,6 +433,10 @@ Public Class MilestonesTests
         Dim fosters = OpenForm(Of Frm1CurrentFostersQuery)()
         Assert.Equal(1, fosters.dgvFosters.Rows.Count)
         Assert.Equal("Animals in Foster Care - 1", fosters.lblResults.Text)
+        ' A name that matches nothing, once cleared, lists the foster again.
+        fosters.TxtboxAnimalName.Text = "Zz"
+        fosters.TxtboxAnimalName.Text = ""
+        Assert.Equal(1, fosters.dgvFosters.Rows.Count)
         ClickOn(fosters.BtnEdit)
         Dim detail = OpenForm(Of Frm1MilestoneDetail)()
         Assert.Equal("Foster", detail.lblTitle.Text)

@@ -107,6 +107,10 @@ Public Class PeopleTests
         LogInHome().BtnPCOs.PerformClick()
         Dim people = OpenForm(Of Frm1People)()
         Assert.Equal("2 PCOs", people.lblCount.Text)
+        ' A name that matches nothing, once cleared, lists everyone again.
+        people.TxtboxLastName.Text = "Zz"
+        people.TxtboxLastName.Text = ""
+        Assert.Equal(2, people.DgvPeople.Rows.Count)
         people.CmbboxShowEntityType.SelectedIndex = 1
         Assert.Equal("1 People", people.lblCount.Text)
         SelectRow(people.DgvPeople, "ID", ann)
@@ -256,6 +260,9 @@ Public Class PeopleTests
         mailLists.DgvPeople.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells("lastName").Value) = "Cole").Selected = True
         mailLists.BtnMailList.PerformClick()
         Assert.Equal("PCO(s) added to mail list", mailLists.lblMessage.Text)
+        ' No one is left off the list, so the refreshed grid is empty.
+        Assert.Equal(0, mailLists.DgvPeople.Rows.Count)
+        Assert.Equal("0 PCOs meet the selected criteria", mailLists.lblCount.Text)
         Assert.Equal(2L, CLng(Scalar("SELECT COUNT(*) FROM people_Table WHERE mailList = 1 AND ID IN (@p0, @p1)", ann, bob)))
 
         CloseAllForms()
@@ -264,6 +271,9 @@ Public Class PeopleTests
         mailQuery.rbAllGoodEmail.Checked = True
         Press(mailQuery.lblGo)
         mailLists = OpenForm(Of Frm1MailLists)()
+        Assert.Equal(1, mailLists.DgvPeople.Rows.Count)
+        mailLists.TxtboxLastName.Text = "Zz"
+        mailLists.TxtboxLastName.Text = ""
         Assert.Equal(1, mailLists.DgvPeople.Rows.Count)
         mailLists.BtnExportToExcel.PerformClick()
         Pump()
